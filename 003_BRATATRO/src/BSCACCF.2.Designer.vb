@@ -1,0 +1,50 @@
+Partial Class BSCACCF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents LblFky11 As System.Windows.Forms.Label
+    Friend WithEvents LblFky10 As System.Windows.Forms.Label
+    Friend WithEvents LblFky9 As System.Windows.Forms.Label
+    Friend WithEvents LblFky8 As System.Windows.Forms.Label
+    Friend WithEvents LblFky7 As System.Windows.Forms.Label
+    Friend WithEvents LblFky6 As System.Windows.Forms.Label
+    Friend WithEvents LblFky5 As System.Windows.Forms.Label
+    Friend WithEvents LblFky4 As System.Windows.Forms.Label
+    Friend WithEvents LblFky3 As System.Windows.Forms.Label
+    Friend WithEvents LblFky2 As System.Windows.Forms.Label
+    Friend WithEvents LblFky1 As System.Windows.Forms.Label
+    Friend WithEvents LblFky0 As System.Windows.Forms.Label
+    Friend WithEvents CmdFky0 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky1 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky2 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg0 As System.Windows.Forms.Label
+    Friend WithEvents CmdFky11 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg1 As System.Windows.Forms.Label
+    Friend WithEvents TxtPre As System.Windows.Forms.TextBox
+    Friend WithEvents CmdFky3 As System.Windows.Forms.Button
+    Friend WithEvents TxtNxt As System.Windows.Forms.TextBox
+    Friend WithEvents CmdFky10 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky4 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky9 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky5 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky8 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky6 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky7 As System.Windows.Forms.Button
+    Friend WithEvents TxtKey00 As System.Windows.Forms.TextBox
+    Friend WithEvents LblKey00 As System.Windows.Forms.Label
+    Friend WithEvents LblDat00 As System.Windows.Forms.Label
+    Friend WithEvents TxtDat00 As System.Windows.Forms.TextBox
+    Friend WithEvents LblDat01 As System.Windows.Forms.Label
+    Friend WithEvents TxtDat01 As System.Windows.Forms.TextBox
+    Friend WithEvents LblDsp00 As System.Windows.Forms.Label
+    Friend WithEvents TxtKak As System.Windows.Forms.TextBox
+    Friend WithEvents LblSyr As System.Windows.Forms.Label
+    Friend WithEvents LblTtl0 As System.Windows.Forms.Label
+    Friend WithEvents LblTtl1 As System.Windows.Forms.Label
+    Friend WithEvents LblPrg0 As System.Windows.Forms.Label
+    Friend WithEvents LblPrg1 As System.Windows.Forms.Label
+    Friend WithEvents LblAcc1 As System.Windows.Forms.Label
+    Friend WithEvents LblAcc0 As System.Windows.Forms.Label
+    Friend WithEvents LblAcc3 As System.Windows.Forms.Label
+    Friend WithEvents LblAcc2 As System.Windows.Forms.Label
+End Class

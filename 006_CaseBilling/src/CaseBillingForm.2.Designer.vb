@@ -1,0 +1,54 @@
+Partial Class CaseBillingForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents FunctionKeyLabel11 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel10 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel9 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel8 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel7 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel6 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel5 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel4 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel3 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel2 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel1 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyButton0 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton1 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton2 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg0 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyButton11 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg1 As System.Windows.Forms.Label
+    Friend WithEvents TxtPre As System.Windows.Forms.TextBox
+    Friend WithEvents FunctionKeyButton3 As System.Windows.Forms.Button
+    Friend WithEvents NextTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FunctionKeyButton10 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton4 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton9 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton5 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton8 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton6 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton7 As System.Windows.Forms.Button
+    Friend WithEvents ConfirmTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FunctionKeyLabel0 As System.Windows.Forms.Label
+    Friend WithEvents HeaderControl1 As PELROTEC.HeaderControl
+    Friend WithEvents DisplayLabel02 As System.Windows.Forms.Label
+    Friend WithEvents DisplayLabel00 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents DisplayLabel01 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents PnlTop As System.Windows.Forms.Panel
+    Friend WithEvents PnlBody As System.Windows.Forms.Panel
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents DetailLabel01 As System.Windows.Forms.Label
+    Friend WithEvents DetailTextBox05 As System.Windows.Forms.TextBox
+    Friend WithEvents DetailTextBox04 As System.Windows.Forms.TextBox
+    Friend WithEvents DetailTextBox03 As System.Windows.Forms.TextBox
+    Friend WithEvents BackLabel03 As System.Windows.Forms.Label
+    Friend WithEvents BackLabel04 As System.Windows.Forms.Label
+    Friend WithEvents BackLabel05 As System.Windows.Forms.Label
+    Friend WithEvents VSBar1 As System.Windows.Forms.VScrollBar
+End Class

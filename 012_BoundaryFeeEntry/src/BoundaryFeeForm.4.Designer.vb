@@ -1,0 +1,4 @@
+Partial Class BoundaryFeeForm
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class TOTJB02F
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CmdFky0 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky1 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky2 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg0 As System.Windows.Forms.Label
+    Friend WithEvents CmdFky11 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg1 As System.Windows.Forms.Label
+    Friend WithEvents TxtPre As System.Windows.Forms.TextBox
+    Friend WithEvents CmdFky3 As System.Windows.Forms.Button
+    Friend WithEvents TxtNxt As System.Windows.Forms.TextBox
+    Friend WithEvents CmdFky10 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky4 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky9 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky5 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky8 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky6 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky7 As System.Windows.Forms.Button
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents TxtDtB07 As TextBox
+    Friend WithEvents TxtDtA07 As TextBox
+    Friend WithEvents LblDtA07 As Label
+    Friend WithEvents LblBkB07 As Label
+    Friend WithEvents LblBkA07 As Label
+    Friend WithEvents TxtDtB05 As TextBox
+    Friend WithEvents TxtDtA05 As TextBox
+    Friend WithEvents LblDtA05 As Label
+    Friend WithEvents LblBkB05 As Label
+    Friend WithEvents LblBkA05 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents TxtDtB06 As TextBox
+    Friend WithEvents TxtDtA06 As TextBox
+    Friend WithEvents LblDtA06 As Label
+    Friend WithEvents LblBkB06 As Label
+    Friend WithEvents LblBkA06 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents TxtDtB08 As TextBox
+    Friend WithEvents TxtDtA08 As TextBox
+    Friend WithEvents LblDtA08 As Label
+    Friend WithEvents LblBkB08 As Label
+    Friend WithEvents LblBkA08 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents TxtDtB11 As TextBox
+    Friend WithEvents TxtDtA11 As TextBox
+    Friend WithEvents LblDtA11 As Label
+    Friend WithEvents LblBkB11 As Label
+End Class

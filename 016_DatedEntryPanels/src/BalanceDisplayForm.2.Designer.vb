@@ -1,0 +1,53 @@
+Partial Class BalanceDisplayForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents FunctionKeyLabel11 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel10 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel9 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel8 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel7 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel6 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel5 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel4 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel3 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel2 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel1 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyButton0 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton1 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton2 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg0 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyButton11 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg1 As System.Windows.Forms.Label
+    Friend WithEvents TxtPre As System.Windows.Forms.TextBox
+    Friend WithEvents FunctionKeyButton3 As System.Windows.Forms.Button
+    Friend WithEvents NextTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FunctionKeyButton10 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton4 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton9 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton5 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton8 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton6 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton7 As System.Windows.Forms.Button
+    Friend WithEvents CursorTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ConfirmTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FunctionKeyLabel0 As System.Windows.Forms.Label
+    Friend WithEvents HeaderControl1 As PELROTEC.HeaderControl
+    Friend WithEvents HeaderLabel2 As System.Windows.Forms.Label
+    Friend WithEvents HeaderLabel1 As System.Windows.Forms.Label
+    Friend WithEvents HeaderLabel0 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents DisplayLabelA00 As System.Windows.Forms.Label
+    Friend WithEvents DisplayLabelA02 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents DisplayLabelA01 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents TxtTa104 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTa103 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTa102 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTa101 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTa100 As System.Windows.Forms.TextBox
+    Friend WithEvents BalanceLabel104 As System.Windows.Forms.Label
+    Friend WithEvents BalanceLabel103 As System.Windows.Forms.Label
+    Friend WithEvents BalanceLabel102 As System.Windows.Forms.Label
+End Class

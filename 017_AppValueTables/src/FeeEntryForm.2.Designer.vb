@@ -1,0 +1,53 @@
+Partial Class FeeEntryForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents FunctionKeyLabel11 As Label
+    Friend WithEvents FunctionKeyLabel10 As Label
+    Friend WithEvents FunctionKeyLabel9 As Label
+    Friend WithEvents FunctionKeyLabel8 As Label
+    Friend WithEvents FunctionKeyLabel7 As Label
+    Friend WithEvents FunctionKeyLabel6 As Label
+    Friend WithEvents FunctionKeyLabel5 As Label
+    Friend WithEvents FunctionKeyLabel4 As Label
+    Friend WithEvents FunctionKeyLabel3 As Label
+    Friend WithEvents FunctionKeyLabel2 As Label
+    Friend WithEvents FunctionKeyLabel1 As Label
+    Friend WithEvents FunctionKeyButton0 As Button
+    Friend WithEvents FunctionKeyButton1 As Button
+    Friend WithEvents FunctionKeyButton2 As Button
+    Friend WithEvents LblMsg0 As Label
+    Friend WithEvents FunctionKeyButton11 As Button
+    Friend WithEvents LblMsg1 As Label
+    Friend WithEvents TxtPre As TextBox
+    Friend WithEvents FunctionKeyButton3 As Button
+    Friend WithEvents NextTextBox As TextBox
+    Friend WithEvents FunctionKeyButton10 As Button
+    Friend WithEvents FunctionKeyButton4 As Button
+    Friend WithEvents FunctionKeyButton9 As Button
+    Friend WithEvents FunctionKeyButton5 As Button
+    Friend WithEvents FunctionKeyButton8 As Button
+    Friend WithEvents FunctionKeyButton6 As Button
+    Friend WithEvents FunctionKeyButton7 As Button
+    Friend WithEvents CursorTextBox As TextBox
+    Friend WithEvents ConfirmTextBox As TextBox
+    Friend WithEvents FunctionKeyLabel0 As Label
+    Friend WithEvents HeaderControl1 As PELROTEC.HeaderControl
+    Friend WithEvents HeaderLabel22 As Label
+    Friend WithEvents HeaderLabel12 As Label
+    Friend WithEvents HeaderLabel02 As Label
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents DisplayLabelA00 As Label
+    Friend WithEvents DisplayLabelA02 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents DisplayLabelA01 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents TxtTa103 As TextBox
+    Friend WithEvents TxtTa102 As TextBox
+    Friend WithEvents TxtTa101 As TextBox
+    Friend WithEvents TxtTa100 As TextBox
+    Friend WithEvents BalanceLabel103 As Label
+    Friend WithEvents BalanceLabel102 As Label
+    Friend WithEvents BalanceLabel101 As Label
+    Friend WithEvents BalanceLabel100 As Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class DataEntryForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents LblFky11 As System.Windows.Forms.Label
+    Friend WithEvents LblFky10 As System.Windows.Forms.Label
+    Friend WithEvents LblFky9 As System.Windows.Forms.Label
+    Friend WithEvents LblFky8 As System.Windows.Forms.Label
+    Friend WithEvents LblFky7 As System.Windows.Forms.Label
+    Friend WithEvents LblFky6 As System.Windows.Forms.Label
+    Friend WithEvents LblFky5 As System.Windows.Forms.Label
+    Friend WithEvents LblFky4 As System.Windows.Forms.Label
+    Friend WithEvents LblFky3 As System.Windows.Forms.Label
+    Friend WithEvents LblFky2 As System.Windows.Forms.Label
+    Friend WithEvents LblFky1 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyButton0 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky1 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky2 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg0 As System.Windows.Forms.Label
+    Friend WithEvents CmdFky11 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg1 As System.Windows.Forms.Label
+    Friend WithEvents TxtPre As System.Windows.Forms.TextBox
+    Friend WithEvents CmdFky3 As System.Windows.Forms.Button
+    Friend WithEvents NextTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CmdFky10 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky4 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky9 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky5 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky8 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky6 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky7 As System.Windows.Forms.Button
+    Friend WithEvents KakTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FunctionKeyLabel0 As System.Windows.Forms.Label
+    Friend WithEvents HeaderControl1 As PELROTEC.HeaderControl
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents LblDpA02 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents LblDpA01 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents TxtTa104 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTa103 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTa102 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTa101 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTa100 As System.Windows.Forms.TextBox
+    Friend WithEvents LblBa104 As System.Windows.Forms.Label
+    Friend WithEvents LblBa103 As System.Windows.Forms.Label
+    Friend WithEvents LblBa102 As System.Windows.Forms.Label
+    Friend WithEvents LblBa101 As System.Windows.Forms.Label
+    Friend WithEvents LblBa100 As System.Windows.Forms.Label
+    Friend WithEvents VSBar3 As System.Windows.Forms.VScrollBar
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents LblDtC04 As System.Windows.Forms.Label
+    Friend WithEvents LblDtC03 As System.Windows.Forms.Label
+    Friend WithEvents LblDtC02 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class DataEntryForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents FunctionKeyLabel11 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel10 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel9 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel8 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel7 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel6 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel5 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel4 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel3 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel2 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyLabel1 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyButton0 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton1 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton2 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg0 As System.Windows.Forms.Label
+    Friend WithEvents FunctionKeyButton11 As System.Windows.Forms.Button
+    Friend WithEvents LblMsg1 As System.Windows.Forms.Label
+    Friend WithEvents TxtPre As System.Windows.Forms.TextBox
+    Friend WithEvents FunctionKeyButton3 As System.Windows.Forms.Button
+    Friend WithEvents NextTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FunctionKeyButton10 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton4 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton9 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton5 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton8 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton6 As System.Windows.Forms.Button
+    Friend WithEvents FunctionKeyButton7 As System.Windows.Forms.Button
+    Friend WithEvents InputTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FunctionKeyLabel0 As System.Windows.Forms.Label
+    Friend WithEvents HeaderControl1 As PELROTEC.HeaderControl
+    Friend WithEvents DisplayLabel2 As System.Windows.Forms.Label
+    Friend WithEvents DisplayLabel0 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents DisplayLabel1 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents DisplayAreaLabel0 As System.Windows.Forms.Label
+    Friend WithEvents DisplayAreaLabel2 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents DisplayAreaLabel1 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents DataTextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents DataTextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents DataTextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents DataTextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents DataTextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents DataTextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents DataTextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents DataTextBox2 As System.Windows.Forms.TextBox
+End Class
