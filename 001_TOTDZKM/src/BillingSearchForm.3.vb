@@ -1,6 +1,6 @@
 Imports System.Text
-Imports PELROTEC.BSCStart
-Imports PELROTEC.FocusHelper
+Imports PELROTEC.ZALBEFENStart
+Imports PELROTEC.BSCSHR
 
 Partial Public Class BillingSearchForm
 	Inherits Form
@@ -65,7 +65,7 @@ Partial Public Class BillingSearchForm
 
 	Private Sub Form_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		'画面クローズ処理
-		PELROTEC.BSCStart.FormClosingFunc(Me, RUNEXENM)
+		PELROTEC.ZALBEFENStart.FormClosingFunc(Me, RUNEXENM)
 
 		'オブジェクト解放
 		SetDat = Nothing

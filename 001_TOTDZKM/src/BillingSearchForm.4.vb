@@ -45,8 +45,8 @@ Partial Public Class BillingSearchForm
         ' Button N edits the field N+5, so BtnDat0 opens the calendar for _workData(5) and BtnDat7
         ' for _workData(12).
         _focusIndex = Integer.Parse(Replace(sender.name, "BtnDat", "")) + 5
-        PELROTEC.FocusHelper.PrtYmd = _workData(_focusIndex)
-        Dim cf As New CalenderF With {.InitDate = PELROTEC.FocusHelper.PrtYmd}
+        PELROTEC.BSCSHR.PrtYmd = _workData(_focusIndex)
+        Dim cf As New CalenderF With {.InitDate = PELROTEC.BSCSHR.PrtYmd}
 
         cf.ShowDialog()
 
@@ -116,9 +116,9 @@ Partial Public Class BillingSearchForm
         ' over to TOTJB01.EXE when that key is not blank.
         moto1 = GridView1(1, GridView1.CurrentRow.Index).Value
         moto2 = GridView1(2, GridView1.CurrentRow.Index).Value
-        BSCStart.ExeArgument.SendCode1 = GetJikenKey(moto1, moto2)
+        ZALBEFENStart.ExeArgument.SendCode1 = GetJikenKey(moto1, moto2)
 
-        If BSCStart.ExeArgument.SendCode1 <> "" Then
+        If ZALBEFENStart.ExeArgument.SendCode1 <> "" Then
             RUNEXENM = "TOTJB01.EXE"
             End_Sub()
         End If
@@ -231,7 +231,7 @@ Partial Public Class BillingSearchForm
                             GetDisplayList()
 
                             ' GridView1へフォーカス移動
-                            PELROTEC.FocusHelper.Focus_Set(GridView1)
+                            PELROTEC.BSCSHR.Focus_Set(GridView1)
 
                         Case 3          '選択
 
@@ -239,7 +239,7 @@ Partial Public Class BillingSearchForm
                             Select Case _focusIndex
                                 Case 0 To 3
                                     'ダイアログの準備
-                                    Dim f As New BSCINQ0F(PELROTEC.FocusHelper.JB01, 0, 0, "", "")
+                                    Dim f As New BSCINQ0F(PELROTEC.BSCSHR.JB01, 0, 0, "", "")
                                     f.ShowDialog()
                                     If (f.SelCD <> "") Then
                                         Select Case _focusIndex
@@ -285,8 +285,8 @@ Partial Public Class BillingSearchForm
 
                                 Case 5 To 12
 
-                                    PELROTEC.FocusHelper.PrtYmd = _workData(_focusIndex)
-                                    Dim cf As New CalenderF With {.InitDate = PELROTEC.FocusHelper.PrtYmd}
+                                    PELROTEC.BSCSHR.PrtYmd = _workData(_focusIndex)
+                                    Dim cf As New CalenderF With {.InitDate = PELROTEC.BSCSHR.PrtYmd}
 
                                     cf.ShowDialog()
 
@@ -306,12 +306,12 @@ Partial Public Class BillingSearchForm
 
                                     Select Case _focusIndex
                                         Case 15 To 16
-                                            Dim f As New BSCINQ1F(PELROTEC.FocusHelper.MITD, 0, 0, "", "")
+                                            Dim f As New BSCINQ1F(PELROTEC.BSCSHR.MITD, 0, 0, "", "")
                                             f.ShowDialog()
                                             sFileName = Trim(f.SelCD)
 
                                         Case 17 To 18
-                                            Dim f As New BSCINQ1F(PELROTEC.FocusHelper.MTNT, 0, 0, "", "")
+                                            Dim f As New BSCINQ1F(PELROTEC.BSCSHR.MTNT, 0, 0, "", "")
                                             f.ShowDialog()
                                             sFileName = Trim(f.SelCD)
                                     End Select
@@ -340,7 +340,7 @@ Partial Public Class BillingSearchForm
                     ' In list mode keys 0–3 all go to print preview. PrtStp is reset before the
                     ' modal progress dialog runs.
                     If SetPrintVariables() Then
-                        PELROTEC.FocusHelper.PrtStp = 0
+                        PELROTEC.BSCSHR.PrtStp = 0
                         LblMsg(0).Text = "印刷プレビュー処理中です。しばらくお待ち下さい。"
                         LblMsg(0).Refresh()
 
@@ -360,10 +360,10 @@ Partial Public Class BillingSearchForm
 
                         ' If the save dialog is cancelled, G_FIL_NAM keeps this default name
                         ' instead of a chosen path.
-                        PELROTEC.FocusHelper.G_FIL_NAM = "事件簿照会.csv"
+                        PELROTEC.BSCSHR.G_FIL_NAM = "事件簿照会.csv"
                         Dim sFIleDlg As New SaveFileDialog With {
-                            .FileName = PELROTEC.FocusHelper.G_FIL_NAM,
-                            .InitialDirectory = BSCStart.appSettings.CsvPath,
+                            .FileName = PELROTEC.BSCSHR.G_FIL_NAM,
+                            .InitialDirectory = ZALBEFENStart.appSettings.CsvPath,
                            .Filter = "CSVﾌｧｲﾙ(*.csv)|*.csv|ﾃｷｽﾄﾌｧｲﾙ(*.txt)|*.txt|すべてのファイル(*.*)|*.*",
                            .FilterIndex = 1,
                            .Title = "保存先のファイルを選択してください",
@@ -371,7 +371,7 @@ Partial Public Class BillingSearchForm
 
                         If sFIleDlg.ShowDialog() = DialogResult.OK Then
 
-                            PELROTEC.FocusHelper.G_FIL_NAM = sFIleDlg.FileName
+                            PELROTEC.BSCSHR.G_FIL_NAM = sFIleDlg.FileName
 
                             LblMsg(0).Text = "CSV出力中です。しばらくお待ち下さい。"
                             LblMsg(0).Refresh()
@@ -409,11 +409,11 @@ Partial Public Class BillingSearchForm
                     ' conditions; only search mode clears them.
                     SeachPnl.Visible = True
                 End If
-                PELROTEC.FocusHelper.Focus_Set(TxtDat(0))
+                PELROTEC.BSCSHR.Focus_Set(TxtDat(0))
             Case 11              '終了
                 RUNEXENM = ""
                 ' In debug mode no program follows End_Sub; otherwise the menu is started.
-                If BSCStart.appSettings.DebugMode = False Then
+                If ZALBEFENStart.appSettings.DebugMode = False Then
                     RUNEXENM = "WELDETIA.EXE"
                 End If
                 End_Sub()
@@ -509,11 +509,11 @@ Partial Public Class BillingSearchForm
 
     Private Sub SETPRT_Click(sender As Object, e As EventArgs)
 
-        PELROTEC.PrinterSettings.LoadPrinterDef("")
+        PELROTEC.BSCPRT.LoadPrinterDef("")
 
-        If PELROTEC.PrinterSettings.ShowDlg(0) Then
+        If PELROTEC.BSCPRT.ShowDlg(0) Then
             ' The printer definition is saved only when the dialog is confirmed.
-            PELROTEC.PrinterSettings.SavePrinterDef("")
+            PELROTEC.BSCPRT.SavePrinterDef("")
         End If
 
     End Sub

@@ -2,7 +2,7 @@ Imports System.Drawing.Printing
 Imports PELROTEC.clsPub
 Imports PELROTEC.EnumCode
 Imports PELROTEC.BSCTbl
-Imports PELROTEC.FocusHelper
+Imports PELROTEC.BSCSHR
 Imports IXRELIA.clsPrinter
 Imports System.Data.SQLite
 Imports PELROTEC.clsJiken
@@ -36,7 +36,7 @@ Partial Public Class BillingSearchForm
         WK_SQL = CreateSQL_GRD()
 
         Try
-            Using base_ As New SQLiteConnection(PELROTEC.BSCStart.GetConnectionString())
+            Using base_ As New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString())
                 base_.Open()
                 Using cmd1 As SQLiteCommand = base_.CreateCommand
                     cmd1.CommandText = WK_SQL

@@ -1,5 +1,5 @@
-Imports PELROTEC.FocusHelper '共有変数はここ
-Imports PELROTEC.BSCStart
+Imports PELROTEC.BSCSHR '共有変数はここ
+Imports PELROTEC.ZALBEFENStart
 Imports System.Data.SQLite
 
 

@@ -1,4 +1,4 @@
-Imports PELROTEC.FocusHelper
+Imports PELROTEC.BSCSHR
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class BillingSearchForm
     Inherits System.Windows.Forms.Form
@@ -69,7 +69,7 @@ Partial Class BillingSearchForm
     ''' <summary>
     ''' The array is Nothing until created, and indexing it before then throws.
     ''' </summary>
-    Private SetDat As PELROTEC.FocusHelper.SetDef()
+    Private SetDat As PELROTEC.BSCSHR.SetDef()
     ''' <summary>
     ''' OldInd and OldNam mirror this pair with the same meaning for 0.
     ''' </summary>

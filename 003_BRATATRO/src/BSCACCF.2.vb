@@ -273,7 +273,7 @@ Partial Public Class BSCACCF
                 End Select
                 '
                 'check KEYPRESS
-                Call PELROTEC.BSCStart.TxtObj.ChkKpsSub(CType(ActiveControl, System.Windows.Forms.TextBox), FncTyp, FncSbt, InpCRC, e)
+                Call PELROTEC.ZALBEFENStart.TxtObj.ChkKpsSub(CType(ActiveControl, System.Windows.Forms.TextBox), FncTyp, FncSbt, InpCRC, e)
                 '
             End If
             '
@@ -475,7 +475,7 @@ Partial Public Class BSCACCF
         Select Case FcsNam
             Case "Key"
                 'Key
-                CHK = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtKey(FcsInd), SetKey, FcsInd)
+                CHK = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtKey(FcsInd), SetKey, FcsInd)
                 If CHK = 0 Then
 
                     Select Case FcsInd
@@ -492,7 +492,7 @@ Partial Public Class BSCACCF
             Case "Dat"
 
                 '
-                CHK = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDat(FcsInd), SetDat, FcsInd)
+                CHK = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDat(FcsInd), SetDat, FcsInd)
                 If CHK = 0 Then
                     Select Case FcsInd
                         Case 1
@@ -570,7 +570,7 @@ Partial Public Class BSCACCF
                     Case "Dat"
                         WrkBuf = WrkDat(FInd)
                 End Select
-                WrkBuf = PELROTEC.BSCStart.TxtObj.TxtDspSub(WrkBuf, DspTyp, SW) 'buffer to disp
+                WrkBuf = PELROTEC.ZALBEFENStart.TxtObj.TxtDspSub(WrkBuf, DspTyp, SW) 'buffer to disp
             Case 2
                 Select Case FNam
                     Case "Key"
@@ -578,7 +578,7 @@ Partial Public Class BSCACCF
                     Case "Dat"
                         WrkBuf = TxtDat(FInd).Text
                 End Select
-                WrkBuf = PELROTEC.BSCStart.TxtObj.TxtBufSub(WrkBuf, DspTyp) 'disp to buffer
+                WrkBuf = PELROTEC.ZALBEFENStart.TxtObj.TxtBufSub(WrkBuf, DspTyp) 'disp to buffer
         End Select
         '
         Select Case SW
@@ -740,10 +740,10 @@ Partial Public Class BSCACCF
                     If FcsNam = "Dat" Or FcsNam = "Cmd" Then
                         '
                         '
-                        PELROTEC.BSCStart.DlgTTL = "実行確認"
-                        PELROTEC.BSCStart.DlgMSG = "デ－タを削除してもよろしいですか？"
-                        PELROTEC.BSCStart.DlgDEF = MsgBoxStyle.YesNo + MsgBoxStyle.Question
-                        If MsgBox(PELROTEC.BSCStart.DlgMSG, PELROTEC.BSCStart.DlgDEF, PELROTEC.BSCStart.DlgTTL) = MsgBoxResult.Yes Then
+                        PELROTEC.ZALBEFENStart.DlgTTL = "実行確認"
+                        PELROTEC.ZALBEFENStart.DlgMSG = "デ－タを削除してもよろしいですか？"
+                        PELROTEC.ZALBEFENStart.DlgDEF = MsgBoxStyle.YesNo + MsgBoxStyle.Question
+                        If MsgBox(PELROTEC.ZALBEFENStart.DlgMSG, PELROTEC.ZALBEFENStart.DlgDEF, PELROTEC.ZALBEFENStart.DlgTTL) = MsgBoxResult.Yes Then
                             '
                             '//* PUT START
                             Call DAT_PUT(1)
@@ -797,7 +797,7 @@ Partial Public Class BSCACCF
                 Case 6
                     Dim FndSts As Integer = 0
                     Try
-                        Using cn As New SQLiteConnection(PELROTEC.BSCStart.GetConnectionString())
+                        Using cn As New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString())
                             cn.Open()
                             Using cm As SQLiteCommand = cn.CreateCommand()
                                 Dim sqlstr As String = ""
@@ -820,20 +820,20 @@ Partial Public Class BSCACCF
                                         ' NULL, so "no earlier data" is reported here and not in
                                         ' the HasRows branch.
                                         If cr("前頁") Is DBNull.Value Then
-                                            PELROTEC.BSCStart.DlgTTL = "実行確認"
-                                            PELROTEC.BSCStart.DlgMSG = "これより前にデータが存在しません。"
-                                            PELROTEC.BSCStart.DlgDEF = MsgBoxStyle.OkOnly + MsgBoxStyle.Information
-                                            Call MsgBox(PELROTEC.BSCStart.DlgMSG, PELROTEC.BSCStart.DlgDEF, PELROTEC.BSCStart.DlgTTL)
+                                            PELROTEC.ZALBEFENStart.DlgTTL = "実行確認"
+                                            PELROTEC.ZALBEFENStart.DlgMSG = "これより前にデータが存在しません。"
+                                            PELROTEC.ZALBEFENStart.DlgDEF = MsgBoxStyle.OkOnly + MsgBoxStyle.Information
+                                            Call MsgBox(PELROTEC.ZALBEFENStart.DlgMSG, PELROTEC.ZALBEFENStart.DlgDEF, PELROTEC.ZALBEFENStart.DlgTTL)
                                             FndSts = 1
                                         Else
                                             WrkKey(0) = cr("前頁").ToString
                                             TxtKey(0).Text = CStr(WrkKey(0))
                                         End If
                                     Else
-                                        PELROTEC.BSCStart.DlgTTL = "実行確認"
-                                        PELROTEC.BSCStart.DlgMSG = "データが存在しません。"
-                                        PELROTEC.BSCStart.DlgDEF = MsgBoxStyle.OkOnly + MsgBoxStyle.Information
-                                        Call MsgBox(PELROTEC.BSCStart.DlgMSG, PELROTEC.BSCStart.DlgDEF, PELROTEC.BSCStart.DlgTTL)
+                                        PELROTEC.ZALBEFENStart.DlgTTL = "実行確認"
+                                        PELROTEC.ZALBEFENStart.DlgMSG = "データが存在しません。"
+                                        PELROTEC.ZALBEFENStart.DlgDEF = MsgBoxStyle.OkOnly + MsgBoxStyle.Information
+                                        Call MsgBox(PELROTEC.ZALBEFENStart.DlgMSG, PELROTEC.ZALBEFENStart.DlgDEF, PELROTEC.ZALBEFENStart.DlgTTL)
                                         FndSts = 1
                                     End If
                                 End Using
@@ -858,7 +858,7 @@ Partial Public Class BSCACCF
                 Case 7
                     Dim FndSts As Integer = 0
                     Try
-                        Using cn As New SQLiteConnection(PELROTEC.BSCStart.GetConnectionString())
+                        Using cn As New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString())
                             cn.Open()
                             '
                             Using cm As SQLiteCommand = cn.CreateCommand()
@@ -882,10 +882,10 @@ Partial Public Class BSCACCF
                                         ' which means there is no later record.
                                         If cr("次頁") Is DBNull.Value Then
 
-                                            PELROTEC.BSCStart.DlgTTL = "実行確認"
-                                            PELROTEC.BSCStart.DlgMSG = "これより後にデータが存在しません。"
-                                            PELROTEC.BSCStart.DlgDEF = MsgBoxStyle.OkOnly + MsgBoxStyle.Information
-                                            Call MsgBox(PELROTEC.BSCStart.DlgMSG, PELROTEC.BSCStart.DlgDEF, PELROTEC.BSCStart.DlgTTL)
+                                            PELROTEC.ZALBEFENStart.DlgTTL = "実行確認"
+                                            PELROTEC.ZALBEFENStart.DlgMSG = "これより後にデータが存在しません。"
+                                            PELROTEC.ZALBEFENStart.DlgDEF = MsgBoxStyle.OkOnly + MsgBoxStyle.Information
+                                            Call MsgBox(PELROTEC.ZALBEFENStart.DlgMSG, PELROTEC.ZALBEFENStart.DlgDEF, PELROTEC.ZALBEFENStart.DlgTTL)
                                             FndSts = 1
                                         Else
                                             WrkKey(0) = cr("次頁").ToString
@@ -895,10 +895,10 @@ Partial Public Class BSCACCF
 
                                     Else
 
-                                        PELROTEC.BSCStart.DlgTTL = "実行確認"
-                                        PELROTEC.BSCStart.DlgMSG = "データが存在しません。"
-                                        PELROTEC.BSCStart.DlgDEF = MsgBoxStyle.OkOnly + MsgBoxStyle.Information
-                                        Call MsgBox(PELROTEC.BSCStart.DlgMSG, PELROTEC.BSCStart.DlgDEF, PELROTEC.BSCStart.DlgTTL)
+                                        PELROTEC.ZALBEFENStart.DlgTTL = "実行確認"
+                                        PELROTEC.ZALBEFENStart.DlgMSG = "データが存在しません。"
+                                        PELROTEC.ZALBEFENStart.DlgDEF = MsgBoxStyle.OkOnly + MsgBoxStyle.Information
+                                        Call MsgBox(PELROTEC.ZALBEFENStart.DlgMSG, PELROTEC.ZALBEFENStart.DlgDEF, PELROTEC.ZALBEFENStart.DlgTTL)
                                         FndSts = 1
 
                                     End If

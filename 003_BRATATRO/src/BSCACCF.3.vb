@@ -126,7 +126,7 @@ Partial Public Class BSCACCF
         Dim SQL_Txt As String
 
         Try
-            Using CN As New SQLiteConnection(BSCStart.GetConnectionString)
+            Using CN As New SQLiteConnection(ZALBEFENStart.GetConnectionString)
                 CN.Open()
 
                 Using CM As SQLiteCommand = CN.CreateCommand()
@@ -215,7 +215,7 @@ Partial Public Class BSCACCF
 
         Try
             Dim sql As String
-            Using CN As New SQLiteConnection(BSCStart.GetConnectionString)
+            Using CN As New SQLiteConnection(ZALBEFENStart.GetConnectionString)
                 CN.Open()
 
                 Using CM As SQLiteCommand = CN.CreateCommand()
@@ -248,7 +248,7 @@ Partial Public Class BSCACCF
             ADOSTR(6) = 0
             ADOFLG(7) = 1
             ADOSTR(7) = ""
-            BSCStart.ADO_UPD(MACC)
+            ZALBEFENStart.ADO_UPD(MACC)
             ' Per-program rows are written only when WrkDat(1) is 1. Otherwise only the START row
             ' is saved, and rights set earlier are gone after this save.
             If WrkDat(1) = 1 Then
@@ -273,7 +273,7 @@ Partial Public Class BSCACCF
                             ADOSTR(6) = 0
                             ADOFLG(7) = 1
                             ADOSTR(7) = ""
-                            BSCStart.ADO_UPD(MACC)
+                            ZALBEFENStart.ADO_UPD(MACC)
                         End If
                     Next
                 Next

@@ -899,7 +899,7 @@ Public Class BSCPRG
         cs.Close()
         ms.Close()
         ' 暗号化文字列
-        Return Convert.ToBase64String(retBytes)
+        Return System.Convert.ToBase64String(retBytes)
 
     End Function
 
@@ -928,7 +928,7 @@ Public Class BSCPRG
         aes.Padding = PaddingMode.Zeros
 
         ' 文字列を Byte 配列に変換
-        Dim retBytes As Byte() = Convert.FromBase64String(pSourceString)
+        Dim retBytes As Byte() = System.Convert.FromBase64String(pSourceString)
         Dim ms As New MemoryStream(retBytes)
         ' 復号オブジェクトの設定
         Dim encryptor As ICryptoTransform = aes.CreateDecryptor()
@@ -971,10 +971,10 @@ Public Class BSCPRG
 
             Dim rng As New System.Security.Cryptography.RNGCryptoServiceProvider()
             rng.GetBytes(pSaltbyte)
-            _saltString = Convert.ToBase64String(pSaltbyte)
+            _saltString = System.Convert.ToBase64String(pSaltbyte)
         End If
 
-        saltBytes = Convert.FromBase64String(_saltString)
+        saltBytes = System.Convert.FromBase64String(_saltString)
 
         ' 鍵、初期ベクトルの生成
         rgb = New Rfc2898DeriveBytes(password, saltBytes, iteq)

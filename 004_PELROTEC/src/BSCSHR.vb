@@ -52,6 +52,10 @@ Public Class BSCSHR
     Public Set07 As Integer
     Public Set08 As String
  End Structure
+ 'SetDef.Set01 の入力区分（ChkKpsSub）: 0 = 文字
+ Public Enum SetKbn
+    set_chr = 0
+ End Enum
 
  <StructLayout(LayoutKind.Sequential, CharSet:=CharSet.Auto)> Public Structure keyEvents              'キーイベント定義
     Dim kCode As Integer

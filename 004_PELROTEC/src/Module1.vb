@@ -53,7 +53,7 @@ Public Class BscPrtsetting
     Public Sub Read()
         ' PrtPath is joined with no separator, so it must end with "\". If it is empty, the file
         ' name is taken relative to the current directory.
-        Dim PrtPath As String = BSCStart.appSettings.PrtPath & Prtset_FileNam
+        Dim PrtPath As String = ZALBEFENStart.appSettings.PrtPath & Prtset_FileNam
         Dim PS As PrtSetting = Nothing
         If IO.File.Exists(PrtPath) Then
             Dim xmlsz As New Xml.Serialization.XmlSerializer(GetType(PrtSetting))
@@ -114,7 +114,7 @@ Public Class BscPrtsetting
     Public Sub Update()
         ' Overwrites the file with whatever the dialog currently holds. Copies and collation are
         ' not part of PrtSetting, so they are never saved.
-        Dim PrtPath As String = BSCStart.appSettings.PrtPath & Prtset_FileNam
+        Dim PrtPath As String = ZALBEFENStart.appSettings.PrtPath & Prtset_FileNam
         Dim PrtSet As New PrtSetting
 
         With PrtSet
@@ -403,7 +403,7 @@ Public Class BSCSQL
         ' Cleared first, so a return of 0 always leaves ErrMsg empty.
         ErrMsg = ""
         Try
-            Using SqlConnection1 As New SQLiteConnection(BSCStart.GetConnectionString())
+            Using SqlConnection1 As New SQLiteConnection(ZALBEFENStart.GetConnectionString())
 
                 SqlConnection1.Open()
                 Using CMD As SQLiteCommand = SqlConnection1.CreateCommand
@@ -596,7 +596,7 @@ Public Class BSCSQL
 
         Sqlstr = ""
         Try
-            Using SqlConnection1 As New SQLiteConnection(BSCStart.GetConnectionString())
+            Using SqlConnection1 As New SQLiteConnection(ZALBEFENStart.GetConnectionString())
 
                 SqlConnection1.Open()
                 Using Tran As SQLiteTransaction = SqlConnection1.BeginTransaction()

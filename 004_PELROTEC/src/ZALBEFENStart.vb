@@ -25,8 +25,8 @@ Public Class ZALBEFENStart
     Public Shared TxtObj As New BSCPRG
     Public Shared MSTKAI As New ZalbefenKaisya.GETKAI
 
-    Public Shared appSettings As ZalbefenSettings
-    Public Shared appPrtsetting As ZalbefenPrtsetting
+    Public Shared appSettings As BscSettings
+    Public Shared appPrtsetting As BscPrtsetting
 
     Public Shared ExeArgument As strcExeArgument
 
@@ -90,7 +90,7 @@ Public Class ZALBEFENStart
     ''' </summary>
     Public Shared Function PG_StartUp(Optional SW As Integer = 0) As Integer
         If appSettings Is Nothing Then
-            appSettings = New ZalbefenSettings
+            appSettings = New BscSettings
         End If
         '-------------------------------------------------------------------------------
 

@@ -157,7 +157,7 @@ Public Class ZalbefenToti
         If (Suryo <> 0) And (Kagen <> 0) And (Tanka <> 0) Then
             Select Case ZALBEFENStart.MSTKAI.KAI018
                 Case 1
-                    Return Convert.ToInt32(Math.Round(val))
+                    Return Convert.ToInt32(Math.Round(val, MidpointRounding.AwayFromZero))
                 Case 2
                     Return Convert.ToInt32(Math.Ceiling(val))
                 Case Else

@@ -146,7 +146,7 @@ Public Class clsJiken
         Dim sql As String = ""
         Dim ix As Integer
         Try
-            Using sqlConnection1 As New SQLiteConnection(BSCStart.GetConnectionString)
+            Using sqlConnection1 As New SQLiteConnection(ZALBEFENStart.GetConnectionString)
                 sqlConnection1.Open()
                 Using sqlCommand1 As SQLiteCommand = sqlConnection1.CreateCommand
 

@@ -1,12 +1,12 @@
-Imports PELROTEC.SharedData.NHCSSUB
-Imports PELROTEC.SharedData.JBSHR
-Imports PELROTEC.SharedData
+Imports PELROTEC.BSCSHR.NHCSSUB
+Imports PELROTEC.BSCSHR.JBSHR
+Imports PELROTEC.BSCSHR
 Imports PELROTEC.BSCKESI
 Imports PELROTEC.BSCKINZ
 Imports System.Data.SQLite
 Imports PELROTEC.BSCNHCS0
-Imports PELROTEC.BscToti
-Imports PELROTEC.BSCStart
+Imports PELROTEC.ZalbefenToti
+Imports PELROTEC.ZALBEFENStart
 
 Partial Public Class CaseBillingForm
     Inherits System.Windows.Forms.Form
@@ -103,7 +103,7 @@ Partial Public Class CaseBillingForm
 
 
         ' 診療年月日を配置
-        PELROTEC.BscToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 9)
+        PELROTEC.ZalbefenToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 9)
 
         '項目設定サブ
         IntSetSub()

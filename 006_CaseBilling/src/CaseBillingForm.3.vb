@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
-Imports PELROTEC.BSCStart
-Imports PELROTEC.SharedData
+Imports PELROTEC.ZALBEFENStart
+Imports PELROTEC.BSCSHR
 
 Partial Public Class CaseBillingForm
 	Inherits System.Windows.Forms.Form

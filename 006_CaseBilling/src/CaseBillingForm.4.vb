@@ -35,7 +35,7 @@ Partial Public Class CaseBillingForm
 					Case "DtD" : WrkDat = Me.DtDWorkValues(FInd)
 				End Select
 				
-				WrkDat = BSCStart.TxtObj.TxtDspSub(WrkDat, WrkFmt, SW)
+				WrkDat = ZALBEFENStart.TxtObj.TxtDspSub(WrkDat, WrkFmt, SW)
 			Case 2
 				Select Case FNam
 					Case "Dat" : WrkDat = TxtDat(FInd).Text
@@ -45,7 +45,7 @@ Partial Public Class CaseBillingForm
 					Case "DtD" : WrkDat = TxtDtD(FInd).Text
 				End Select
 				
-				WrkDat = BSCStart.TxtObj.TxtBufSub(WrkDat, WrkFmt)
+				WrkDat = ZALBEFENStart.TxtObj.TxtBufSub(WrkDat, WrkFmt)
 		End Select
 		
 		Select Case SW
@@ -168,7 +168,7 @@ Partial Public Class CaseBillingForm
             Case 3 '機関コード
                 Select Case _focusName
                     Case "Dat"
-                        Dim objTTK1 As New BSCINQ1.BSCINQ1F(SharedData.MTTK, ComboSelection, 0, JikenKey2, "0")
+                        Dim objTTK1 As New BSCINQ1.BSCINQ1F(BSCSHR.MTTK, ComboSelection, 0, JikenKey2, "0")
                         objTTK1.ShowDialog()
 
                         ' An empty code means nothing was chosen, so the focus from before the key
@@ -204,11 +204,11 @@ Partial Public Class CaseBillingForm
             Case 8
                 ' Unlike key 2, no check or save runs before this reload.
                 Call DAT_GET(JikenKey2, JikenKey3)
-                Call SharedData.Focus_Set(TxtDtB(0))
+                Call BSCSHR.Focus_Set(TxtDtB(0))
             Case 11 '訂正一覧
                 RUNEXENM = ""
                 ' In debug mode RUNEXENM stays empty.
-                If Not BSCStart.appSettings.DebugMode() = True Then
+                If Not ZALBEFENStart.appSettings.DebugMode() = True Then
                     RUNEXENM = "TOTJB01.EXE"
                 End If
 
@@ -239,7 +239,7 @@ Partial Public Class CaseBillingForm
 		If NENJI_KEY = 1 Then
 			WrkDat = "000000110001"
 		End If
-		If BSCStart.ExeArgument.AccKbn <> 0 Then
+		If ZALBEFENStart.ExeArgument.AccKbn <> 0 Then
 			' This clears keys 0 to 2 whatever mask was chosen above.
 			Mid(WrkDat, 1, 3) = "000"
 		End If

@@ -18,7 +18,7 @@ Partial Public Class CaseBillingForm
         TTK_GET(0, 0)
 
         'Read JB10
-        Using icn As New SQLite.SQLiteConnection(BSCStart.GetConnectionString())
+        Using icn As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString())
             icn.Open()
             Using cmd = icn.CreateCommand()
 
@@ -34,24 +34,24 @@ Partial Public Class CaseBillingForm
 
                 strSQL = ""
                 strSQL += vbCrLf & "SELECT "
-                strSQL += vbCrLf & "   IFNULL(" & SharedData.FILITM(SharedData.JB10, 0) & ",'') AS '" & SharedData.FILITM(SharedData.JB10, 0) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB10, 1) & ",'') AS '" & SharedData.FILITM(SharedData.JB10, 1) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB10, 2) & ",'') AS '" & SharedData.FILITM(SharedData.JB10, 2) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB10, 3) & ",'') AS '" & SharedData.FILITM(SharedData.JB10, 3) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB10, 4) & ",'') AS '" & SharedData.FILITM(SharedData.JB10, 4) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB10, 5) & ",'') AS '" & SharedData.FILITM(SharedData.JB10, 5) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB10, 6) & ",'') AS '" & SharedData.FILITM(SharedData.JB10, 6) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB10, 7) & ",'') AS '" & SharedData.FILITM(SharedData.JB10, 7) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB10, 8) & ",'') AS '" & SharedData.FILITM(SharedData.JB10, 8) & "'"
-                strSQL += vbCrLf & "  FROM " & SharedData.FILTBL(SharedData.JB10)
-                strSQL += vbCrLf & " WHERE " & SharedData.FILITM(SharedData.JB10, 0) & " = @Key0"
-                strSQL += vbCrLf & "   AND " & SharedData.FILITM(SharedData.JB10, 1) & " = @Key1"
-                strSQL += vbCrLf & "   AND " & SharedData.FILITM(SharedData.JB10, 2) & " = @Key2"
-                strSQL += vbCrLf & "   AND " & SharedData.FILITM(SharedData.JB10, 3) & " = @Key3"
+                strSQL += vbCrLf & "   IFNULL(" & BSCSHR.FILITM(BSCSHR.JB10, 0) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB10, 0) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB10, 1) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB10, 1) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB10, 2) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB10, 2) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB10, 3) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB10, 3) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB10, 4) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB10, 4) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB10, 5) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB10, 5) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB10, 6) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB10, 6) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB10, 7) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB10, 7) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB10, 8) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB10, 8) & "'"
+                strSQL += vbCrLf & "  FROM " & BSCSHR.FILTBL(BSCSHR.JB10)
+                strSQL += vbCrLf & " WHERE " & BSCSHR.FILITM(BSCSHR.JB10, 0) & " = @Key0"
+                strSQL += vbCrLf & "   AND " & BSCSHR.FILITM(BSCSHR.JB10, 1) & " = @Key1"
+                strSQL += vbCrLf & "   AND " & BSCSHR.FILITM(BSCSHR.JB10, 2) & " = @Key2"
+                strSQL += vbCrLf & "   AND " & BSCSHR.FILITM(BSCSHR.JB10, 3) & " = @Key3"
                 ' Kind '0' rows are the numbered item lines and kind '2' rows are the two extra
                 ' items. Rows of any other kind are ignored.
-                strSQL += vbCrLf & "   AND " & SharedData.FILITM(SharedData.JB10, 4) & " IN ('0','2')"
-                strSQL += vbCrLf & " ORDER BY " & SharedData.FILITM(SharedData.JB10, 5)
+                strSQL += vbCrLf & "   AND " & BSCSHR.FILITM(BSCSHR.JB10, 4) & " IN ('0','2')"
+                strSQL += vbCrLf & " ORDER BY " & BSCSHR.FILITM(BSCSHR.JB10, 5)
 
                 cmd.CommandText = strSQL
                 Using dr = cmd.ExecuteReader
@@ -60,21 +60,21 @@ Partial Public Class CaseBillingForm
                     ' SupplementKind 0. Any saved row gives SupplementKind 1.
                     If dr.HasRows = True Then
                         While dr.Read
-                            If Val(dr.Item(SharedData.FILITM(SharedData.JB10, 4))) = 0 Then
+                            If Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 4))) = 0 Then
                                 ' The saved sort key is the array index. Val turns "07" back into
                                 ' 7, so a line returns to the entry it was saved from.
-                                MainWorkValues(Val(dr.Item(SharedData.FILITM(SharedData.JB10, 5)))) = dr.Item(SharedData.FILITM(SharedData.JB10, 6))
-                                DtAWorkValues(Val(dr.Item(SharedData.FILITM(SharedData.JB10, 5)))) = Val(dr.Item(SharedData.FILITM(SharedData.JB10, 7)))
-                                DtBWorkValues(Val(dr.Item(SharedData.FILITM(SharedData.JB10, 5)))) = Val(dr.Item(SharedData.FILITM(SharedData.JB10, 8)))
+                                MainWorkValues(Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 5)))) = dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 6))
+                                DtAWorkValues(Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 5)))) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 7)))
+                                DtBWorkValues(Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 5)))) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 8)))
                                 C1 = C1 + 1
-                            ElseIf Val(dr.Item(SharedData.FILITM(SharedData.JB10, 5))) = 0 Then
-                                DtCWorkValues(0) = dr.Item(SharedData.FILITM(SharedData.JB10, 6))
-                                DtCWorkValues(1) = Val(dr.Item(SharedData.FILITM(SharedData.JB10, 7)))
-                                DtCWorkValues(2) = Val(dr.Item(SharedData.FILITM(SharedData.JB10, 8)))
+                            ElseIf Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 5))) = 0 Then
+                                DtCWorkValues(0) = dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 6))
+                                DtCWorkValues(1) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 7)))
+                                DtCWorkValues(2) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 8)))
                             Else
-                                DtCWorkValues(3) = dr.Item(SharedData.FILITM(SharedData.JB10, 6))
-                                DtCWorkValues(4) = Val(dr.Item(SharedData.FILITM(SharedData.JB10, 7)))
-                                DtCWorkValues(5) = Val(dr.Item(SharedData.FILITM(SharedData.JB10, 8)))
+                                DtCWorkValues(3) = dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 6))
+                                DtCWorkValues(4) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 7)))
+                                DtCWorkValues(5) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 8)))
                             End If
                         End While
                         SupplementKind = 1
@@ -87,18 +87,18 @@ Partial Public Class CaseBillingForm
 
                 strSQL = ""
                 strSQL += vbCrLf & "SELECT "
-                strSQL += vbCrLf & "   IFNULL(" & SharedData.FILITM(SharedData.JB11, 0) & ",'') AS '" & SharedData.FILITM(SharedData.JB11, 0) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB11, 1) & ",'') AS '" & SharedData.FILITM(SharedData.JB11, 1) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB11, 2) & ",'') AS '" & SharedData.FILITM(SharedData.JB11, 2) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB11, 3) & ",'') AS '" & SharedData.FILITM(SharedData.JB11, 3) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB11, 4) & ",'') AS '" & SharedData.FILITM(SharedData.JB11, 4) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB11, 5) & ",'') AS '" & SharedData.FILITM(SharedData.JB11, 5) & "'"
-                strSQL += vbCrLf & "  ,IFNULL(" & SharedData.FILITM(SharedData.JB11, 6) & ",'') AS '" & SharedData.FILITM(SharedData.JB11, 6) & "'"
-                strSQL += vbCrLf & "  FROM " & SharedData.FILTBL(SharedData.JB11)
-                strSQL += vbCrLf & "  WHERE " & SharedData.FILITM(SharedData.JB11, 0) & " = @Key0"
-                strSQL += vbCrLf & "    AND " & SharedData.FILITM(SharedData.JB11, 1) & " = @Key1"
-                strSQL += vbCrLf & "    AND " & SharedData.FILITM(SharedData.JB11, 2) & " = @Key2"
-                strSQL += vbCrLf & "    AND " & SharedData.FILITM(SharedData.JB11, 3) & " = @Key3"
+                strSQL += vbCrLf & "   IFNULL(" & BSCSHR.FILITM(BSCSHR.JB11, 0) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB11, 0) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB11, 1) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB11, 1) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB11, 2) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB11, 2) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB11, 3) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB11, 3) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB11, 4) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB11, 4) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB11, 5) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB11, 5) & "'"
+                strSQL += vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB11, 6) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB11, 6) & "'"
+                strSQL += vbCrLf & "  FROM " & BSCSHR.FILTBL(BSCSHR.JB11)
+                strSQL += vbCrLf & "  WHERE " & BSCSHR.FILITM(BSCSHR.JB11, 0) & " = @Key0"
+                strSQL += vbCrLf & "    AND " & BSCSHR.FILITM(BSCSHR.JB11, 1) & " = @Key1"
+                strSQL += vbCrLf & "    AND " & BSCSHR.FILITM(BSCSHR.JB11, 2) & " = @Key2"
+                strSQL += vbCrLf & "    AND " & BSCSHR.FILITM(BSCSHR.JB11, 3) & " = @Key3"
 
                 cmd.CommandText = strSQL
                 Using dr = cmd.ExecuteReader
@@ -107,9 +107,9 @@ Partial Public Class CaseBillingForm
                         ' Every matching row overwrites the same three entries, so only the last
                         ' row read is kept.
                         While dr.Read
-                            DtDWorkValues(0) = Val(dr.Item(SharedData.FILITM(SharedData.JB11, 4)))
-                            DtDWorkValues(1) = Val(dr.Item(SharedData.FILITM(SharedData.JB11, 5)))
-                            DtDWorkValues(2) = Val(dr.Item(SharedData.FILITM(SharedData.JB11, 6)))
+                            DtDWorkValues(0) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB11, 4)))
+                            DtDWorkValues(1) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB11, 5)))
+                            DtDWorkValues(2) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB11, 6)))
                         End While
                     End If
                 End Using
@@ -117,7 +117,7 @@ Partial Public Class CaseBillingForm
         End Using
         ' Kind 2 is set after loading, so the data is still shown, but DAT_PUT returns without
         ' saving anything.
-        If BSCStart.ExeArgument.AccKbn = 2 Then
+        If ZALBEFENStart.ExeArgument.AccKbn = 2 Then
             Me.SupplementKind = 2
         End If
 
@@ -152,11 +152,11 @@ Partial Public Class CaseBillingForm
         Dim strSQL As String = ""
         Dim C1 As Integer = 0
 
-        Using icn As New SQLite.SQLiteConnection(BSCStart.GetConnectionString())
+        Using icn As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString())
             icn.Open()
             Using cmd = icn.CreateCommand()
 
-                strSQL = BscToti.CreateSQL_TtkGet(JikenKey2, 0, SW, TTK_KEY)
+                strSQL = ZalbefenToti.CreateSQL_TtkGet(JikenKey2, 0, SW, TTK_KEY)
                 cmd.CommandText = strSQL
                 Using dr = cmd.ExecuteReader
                     If dr.HasRows = True Then
@@ -165,13 +165,13 @@ Partial Public Class CaseBillingForm
                             If SW = 0 Then
                                 ' Result row C1 goes into entry C1 + VSBar1.Value, so master items
                                 ' start at the current scroll position.
-                                MainWorkValues(C1 + VSBar1.Value) = dr.Item(SharedData.FILITM(SharedData.MTTK, 3)) '項目名
-                                DtAWorkValues(C1 + VSBar1.Value) = Val(dr.Item(SharedData.FILITM(SharedData.MTTK, 4))) '計上額
+                                MainWorkValues(C1 + VSBar1.Value) = dr.Item(BSCSHR.FILITM(BSCSHR.MTTK, 3)) '項目名
+                                DtAWorkValues(C1 + VSBar1.Value) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.MTTK, 4))) '計上額
                                 C1 = C1 + 1
                             Else
                                 ' With SW = 1 only the amount of screen row FInd is replaced, and
                                 ' the item name is left as it is.
-                                DtAWorkValues(FInd + VSBar1.Value) = Val(dr.Item(SharedData.FILITM(SharedData.MTTK, 4))) '計上額
+                                DtAWorkValues(FInd + VSBar1.Value) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.MTTK, 4))) '計上額
                                 TxtSetSub("DtA", FInd, 1)
                             End If
                         End While
@@ -211,19 +211,19 @@ Partial Public Class CaseBillingForm
         If Me.SupplementKind = 2 Then Exit Sub
 
         '総括表セーブ SoejiMule が依り 変動を求める
-        Using BSCcn As New SQLite.SQLiteConnection(BSCStart.GetConnectionString)
+        Using BSCcn As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString)
             BSCcn.Open()
             Using BSCcmd = BSCcn.CreateCommand
                 JB10KEY_sql = ""
-                JB10KEY_sql += vbCrLf & String.Format("DELETE FROM {0}", SharedData.FILTBL(SharedData.JB10))
-                JB10KEY_sql += vbCrLf & String.Format(" WHERE {0} = @Key0", SharedData.FILITM(SharedData.JB10, 0))
-                JB10KEY_sql += vbCrLf & String.Format("   AND {0} = @Key1", SharedData.FILITM(SharedData.JB10, 1))
-                JB10KEY_sql += vbCrLf & String.Format("   AND {0} = @Key2", SharedData.FILITM(SharedData.JB10, 2))
-                JB10KEY_sql += vbCrLf & String.Format("   AND {0} = @Key3", SharedData.FILITM(SharedData.JB10, 3))
+                JB10KEY_sql += vbCrLf & String.Format("DELETE FROM {0}", BSCSHR.FILTBL(BSCSHR.JB10))
+                JB10KEY_sql += vbCrLf & String.Format(" WHERE {0} = @Key0", BSCSHR.FILITM(BSCSHR.JB10, 0))
+                JB10KEY_sql += vbCrLf & String.Format("   AND {0} = @Key1", BSCSHR.FILITM(BSCSHR.JB10, 1))
+                JB10KEY_sql += vbCrLf & String.Format("   AND {0} = @Key2", BSCSHR.FILITM(BSCSHR.JB10, 2))
+                JB10KEY_sql += vbCrLf & String.Format("   AND {0} = @Key3", BSCSHR.FILITM(BSCSHR.JB10, 3))
                 ' Only kind '0' rows are deleted, so a line cleared on screen disappears once the
                 ' loop skips it. Kind '2' rows and JB11 are written again under fixed keys
                 ' instead.
-                JB10KEY_sql += vbCrLf & String.Format("   AND {0} = '0'", SharedData.FILITM(SharedData.JB10, 4))
+                JB10KEY_sql += vbCrLf & String.Format("   AND {0} = '0'", BSCSHR.FILITM(BSCSHR.JB10, 4))
                 BSCcmd.CommandText = JB10KEY_sql
                 BSCcmd.Parameters.AddWithValue("@Key0", JikenKey0)
                 BSCcmd.Parameters.AddWithValue("@Key1", JikenKey1)
@@ -245,31 +245,31 @@ Partial Public Class CaseBillingForm
                 Or Integer.Parse(DtBWorkValues(iRow)).Equals(0) = False Then
 
                 'Key項目の移送
-                ReDim SharedData.ADOSTR(SharedData.DEFTBL(2, SharedData.JB10))
-                ReDim SharedData.ADOFLG(SharedData.DEFTBL(2, SharedData.JB10))
+                ReDim BSCSHR.ADOSTR(BSCSHR.DEFTBL(2, BSCSHR.JB10))
+                ReDim BSCSHR.ADOFLG(BSCSHR.DEFTBL(2, BSCSHR.JB10))
 
                 ' Flag -1 marks the key columns, kind and sort key. Flag 1 marks the value
                 ' columns.
-                SharedData.ADOFLG(0) = -1 : SharedData.ADOSTR(0) = JikenKey0      'KEY0
-                SharedData.ADOFLG(1) = -1 : SharedData.ADOSTR(1) = JikenKey1      'KEY1
-                SharedData.ADOFLG(2) = -1 : SharedData.ADOSTR(2) = rcvKey2       'KEY2
-                SharedData.ADOFLG(3) = -1 : SharedData.ADOSTR(3) = rcvKey3      'KEY3
-                SharedData.ADOFLG(4) = -1 : SharedData.ADOSTR(4) = "0"      '区分
+                BSCSHR.ADOFLG(0) = -1 : BSCSHR.ADOSTR(0) = JikenKey0      'KEY0
+                BSCSHR.ADOFLG(1) = -1 : BSCSHR.ADOSTR(1) = JikenKey1      'KEY1
+                BSCSHR.ADOFLG(2) = -1 : BSCSHR.ADOSTR(2) = rcvKey2       'KEY2
+                BSCSHR.ADOFLG(3) = -1 : BSCSHR.ADOSTR(3) = rcvKey3      'KEY3
+                BSCSHR.ADOFLG(4) = -1 : BSCSHR.ADOSTR(4) = "0"      '区分
                 'SORT
-                SharedData.ADOFLG(5) = -1 : SharedData.ADOSTR(5) = Format(iRow, "00")   'SORT KEY
+                BSCSHR.ADOFLG(5) = -1 : BSCSHR.ADOSTR(5) = Format(iRow, "00")   'SORT KEY
 
-                SharedData.ADOFLG(6) = 1 : SharedData.ADOSTR(6) = MainWorkValues(iRow)           '項目名
-                SharedData.ADOFLG(7) = 1 : SharedData.ADOSTR(7) = DtAWorkValues(iRow)
+                BSCSHR.ADOFLG(6) = 1 : BSCSHR.ADOSTR(6) = MainWorkValues(iRow)           '項目名
+                BSCSHR.ADOFLG(7) = 1 : BSCSHR.ADOSTR(7) = DtAWorkValues(iRow)
 
-                SharedData.ADOFLG(8) = 1 : SharedData.ADOSTR(8) = DtBWorkValues(iRow)
+                BSCSHR.ADOFLG(8) = 1 : BSCSHR.ADOSTR(8) = DtBWorkValues(iRow)
                 ' Amount is unit times count, for example 1500 * 3 = 4500. The product is computed
                 ' as Integer, so a result above 2,147,483,647 throws OverflowException before it
                 ' reaches the Long.
                 SOEJI = Integer.Parse(DtAWorkValues(iRow)) * Integer.Parse(DtBWorkValues(iRow)) ' SOEJI
-                SharedData.ADOFLG(9) = 1 : SharedData.ADOSTR(9) = SOEJI     '   金額
+                BSCSHR.ADOFLG(9) = 1 : BSCSHR.ADOSTR(9) = SOEJI     '   金額
                 soeji1 = soeji1 + SOEJI
                 'データ更新
-                BSCStart.ADO_UPD(SharedData.JB10)
+                ZALBEFENStart.ADO_UPD(BSCSHR.JB10)
             End If
         Next
 
@@ -277,92 +277,92 @@ Partial Public Class CaseBillingForm
 
         'JB01 Update
         'Key項目の移送
-        ReDim SharedData.ADOSTR(SharedData.DEFTBL(2, SharedData.JB01))
-        ReDim SharedData.ADOFLG(SharedData.DEFTBL(2, SharedData.JB01))
+        ReDim BSCSHR.ADOSTR(BSCSHR.DEFTBL(2, BSCSHR.JB01))
+        ReDim BSCSHR.ADOFLG(BSCSHR.DEFTBL(2, BSCSHR.JB01))
 
-        SharedData.ADOFLG(0) = -1 : SharedData.ADOSTR(0) = JikenKey0    'KEY0
-        SharedData.ADOFLG(1) = -1 : SharedData.ADOSTR(1) = JikenKey1    'KEY1
-        SharedData.ADOFLG(2) = -1 : SharedData.ADOSTR(2) = rcvKey2    'KEY2
-        SharedData.ADOFLG(3) = -1 : SharedData.ADOSTR(3) = rcvKey3    'KEY3
+        BSCSHR.ADOFLG(0) = -1 : BSCSHR.ADOSTR(0) = JikenKey0    'KEY0
+        BSCSHR.ADOFLG(1) = -1 : BSCSHR.ADOSTR(1) = JikenKey1    'KEY1
+        BSCSHR.ADOFLG(2) = -1 : BSCSHR.ADOSTR(2) = rcvKey2    'KEY2
+        BSCSHR.ADOFLG(3) = -1 : BSCSHR.ADOSTR(3) = rcvKey3    'KEY3
         ' Field 19 receives the sum of the amounts of every line saved in the loop above.
-        SharedData.ADOFLG(19) = 1 : SharedData.ADOSTR(19) = soeji1    '総括表
-        BSCStart.ADO_UPD(SharedData.JB01)
+        BSCSHR.ADOFLG(19) = 1 : BSCSHR.ADOSTR(19) = soeji1    '総括表
+        ZALBEFENStart.ADO_UPD(BSCSHR.JB01)
 
         'Mule
         soeji1 = 0
         'Key項目の移送
-        ReDim SharedData.ADOSTR(SharedData.DEFTBL(2, SharedData.JB10))
-        ReDim SharedData.ADOFLG(SharedData.DEFTBL(2, SharedData.JB10))
+        ReDim BSCSHR.ADOSTR(BSCSHR.DEFTBL(2, BSCSHR.JB10))
+        ReDim BSCSHR.ADOFLG(BSCSHR.DEFTBL(2, BSCSHR.JB10))
 
-        SharedData.ADOFLG(0) = -1 : SharedData.ADOSTR(0) = JikenKey0       'KEY0
-        SharedData.ADOFLG(1) = -1 : SharedData.ADOSTR(1) = JikenKey1       'KEY1
-        SharedData.ADOFLG(2) = -1 : SharedData.ADOSTR(2) = rcvKey2       'KEY2
-        SharedData.ADOFLG(3) = -1 : SharedData.ADOSTR(3) = rcvKey3       'KEY3
-        SharedData.ADOFLG(4) = -1 : SharedData.ADOSTR(4) = "2"         '区分
+        BSCSHR.ADOFLG(0) = -1 : BSCSHR.ADOSTR(0) = JikenKey0       'KEY0
+        BSCSHR.ADOFLG(1) = -1 : BSCSHR.ADOSTR(1) = JikenKey1       'KEY1
+        BSCSHR.ADOFLG(2) = -1 : BSCSHR.ADOSTR(2) = rcvKey2       'KEY2
+        BSCSHR.ADOFLG(3) = -1 : BSCSHR.ADOSTR(3) = rcvKey3       'KEY3
+        BSCSHR.ADOFLG(4) = -1 : BSCSHR.ADOSTR(4) = "2"         '区分
         ' The first extra item always goes under sort key "00", matching the sort-key-0 branch in
         ' DAT_GET.
-        SharedData.ADOFLG(5) = -1 : SharedData.ADOSTR(5) = "00"        'SORT KEY
-        SharedData.ADOFLG(6) = 1 : SharedData.ADOSTR(6) = DtCWorkValues(0)      '項目名
-        SharedData.ADOFLG(7) = 1 : SharedData.ADOSTR(7) = DtCWorkValues(1)      '単位
-        SharedData.ADOFLG(8) = 1 : SharedData.ADOSTR(8) = DtCWorkValues(2)      '数量
+        BSCSHR.ADOFLG(5) = -1 : BSCSHR.ADOSTR(5) = "00"        'SORT KEY
+        BSCSHR.ADOFLG(6) = 1 : BSCSHR.ADOSTR(6) = DtCWorkValues(0)      '項目名
+        BSCSHR.ADOFLG(7) = 1 : BSCSHR.ADOSTR(7) = DtCWorkValues(1)      '単位
+        BSCSHR.ADOFLG(8) = 1 : BSCSHR.ADOSTR(8) = DtCWorkValues(2)      '数量
         SOEJI = Integer.Parse(DtCWorkValues(1)) * Integer.Parse(DtCWorkValues(2))        'SOEJI
-        SharedData.ADOFLG(9) = 1 : SharedData.ADOSTR(9) = SOEJI        '金額
+        BSCSHR.ADOFLG(9) = 1 : BSCSHR.ADOSTR(9) = SOEJI        '金額
         soeji1 = soeji1 + SOEJI
         'データ更新
-        BSCStart.ADO_UPD(SharedData.JB10)
+        ZALBEFENStart.ADO_UPD(BSCSHR.JB10)
 
 
         'Key項目の移送
-        ReDim SharedData.ADOSTR(SharedData.DEFTBL(2, SharedData.JB10))
-        ReDim SharedData.ADOFLG(SharedData.DEFTBL(2, SharedData.JB10))
+        ReDim BSCSHR.ADOSTR(BSCSHR.DEFTBL(2, BSCSHR.JB10))
+        ReDim BSCSHR.ADOFLG(BSCSHR.DEFTBL(2, BSCSHR.JB10))
 
-        SharedData.ADOFLG(0) = -1 : SharedData.ADOSTR(0) = JikenKey0       'KEY0
-        SharedData.ADOFLG(1) = -1 : SharedData.ADOSTR(1) = JikenKey1       'KEY1
-        SharedData.ADOFLG(2) = -1 : SharedData.ADOSTR(2) = rcvKey2       'KEY2
-        SharedData.ADOFLG(3) = -1 : SharedData.ADOSTR(3) = rcvKey3       'KEY3
-        SharedData.ADOFLG(4) = -1 : SharedData.ADOSTR(4) = "2"       '区分
+        BSCSHR.ADOFLG(0) = -1 : BSCSHR.ADOSTR(0) = JikenKey0       'KEY0
+        BSCSHR.ADOFLG(1) = -1 : BSCSHR.ADOSTR(1) = JikenKey1       'KEY1
+        BSCSHR.ADOFLG(2) = -1 : BSCSHR.ADOSTR(2) = rcvKey2       'KEY2
+        BSCSHR.ADOFLG(3) = -1 : BSCSHR.ADOSTR(3) = rcvKey3       'KEY3
+        BSCSHR.ADOFLG(4) = -1 : BSCSHR.ADOSTR(4) = "2"       '区分
         ' Any key other than "00" loads into DtC entries 3 to 5. "01" is the key written here.
-        SharedData.ADOFLG(5) = -1 : SharedData.ADOSTR(5) = "01"        'SORT KEY
-        SharedData.ADOFLG(6) = 1 : SharedData.ADOSTR(6) = DtCWorkValues(3)        '項目名
-        SharedData.ADOFLG(7) = 1 : SharedData.ADOSTR(7) = DtCWorkValues(4)        '単位
-        SharedData.ADOFLG(8) = 1 : SharedData.ADOSTR(8) = DtCWorkValues(5)        '数量
+        BSCSHR.ADOFLG(5) = -1 : BSCSHR.ADOSTR(5) = "01"        'SORT KEY
+        BSCSHR.ADOFLG(6) = 1 : BSCSHR.ADOSTR(6) = DtCWorkValues(3)        '項目名
+        BSCSHR.ADOFLG(7) = 1 : BSCSHR.ADOSTR(7) = DtCWorkValues(4)        '単位
+        BSCSHR.ADOFLG(8) = 1 : BSCSHR.ADOSTR(8) = DtCWorkValues(5)        '数量
         SOEJI = Integer.Parse(DtCWorkValues(4)) * Integer.Parse(DtCWorkValues(5))        'SOEJI
-        SharedData.ADOFLG(9) = 1 : SharedData.ADOSTR(9) = SOEJI                'SOEJI
+        BSCSHR.ADOFLG(9) = 1 : BSCSHR.ADOSTR(9) = SOEJI                'SOEJI
         soeji1 = soeji1 + SOEJI
         'データ更新
-        BSCStart.ADO_UPD(SharedData.JB10)
+        ZALBEFENStart.ADO_UPD(BSCSHR.JB10)
 
 
         'Key項目の移送
-        ReDim SharedData.ADOSTR(SharedData.DEFTBL(2, SharedData.JB11))
-        ReDim SharedData.ADOFLG(SharedData.DEFTBL(2, SharedData.JB11))
+        ReDim BSCSHR.ADOSTR(BSCSHR.DEFTBL(2, BSCSHR.JB11))
+        ReDim BSCSHR.ADOFLG(BSCSHR.DEFTBL(2, BSCSHR.JB11))
 
-        SharedData.ADOFLG(0) = -1 : SharedData.ADOSTR(0) = JikenKey0           'KEY0
-        SharedData.ADOFLG(1) = -1 : SharedData.ADOSTR(1) = JikenKey1           'KEY1
-        SharedData.ADOFLG(2) = -1 : SharedData.ADOSTR(2) = rcvKey2           'KEY2
-        SharedData.ADOFLG(3) = -1 : SharedData.ADOSTR(3) = rcvKey3           'KEY3
+        BSCSHR.ADOFLG(0) = -1 : BSCSHR.ADOSTR(0) = JikenKey0           'KEY0
+        BSCSHR.ADOFLG(1) = -1 : BSCSHR.ADOSTR(1) = JikenKey1           'KEY1
+        BSCSHR.ADOFLG(2) = -1 : BSCSHR.ADOSTR(2) = rcvKey2           'KEY2
+        BSCSHR.ADOFLG(3) = -1 : BSCSHR.ADOSTR(3) = rcvKey3           'KEY3
 
-        SharedData.ADOFLG(4) = 1 : SharedData.ADOSTR(4) = DtDWorkValues(0)          '人数
-        SharedData.ADOFLG(5) = 1 : SharedData.ADOSTR(5) = DtDWorkValues(1)          '日数
-        SharedData.ADOFLG(6) = 1 : SharedData.ADOSTR(6) = DtDWorkValues(2)          '延数
+        BSCSHR.ADOFLG(4) = 1 : BSCSHR.ADOSTR(4) = DtDWorkValues(0)          '人数
+        BSCSHR.ADOFLG(5) = 1 : BSCSHR.ADOSTR(5) = DtDWorkValues(1)          '日数
+        BSCSHR.ADOFLG(6) = 1 : BSCSHR.ADOSTR(6) = DtDWorkValues(2)          '延数
         ' The day total from DtDWorkValues(2) is added directly to the amounts. For example, 2000
         ' * 1 + 500 * 4 + 10 = 4010.
         soeji1 = soeji1 + Integer.Parse(DtDWorkValues(2))
         'データ更新
-        BSCStart.ADO_UPD(SharedData.JB11)
+        ZALBEFENStart.ADO_UPD(BSCSHR.JB11)
 
         'JB01 Update
         'Key項目の移送
-        ReDim SharedData.ADOSTR(SharedData.DEFTBL(2, SharedData.JB01))
-        ReDim SharedData.ADOFLG(SharedData.DEFTBL(2, SharedData.JB01))
+        ReDim BSCSHR.ADOSTR(BSCSHR.DEFTBL(2, BSCSHR.JB01))
+        ReDim BSCSHR.ADOFLG(BSCSHR.DEFTBL(2, BSCSHR.JB01))
 
-        SharedData.ADOFLG(0) = -1 : SharedData.ADOSTR(0) = JikenKey0    'KEY0
-        SharedData.ADOFLG(1) = -1 : SharedData.ADOSTR(1) = JikenKey1    'KEY1
-        SharedData.ADOFLG(2) = -1 : SharedData.ADOSTR(2) = rcvKey2    'KEY2
-        SharedData.ADOFLG(3) = -1 : SharedData.ADOSTR(3) = rcvKey3    'KEY3
+        BSCSHR.ADOFLG(0) = -1 : BSCSHR.ADOSTR(0) = JikenKey0    'KEY0
+        BSCSHR.ADOFLG(1) = -1 : BSCSHR.ADOSTR(1) = JikenKey1    'KEY1
+        BSCSHR.ADOFLG(2) = -1 : BSCSHR.ADOSTR(2) = rcvKey2    'KEY2
+        BSCSHR.ADOFLG(3) = -1 : BSCSHR.ADOSTR(3) = rcvKey3    'KEY3
 
-        SharedData.ADOFLG(20) = 1 : SharedData.ADOSTR(20) = soeji1   '総括表
-        BSCStart.ADO_UPD(SharedData.JB01)
+        BSCSHR.ADOFLG(20) = 1 : BSCSHR.ADOSTR(20) = soeji1   '総括表
+        ZALBEFENStart.ADO_UPD(BSCSHR.JB01)
 
         Cursor.Current = Cursors.Default
     End Sub

@@ -24,22 +24,22 @@ Partial Public Class CaseBillingForm
                             ' _focusIndex is the screen row (0 to 9); adding VSBar1.Value gives
                             ' the absolute row.
                             If _focusIndex > 0 Then
-                                PELROTEC.SharedData.Focus_Set(TxtDtB(_focusIndex - 1))
+                                PELROTEC.BSCSHR.Focus_Set(TxtDtB(_focusIndex - 1))
                             Else
                                 ' Absolute row 0 is the first line, so the cursor stays there and
                                 ' the list does not scroll.
                                 If _focusIndex + VSBar1.Value = 0 Then
-                                    PELROTEC.SharedData.Focus_Set(TxtDtB(0))
+                                    PELROTEC.BSCSHR.Focus_Set(TxtDtB(0))
                                     Exit Sub
                                 End If
                                 VSBar1.Value -= 1
                                 '選択中のコントロールが更新されないため以下追加
                                 If TxtDtB(_focusIndex).Focused Then
                                     TxtSetSub(_focusName, _focusIndex, 0)
-                                    PELROTEC.SharedData.Sel_Set(TxtDtB(_focusIndex))
+                                    PELROTEC.BSCSHR.Sel_Set(TxtDtB(_focusIndex))
                                     TxtDtB(_focusIndex).Tag = True
                                 Else
-                                    PELROTEC.SharedData.Focus_Set(TxtDtB(_focusIndex))
+                                    PELROTEC.BSCSHR.Focus_Set(TxtDtB(_focusIndex))
                                 End If
                             End If
                         End If
@@ -53,27 +53,27 @@ Partial Public Class CaseBillingForm
                             ' After the last row (99) the cursor leaves the list for the first
                             ' other-charges field.
                             If _focusIndex + VSBar1.Value = MaxLineCount Then
-                                PELROTEC.SharedData.Focus_Set(TxtDtC(0))
+                                PELROTEC.BSCSHR.Focus_Set(TxtDtC(0))
                                 Exit Sub
                             End If
 
                             If _focusIndex < 9 Then
-                                PELROTEC.SharedData.Focus_Set(TxtDtB(_focusIndex + 1))
+                                PELROTEC.BSCSHR.Focus_Set(TxtDtB(_focusIndex + 1))
                             Else
                                 ' Scrolling only moves onto a row that has a main entry; a blank
                                 ' next row sends the cursor to the other-charges field.
                                 If Trim(MainWorkValues(_focusIndex + VSBar1.Value + 1)) = "" Then
-                                    PELROTEC.SharedData.Focus_Set(TxtDtC(0))
+                                    PELROTEC.BSCSHR.Focus_Set(TxtDtC(0))
                                     Exit Sub
                                 End If
                                 VSBar1.Value += 1
                                 '選択中のコントロールが更新されないため以下追加
                                 If TxtDtB(_focusIndex).Focused Then
                                     TxtSetSub(_focusName, _focusIndex, 0)
-                                    PELROTEC.SharedData.Sel_Set(TxtDtB(_focusIndex))
+                                    PELROTEC.BSCSHR.Sel_Set(TxtDtB(_focusIndex))
                                     TxtDtB(_focusIndex).Tag = True
                                 Else
-                                    PELROTEC.SharedData.Focus_Set(TxtDtB(_focusIndex))
+                                    PELROTEC.BSCSHR.Focus_Set(TxtDtB(_focusIndex))
                                 End If
                             End If
                         End If
@@ -86,14 +86,14 @@ Partial Public Class CaseBillingForm
 
         ' Focus is moved off the rows before they are redrawn, then returned to the same screen
         ' row, which now shows a different absolute row.
-        PELROTEC.SharedData.Focus_Set(CursorTextBox)
+        PELROTEC.BSCSHR.Focus_Set(CursorTextBox)
         DSP_SET()
 
         Select Case _focusName
             Case "Dat", "DtA", "DtB"
-                PELROTEC.SharedData.Focus_Set(TxtDtB(_focusIndex))
+                PELROTEC.BSCSHR.Focus_Set(TxtDtB(_focusIndex))
             Case Else
-                PELROTEC.SharedData.Focus_Set(TxtDtB(_focusIndex))
+                PELROTEC.BSCSHR.Focus_Set(TxtDtB(_focusIndex))
         End Select
 
     End Sub
@@ -292,7 +292,7 @@ Partial Public Class CaseBillingForm
 
         End If
 
-        PELROTEC.SharedData.Focus_Set(TxtDtB(0))
+        PELROTEC.BSCSHR.Focus_Set(TxtDtB(0))
 
     End Sub
 
@@ -316,12 +316,12 @@ Partial Public Class CaseBillingForm
         Dim SqlString As String = ""
 
         '接続
-        Using Cn As New SQLiteConnection(PELROTEC.BSCStart.GetConnectionString)
+        Using Cn As New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString)
             Cn.Open()
 
             Using cm As SQLiteCommand = Cn.CreateCommand()
 
-                SqlString = PELROTEC.BscToti.CreateSQL_TnkGet("2", 9)
+                SqlString = PELROTEC.ZalbefenToti.CreateSQL_TnkGet("2", 9)
                 'レコード読込み
                 cm.CommandText = SqlString
                 Using myReader As SQLiteDataReader = cm.ExecuteReader()
@@ -331,7 +331,7 @@ Partial Public Class CaseBillingForm
                         ' Ryohi_Tanka keeps its previous value.
                         While myReader.Read() = True
 
-                            Ryohi_Tanka = Val(myReader(PELROTEC.SharedData.FILITM(PELROTEC.SharedData.MTNK, 4)))
+                            Ryohi_Tanka = Val(myReader(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 4)))
 
                         End While
                     End If

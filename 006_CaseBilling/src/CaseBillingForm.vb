@@ -4,7 +4,7 @@ Imports Microsoft.VisualBasic
 Imports System.Runtime.InteropServices
 Imports System.Math
 
-Imports PELROTEC.SharedData
+Imports PELROTEC.BSCSHR
 Imports PELROTEC.BSCCLS
 Imports BSCINQ1
 

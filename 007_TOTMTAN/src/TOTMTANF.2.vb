@@ -185,11 +185,11 @@ Partial Public Class TOTMTANF
                           ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Arguments must be parsed before PG_StartUp and the ExeName check read them.
-        Call BSCStart.ArgsGenerate(System.Environment.CommandLine)
+        Call ZALBEFENStart.ArgsGenerate(System.Environment.CommandLine)
         Call SetEvent(Me)       ' コントロールイベントセット
 
         '画面初期化
-        If BSCStart.PG_StartUp(0) <> 0 Then
+        If ZALBEFENStart.PG_StartUp(0) <> 0 Then
             ' End stops the process at once, so nothing after this runs.
             Call End_Sub()      ' プログラム終了
             End
@@ -199,23 +199,23 @@ Partial Public Class TOTMTANF
         Call IntSetSub()        ' 項目定義体・項目退避変数に値をセット
 
         Dim ExeName As String
-        ExeName = BSCStart.ExeArgument.ExeName.Trim()
+        ExeName = ZALBEFENStart.ExeArgument.ExeName.Trim()
         ' An empty launcher name is accepted only in debug mode. Outside debug mode only WELDETIA
         ' may launch this screen, and RUNEXENM is set only in that case.
         If ExeName.Equals("") Then
-            If Not BSCStart.appSettings.DebugMode Then
+            If Not ZALBEFENStart.appSettings.DebugMode Then
                 MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.Critical)
                 Call End_Sub()      ' プログラム終了
                 End
             End If
         ElseIf ExeName = "WELDETIA" Then
             Me.RUNEXENM = ExeName
-        ElseIf Not BSCStart.appSettings.DebugMode Then
+        ElseIf Not ZALBEFENStart.appSettings.DebugMode Then
             MsgBox("このプログラムは正しく起動されていません。")
             Call End_Sub()      ' プログラム終了
             End
         Else
-            BSCStart.ExeArgument.PgName = "TOTMTAN"
+            ZALBEFENStart.ExeArgument.PgName = "TOTMTAN"
         End If
 
         ' Fields are cleared and the item list is built before the stored prices are loaded.
@@ -234,7 +234,7 @@ Partial Public Class TOTMTANF
                                  ByVal e As System.Windows.Forms.FormClosingEventArgs) _
                               Handles MyBase.FormClosing
 
-        Call BSCStart.FormClosingFunc(Me, Me.RUNEXENM)
+        Call ZALBEFENStart.FormClosingFunc(Me, Me.RUNEXENM)
 
         SetKey = Nothing
         WrkKey = Nothing
@@ -337,7 +337,7 @@ Partial Public Class TOTMTANF
         '　 業務処理設定
         '------------------------------------------------------------------------
         'ファンクションキーの設定
-        If BSCStart.ExeArgument.AccKbn = 0 Then
+        If ZALBEFENStart.ExeArgument.AccKbn = 0 Then
             CmdFky(0).Text = vbCrLf + "更　新"
             CmdFky(1).Text = vbCrLf + ""     '確　定
         Else
@@ -575,7 +575,7 @@ Partial Public Class TOTMTANF
                     Case Else
                         Exit Sub
                 End Select
-                Call BSCStart.TxtObj.ChkKpsSub(DirectCast(Me.ActiveControl, TextBox), WrkPic, WrkMod, WSTR, e)
+                Call ZALBEFENStart.TxtObj.ChkKpsSub(DirectCast(Me.ActiveControl, TextBox), WrkPic, WrkMod, WSTR, e)
             End If
         Else : e.Handled = True
         End If

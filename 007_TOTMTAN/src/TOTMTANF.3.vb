@@ -89,7 +89,7 @@ Partial Public Class TOTMTANF
             Case 2
                 ' This matches FNC_SET, where key 0 is disabled when AccKbn is not 0. Focus goes
                 ' to the reload key instead.
-                If BSCStart.ExeArgument.AccKbn = 0 Then
+                If ZALBEFENStart.ExeArgument.AccKbn = 0 Then
                     BSCSHR.Focus_Set(CmdFky(0))
                 Else
                     BSCSHR.Focus_Set(CmdFky(8))
@@ -112,7 +112,7 @@ Partial Public Class TOTMTANF
         LblMsg(1).Text = ""
         Select Case FcsNam
         Case "Key"
-            Checker = BSCStart.TxtObj.ChkDatFnc(TxtKey(FcsInd), SetKey, FcsInd)
+            Checker = ZALBEFENStart.TxtObj.ChkDatFnc(TxtKey(FcsInd), SetKey, FcsInd)
             If Checker = 0 Then
                 Select Case FcsInd
                 Case 0
@@ -122,7 +122,7 @@ Partial Public Class TOTMTANF
                 End Select
             End If
         Case "Dat"
-            Checker = BSCStart.TxtObj.ChkDatFnc(TxtDat(FcsInd), SetDat, FcsInd)
+            Checker = ZALBEFENStart.TxtObj.ChkDatFnc(TxtDat(FcsInd), SetDat, FcsInd)
         End Select
         ' Messages and the copy into the work buffer happen only on a forward move. Otherwise only
         ' the check and the selection are done.
@@ -179,7 +179,7 @@ Partial Public Class TOTMTANF
             Case "Dat"
                 Value = WrkDat(FInd)
             End Select
-            Value = BSCStart.TxtObj.TxtDspSub(Value, ITNM, SW)
+            Value = ZALBEFENStart.TxtObj.TxtDspSub(Value, ITNM, SW)
         Case 2
             '/ 比較用バッファ
             Select Case FNam
@@ -188,7 +188,7 @@ Partial Public Class TOTMTANF
             Case "Dat"
                 Value = TxtDat(FInd).Text
             End Select
-            Value = BSCStart.TxtObj.TxtBufSub(Value, ITNM)
+            Value = ZALBEFENStart.TxtObj.TxtBufSub(Value, ITNM)
         End Select
         Select Case SW
         Case 0, 1
@@ -307,11 +307,11 @@ Partial Public Class TOTMTANF
             Select Case FkyInd
             Case 0
                 If CHK_PUT() = 0 Then       '検証
-                    BSCStart.DlgTTL = "実行確認"
-                    BSCStart.DlgMSG = "データの登録が完了しました。"
-                    BSCStart.DlgDEF = MsgBoxStyle.Information
+                    ZALBEFENStart.DlgTTL = "実行確認"
+                    ZALBEFENStart.DlgMSG = "データの登録が完了しました。"
+                    ZALBEFENStart.DlgDEF = MsgBoxStyle.Information
 
-                    Select Case MsgBox(BSCStart.DlgMSG, BSCStart.DlgDEF, BSCStart.DlgTTL)
+                    Select Case MsgBox(ZALBEFENStart.DlgMSG, ZALBEFENStart.DlgDEF, ZALBEFENStart.DlgTTL)
                     Case MsgBoxResult.Ok
                         FcsNam = "Dat"
                         FcsInd = 0
@@ -330,7 +330,7 @@ Partial Public Class TOTMTANF
             Case 11
                 RUNEXENM = ""
                 ' In debug mode RUNEXENM stays empty, and otherwise it names the menu program.
-                If BSCStart.appSettings.DebugMode = False Then
+                If ZALBEFENStart.appSettings.DebugMode = False Then
                     RUNEXENM = "WELDETIA.EXE"
                 End If
                 Call End_Sub()
@@ -354,7 +354,7 @@ Partial Public Class TOTMTANF
         Case Else
             GUIDE = "000000000000"
         End Select
-        If BSCStart.ExeArgument.AccKbn <> 0 Then
+        If ZALBEFENStart.ExeArgument.AccKbn <> 0 Then
             ' When AccKbn is not 0, keys 0 and 1 are always disabled, so registering is not
             ' possible.
             Mid(GUIDE, 1, 2) = "00"
@@ -450,7 +450,7 @@ Partial Public Class TOTMTANF
         ' Clears the fields before loading, so slots with no matching row keep the cleared value.
         Call CLR_SUB(1)
 
-        Using connection = New SQLite.SQLiteConnection(BSCStart.GetConnectionString())
+        Using connection = New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString())
             connection.Open()
             Using command As SQLite.SQLiteCommand = connection.CreateCommand()
                 SqlCmd = ""
@@ -553,7 +553,7 @@ Partial Public Class TOTMTANF
                 BSCSHR.ADOSTR(4) = WrkDat(J)
 
                 'ADO更新処理実行
-                Call BSCStart.ADO_UPD(BSCSHR.MTNK)
+                Call ZALBEFENStart.ADO_UPD(BSCSHR.MTNK)
 
             End If
         Next

@@ -140,7 +140,7 @@ Public Class BSCLICF
         Me.KeyPreview = True
 
         NextFormNm = ""
-        BSCStart.DlgMSG = ""
+        ZALBEFENStart.DlgMSG = ""
         '項目変数宣言
         IntSetSub()
 
@@ -242,7 +242,7 @@ Public Class BSCLICF
                                 p_int = SetDat(FcsInd).Set01
                                 Dim p_flg As Integer = SetDat(FcsInd).Set06
                                 '9:英数字混在、X:英数字混在、A:英文字、N:数字
-                                BSCStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, TextBox), p_int, p_flg, KeyBuff, e)
+                                ZALBEFENStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, TextBox), p_int, p_flg, KeyBuff, e)
                             Case "Kak"
                                 '入力不可
                                 e.Handled = True
@@ -361,7 +361,7 @@ Public Class BSCLICF
         Select Case FcsNam
             Case "Dat"
                 ' A nonzero result from ChkDatFnc returns 1 before the license check runs.
-                rc = BSCStart.TxtObj.ChkDatFnc(TxtDat(FcsInd), SetDat, FcsInd)
+                rc = ZALBEFENStart.TxtObj.ChkDatFnc(TxtDat(FcsInd), SetDat, FcsInd)
 
                 If rc = 0 Then
                     Select Case FcsInd
@@ -422,13 +422,13 @@ Public Class BSCLICF
                     Case "Dat"
                         obj = WrkDat(FInd)
                 End Select
-                obj = BSCStart.TxtObj.TxtDspSub(obj, KSW, SW)
+                obj = ZALBEFENStart.TxtObj.TxtDspSub(obj, KSW, SW)
             Case Else
                 Select Case FNam
                     Case "Dat"
                         obj = TxtDat(FInd).Text
                 End Select
-                obj = BSCStart.TxtObj.TxtBufSub(obj, KSW)
+                obj = ZALBEFENStart.TxtObj.TxtBufSub(obj, KSW)
         End Select
         Select Case SW
             Case 0, 1
@@ -477,7 +477,7 @@ Public Class BSCLICF
             strSQL = strSQL & vbCrLf & " WHERE " & FILITM(BSCSHR.MACC, 0) & " = @key"
             strSQL = strSQL & vbCrLf & "   AND " & FILITM(BSCSHR.MACC, 1) & " = " + "'" & "START'"
             Try
-                Using cn As New SQLite.SQLiteConnection(BSCStart.GetConnectionString())
+                Using cn As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString())
                     cn.Open()
 
 
@@ -517,11 +517,11 @@ Public Class BSCLICF
         DAT_CHK = True
 
         Try
-            p_date = BscToti.DecadeLicenseKey(TxtDat(0).Text)
+            p_date = ZalbefenToti.DecadeLicenseKey(TxtDat(0).Text)
 
         Catch ex As Exception
-            BSCStart.DlgTTL = "ライセンスキー照合エラー"
-            BSCStart.DlgMSG = "ライセンスキーが正しくありません。"
+            ZALBEFENStart.DlgTTL = "ライセンスキー照合エラー"
+            ZALBEFENStart.DlgMSG = "ライセンスキーが正しくありません。"
             DAT_CHK = False
         End Try
 
@@ -534,9 +534,9 @@ Public Class BSCLICF
                         ' If reading or writing the serial number throws, the network address is
                         ' written to a separate path instead. If that also throws, the outer catch
                         ' reports a registration error.
-                        Call BSCSTRF.EncryptAndWriteToFile(CStr(BscToti.GetSerialNumber), BscToti.SerialNumberInfoPath)
+                        Call BSCSTRF.EncryptAndWriteToFile(CStr(ZalbefenToti.GetSerialNumber), ZalbefenToti.SerialNumberInfoPath)
                     Catch ex As Exception
-                        Call BSCSTRF.EncryptAndWriteToFile(BscToti.GetMacAddressString(), BscToti.MacAddressInfoPath)
+                        Call BSCSTRF.EncryptAndWriteToFile(ZalbefenToti.GetMacAddressString(), ZalbefenToti.MacAddressInfoPath)
                     End Try
 
                     ' Both arrays are sized from DEFTBL(2, KKAI). Index 23 must fall within that
@@ -548,28 +548,28 @@ Public Class BSCLICF
                     ADOFLG(23) = 1
                     ' The registration year is the current year, taken when the key is accepted.
                     ADOSTR(23) = CStr(Now.Year)
-                    Call BSCStart.ADO_UPD(KKAI)
+                    Call ZALBEFENStart.ADO_UPD(KKAI)
                     ' The next screen is modal. This form hides and closes only after BSCPASF is
                     ' dismissed.
                     BSCPASF.ShowDialog()
                     Me.Hide()
                     Me.Close()
                 Else
-                    BSCStart.DlgTTL = "ライセンスキー照合エラー"
-                    BSCStart.DlgMSG = "ライセンスキーが正しくありません。"
+                    ZALBEFENStart.DlgTTL = "ライセンスキー照合エラー"
+                    ZALBEFENStart.DlgMSG = "ライセンスキーが正しくありません。"
                     DAT_CHK = False
                 End If
             Catch ex As Exception
-                BSCStart.DlgTTL = "ライセンス登録処理でエラーが起きました。"
-                BSCStart.DlgMSG = "ライセンス登録エラー"
+                ZALBEFENStart.DlgTTL = "ライセンス登録処理でエラーが起きました。"
+                ZALBEFENStart.DlgMSG = "ライセンス登録エラー"
                 DAT_CHK = False
             End Try
         End If
         ' All failure paths share one message box. The title and text come from whichever branch
         ' failed.
         If DAT_CHK <> True Then
-            BSCStart.DlgDEF = MsgBoxStyle.MsgBoxDefaultButton1 + MsgBoxStyle.OkOnly + MsgBoxStyle.Critical
-            MsgBox(BSCStart.DlgMSG, BSCStart.DlgDEF, BSCStart.DlgTTL)
+            ZALBEFENStart.DlgDEF = MsgBoxStyle.MsgBoxDefaultButton1 + MsgBoxStyle.OkOnly + MsgBoxStyle.Critical
+            MsgBox(ZALBEFENStart.DlgMSG, ZALBEFENStart.DlgDEF, ZALBEFENStart.DlgTTL)
 
         End If
     End Function

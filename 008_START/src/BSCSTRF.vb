@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Text
 Imports System.Security.Cryptography
 Imports PELROTEC
-Imports PELROTEC.BSCStart
+Imports PELROTEC.ZALBEFENStart
 Imports PELROTEC.BSCSHR
 
 
@@ -74,14 +74,14 @@ Public Class BSCSTRF
     Me.Hide()
 
     '認証チェック
-    If LicenseGetSub(BscToti.MacAddressInfoPath, BscToti.GetMacAddressString()) Then
+    If LicenseGetSub(ZalbefenToti.MacAddressInfoPath, ZalbefenToti.GetMacAddressString()) Then
       Try
-        EncryptAndWriteToFile(CStr(BscToti.GetSerialNumber()), BscToti.SerialNumberInfoPath)
-        System.IO.File.Delete(BscToti.MacAddressInfoPath)
+        EncryptAndWriteToFile(CStr(ZalbefenToti.GetSerialNumber()), ZalbefenToti.SerialNumberInfoPath)
+        System.IO.File.Delete(ZalbefenToti.MacAddressInfoPath)
       Catch ex As Exception
       End Try
       BSCPASF.ShowDialog()
-    ElseIf LicenseGetSub(BscToti.SerialNumberInfoPath, CStr(BscToti.GetSerialNumber())) Then
+    ElseIf LicenseGetSub(ZalbefenToti.SerialNumberInfoPath, CStr(ZalbefenToti.GetSerialNumber())) Then
       BSCPASF.ShowDialog()
     Else
       BSCLICF.ShowDialog()

@@ -1,7 +1,7 @@
 Imports PELROTEC
-Imports PELROTEC.BSCStart
-Imports PELROTEC.BSCShr
-Imports PELROTEC.BscToti
+Imports PELROTEC.ZALBEFENStart
+Imports PELROTEC.BSCSHR
+Imports PELROTEC.ZalbefenToti
 Partial Public Class TOTJB03F
     Inherits System.Windows.Forms.Form
 
@@ -80,7 +80,7 @@ Partial Public Class TOTJB03F
         ' message is shown and the process ends.
         If tmpArg.Equals("") Then
             'デバック実行（引数指定なし）の場合
-            If BSCStart.appSettings.DebugMode = False Then
+            If ZALBEFENStart.appSettings.DebugMode = False Then
                 MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
                 End_Sub()
                 End
@@ -96,7 +96,7 @@ Partial Public Class TOTJB03F
             Else
 
                 'デバック用処理
-                If BSCStart.appSettings.DebugMode = False Then
+                If ZALBEFENStart.appSettings.DebugMode = False Then
                     MsgBox("このプログラムは正しく起動されていません。")
                     End_Sub()
                     End
@@ -108,7 +108,7 @@ Partial Public Class TOTJB03F
         End If
         '
 
-        If BSCStart.appSettings.DebugMode And ExeArgument.SendCode1 = "" Then
+        If ZALBEFENStart.appSettings.DebugMode And ExeArgument.SendCode1 = "" Then
             ' Fixed keys are used only in debug mode when no SendCode1 is passed.
             JikenKey0 = "2019"
 
@@ -184,7 +184,7 @@ Partial Public Class TOTJB03F
 
         ' ----- 終了時処理（共通）
 
-        Call BSCStart.FormClosingFunc(Me, RUNEXENM)
+        Call ZALBEFENStart.FormClosingFunc(Me, RUNEXENM)
 
         ' ----- 終了時処理（画面独自）
 
@@ -457,7 +457,7 @@ Partial Public Class TOTJB03F
                             e.Handled = True
                     End Select
 
-                    Call BSCStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, TextBox), FixInt, FixDec, chk, e)
+                    Call ZALBEFENStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, TextBox), FixInt, FixDec, chk, e)
 
                 End If
 
@@ -640,7 +640,7 @@ Partial Public Class TOTJB03F
 
         Select Case FcsNam
             Case "DtA"
-                rtnsts = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtA(FcsInd), SetDtA, FcsInd)
+                rtnsts = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtA(FcsInd), SetDtA, FcsInd)
 
                 If rtnsts = 0 Then
                     Select Case FcsInd
@@ -674,7 +674,7 @@ Partial Public Class TOTJB03F
                     End Select
                 End If
             Case "DtB"
-                rtnsts = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtB(FcsInd), SetDtB, FcsInd)
+                rtnsts = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtB(FcsInd), SetDtB, FcsInd)
 
             Case Else
         End Select
@@ -749,7 +749,7 @@ Proc_Exit:
                     Case "DtB"
                         Fval = WrkDtB(FInd)
                 End Select
-                Fval = PELROTEC.BSCStart.TxtObj.TxtDspSub(Fval, Fmt, SW)
+                Fval = PELROTEC.ZALBEFENStart.TxtObj.TxtDspSub(Fval, Fmt, SW)
 
             Case 2
                 Select Case FNam
@@ -758,7 +758,7 @@ Proc_Exit:
                     Case "DtB"
                         Fval = TxtDtB(FInd).Text
                 End Select
-                Fval = PELROTEC.BSCStart.TxtObj.TxtBufSub(Fval, Fmt)
+                Fval = PELROTEC.ZALBEFENStart.TxtObj.TxtBufSub(Fval, Fmt)
 
         End Select
 

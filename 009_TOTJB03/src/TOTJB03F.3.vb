@@ -86,7 +86,7 @@ Partial Public Class TOTJB03F
                         Call PELROTEC.BSCSHR.Focus_Set(TxtDtA(0))
                     Case 11
                         '〔類別修正〕
-                        If Not PELROTEC.BSCStart.appSettings.DebugMode Then
+                        If Not PELROTEC.ZALBEFENStart.appSettings.DebugMode Then
                             RUNEXENM = "TOTJB01.EXE"
                         Else
                             RUNEXENM = ""
@@ -120,7 +120,7 @@ Partial Public Class TOTJB03F
             Str = "000000110001"
         End If
         ''取り込み停止中は、取込･前頁を非表示にする
-        If PELROTEC.BSCStart.ExeArgument.AccKbn <> 0 Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn <> 0 Then
             ' The Mid statement overwrites the first three flags in place, which disables keys 0
             ' to 2 whatever pattern was chosen.
             Mid(Str, 1, 3) = "000"
@@ -212,7 +212,7 @@ Partial Public Class TOTJB03F
         '変数クリア
         CLR_SUB(1)
         '税率取得
-        Using cn As New System.Data.SQLite.SQLiteConnection(PELROTEC.BSCStart.GetConnectionString)
+        Using cn As New System.Data.SQLite.SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString)
             cn.Open()
             Using cmd As System.Data.SQLite.SQLiteCommand = cn.CreateCommand
                 LblDpA(0).Text = RyoukinControl1.HousyuNM
@@ -288,7 +288,7 @@ Partial Public Class TOTJB03F
         End Using
         ' AccKbn = 2 overrides the result of the lookup. Otherwise SyrKbn is 1 when a record was
         ' found and 0 when standard unit prices were loaded.
-        If PELROTEC.BSCStart.ExeArgument.AccKbn = 2 Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn = 2 Then
             SyrKbn = 2
         End If
         ' Every field is redrawn and enabled on both paths, found record or fallback.
@@ -305,7 +305,7 @@ Partial Public Class TOTJB03F
     Private Sub TNK_GET(rcvKey2 As String)
         Dim SQL As String
         SQL = ""
-        Using cn As New System.Data.SQLite.SQLiteConnection(PELROTEC.BSCStart.GetConnectionString)
+        Using cn As New System.Data.SQLite.SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString)
             cn.Open()
             Using cmd As System.Data.SQLite.SQLiteCommand = cn.CreateCommand
                 '//-------------//

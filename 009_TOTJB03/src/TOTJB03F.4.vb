@@ -2,9 +2,9 @@ Option Strict Off
 Option Explicit On
 Imports PELROTEC.BSCDEF.BSCDEFSTR
 Imports PELROTEC.BSCSHR
-Imports PELROTEC.BscToti
+Imports PELROTEC.ZalbefenToti
 Imports PELROTEC.BSCDEF
-Imports PELROTEC.BSCStart
+Imports PELROTEC.ZALBEFENStart
 Imports PELROTEC.DATEControl
 Imports PELROTEC.BsDialog
 Partial Public Class TOTJB03F

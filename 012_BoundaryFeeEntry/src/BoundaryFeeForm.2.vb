@@ -180,7 +180,7 @@ Partial Public Class BoundaryFeeForm
 		VSBar1.Maximum = 15
 
 		'FunctionKey  処理区分が基本科目の場合は変更する
-        If (PELROTEC.BSCStart.ExeArgument.AccKbn = 0) Then
+        If (PELROTEC.ZALBEFENStart.ExeArgument.AccKbn = 0) Then
             CmdFky(0).Text = vbCrLf & "更新･基本"
             CmdFky(1).Text = vbCrLf
             CmdFky(2).Text = vbCrLf & "更　新"
@@ -381,7 +381,7 @@ Partial Public Class BoundaryFeeForm
 
                     '小数点・符号を含めた入力チェック
 
-                    PELROTEC.BSCStart.TxtObj.ChkKpsSub(Me.ActiveControl, FKysz%, itmLen%, newChar$, e)
+                    PELROTEC.ZALBEFENStart.TxtObj.ChkKpsSub(Me.ActiveControl, FKysz%, itmLen%, newChar$, e)
                 End If
             End If
         Else
@@ -615,15 +615,15 @@ Partial Public Class BoundaryFeeForm
 
 		Select Case _focusName
 			Case "DtA"
-				ERR_SYORI% = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtA(_focusIndex), SetDtA, _focusIndex)
+				ERR_SYORI% = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtA(_focusIndex), SetDtA, _focusIndex)
 			Case "Tb0"
-				ERR_SYORI% = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTb0(_focusIndex), SetTb0, _focusIndex)
+				ERR_SYORI% = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTb0(_focusIndex), SetTb0, _focusIndex)
 			Case "Tb1"
-				ERR_SYORI% = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTb1(_focusIndex), SetTb1, _focusIndex)
+				ERR_SYORI% = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTb1(_focusIndex), SetTb1, _focusIndex)
 			Case "Tb2"
-				ERR_SYORI% = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTb2(_focusIndex), SetTb2, _focusIndex)
+				ERR_SYORI% = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTb2(_focusIndex), SetTb2, _focusIndex)
 			Case "DtC"
-				ERR_SYORI% = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtC(_focusIndex), SetDtC, _focusIndex)
+				ERR_SYORI% = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtC(_focusIndex), SetDtC, _focusIndex)
 		End Select
 
 		' Only a forward move stores the value or blocks on an error. With any other

@@ -38,7 +38,7 @@ Partial Public Class BoundaryFeeForm
                     Case "Tb2" : WrkTxt = WorkTableCol2(FInd + VSBar1.Value)
                     Case "DtC" : WrkTxt = WorkDataC(FInd)
                 End Select
-                FrmTxt = BSCStart.TxtObj.TxtDspSub(WrkTxt, OrgNam, SW)
+                FrmTxt = ZALBEFENStart.TxtObj.TxtDspSub(WrkTxt, OrgNam, SW)
             Case 2 'FLAG CHG
                 Select Case FNam
                     Case "DtA" : WrkTxt = TxtDtA(FInd).Text
@@ -47,7 +47,7 @@ Partial Public Class BoundaryFeeForm
                     Case "Tb2" : WrkTxt = TxtTb2(FInd).Text
                     Case "DtC" : WrkTxt = TxtDtC(FInd).Text
                 End Select
-                FrmTxt = BSCStart.TxtObj.TxtBufSub(WrkTxt, OrgNam)
+                FrmTxt = ZALBEFENStart.TxtObj.TxtBufSub(WrkTxt, OrgNam)
         End Select
 
         Select Case SW
@@ -157,7 +157,7 @@ Partial Public Class BoundaryFeeForm
             Case 11 '²
                 RUNEXENM = "" '²Á°ÀÝ¸Ş °ÀÞ½ÌßÂŞ°À
                 ' In debug mode RUNEXENM stays empty, so no next program is named.
-                If False = BSCStart.appSettings.DebugMode Then
+                If False = ZALBEFENStart.appSettings.DebugMode Then
                     RUNEXENM = "TOTJB01.EXE"
                 End If
                 End_Sub()
@@ -175,7 +175,7 @@ Partial Public Class BoundaryFeeForm
         If NENJI_KEY = 1 Then wrk = "000000110001"
 
         ' Clears keys 0 to 2 after the mask is chosen, so it also applies to the NENJI_KEY mask.
-        If BSCStart.ExeArgument.AccKbn <> 0 Then Mid(wrk, 1, 3) = "000" 'Ȇ¶İÂŞ°ÀÙ¶ÄŞ­È°
+        If ZALBEFENStart.ExeArgument.AccKbn <> 0 Then Mid(wrk, 1, 3) = "000" 'Ȇ¶İÂŞ°ÀÙ¶ÄŞ­È°
 
         ' Character wI+1 of the mask controls key wI. For example, "101000111001" enables keys 0,
         ' 2, 6, 7, 8 and 11, matching the Click cases. A key with blank caption text stays
@@ -297,7 +297,7 @@ Partial Public Class BoundaryFeeForm
         WorkDataC(1) = KAGEN
         WorkDataC(2) = WrkPrice2
 
-        Using SQLiteCon As New SQLite.SQLiteConnection(BSCStart.GetConnectionString)
+        Using SQLiteCon As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString)
             SQLiteCon.Open()
             Using SQLiteCmd As SQLite.SQLiteCommand = SQLiteCon.CreateCommand
                 LblDpA(0).Text = RyoukinControl1.HousyuNM 'Ê³İ²¿ÔÊŞ°À
@@ -356,7 +356,7 @@ Partial Public Class BoundaryFeeForm
             End Using
         End Using
 
-        If BSCStart.ExeArgument.AccKbn = 2 Then _processKind = 2
+        If ZALBEFENStart.ExeArgument.AccKbn = 2 Then _processKind = 2
         ' Totals are calculated before the fields are drawn.
         Call Calc_Sub() 'Ò² ¹×ÄŞİÄ Ì§¯ÄŞİ® ÔÀŞŒ»(²ÄŞ³ÈÀ)
 
@@ -386,10 +386,10 @@ Partial Public Class BoundaryFeeForm
 
         WrkSQL = ""
 
-        Using SQLiteCon As New SQLite.SQLiteConnection(BSCStart.GetConnectionString)
+        Using SQLiteCon As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString)
             SQLiteCon.Open()
             Using SQLiteCmd As SQLite.SQLiteCommand = SQLiteCon.CreateCommand
-                WrkSQL = BscToti.CreateSQL_TnkGet(CStr(rcvkey2), 5)
+                WrkSQL = ZalbefenToti.CreateSQL_TnkGet(CStr(rcvkey2), 5)
                 SQLiteCmd.CommandText = WrkSQL
                 Using SQLiteAdp As SQLite.SQLiteDataReader = SQLiteCmd.ExecuteReader
                     With SQLiteAdp

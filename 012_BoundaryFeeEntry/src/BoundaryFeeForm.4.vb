@@ -23,7 +23,7 @@ Partial Public Class BoundaryFeeForm
         '
         Cursor.Current = Cursors.WaitCursor
         '
-        Using SQLcn As New SQLiteConnection(PELROTEC.BSCStart.GetConnectionString)
+        Using SQLcn As New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString)
             SQLcn.Open()
             Using SQLcmd As SQLiteCommand = SQLcn.CreateCommand
                 Dim WW_Sql As String
@@ -71,12 +71,12 @@ Partial Public Class BoundaryFeeForm
             ADOFLG(8) = 1
             ADOSTR(8) = CStr(WorkDataA(2))
             '金額計算
-            tmpint = BscToti.KingakuCalcFnc(WorkDataA(0), WorkDataA(1), WorkDataA(2))
+            tmpint = ZalbefenToti.KingakuCalcFnc(WorkDataA(0), WorkDataA(1), WorkDataA(2))
             ADOFLG(9) = 1
             ADOSTR(9) = CStr(tmpint)
             '合計額
             GokeKng = GokeKng + tmpint
-            Call PELROTEC.BSCStart.ADO_UPD(PELROTEC.BSCSHR.JB08)                      '事業内訳②のデーターを挿入
+            Call PELROTEC.ZALBEFENStart.ADO_UPD(PELROTEC.BSCSHR.JB08)                      '事業内訳②のデーターを挿入
         End If
         '
         For i = 0 To MaxRowIndex          ' 0 To 14
@@ -104,12 +104,12 @@ Partial Public Class BoundaryFeeForm
                 ADOFLG(8) = 1
                 ADOSTR(8) = CStr(WorkTableCol2(i))
                 '金額計算
-                tmpint = BscToti.KingakuCalcFnc(WorkTableCol0(i), WorkTableCol1(i), WorkTableCol2(i))
+                tmpint = ZalbefenToti.KingakuCalcFnc(WorkTableCol0(i), WorkTableCol1(i), WorkTableCol2(i))
                 ADOFLG(9) = 1
                 ADOSTR(9) = CStr(tmpint)
                 '合計額
                 GokeKng = GokeKng + tmpint
-                Call PELROTEC.BSCStart.ADO_UPD(PELROTEC.BSCSHR.JB08)                      '事業内訳②のデーターを挿入
+                Call PELROTEC.ZALBEFENStart.ADO_UPD(PELROTEC.BSCSHR.JB08)                      '事業内訳②のデーターを挿入
             End If
         Next
         '
@@ -135,12 +135,12 @@ Partial Public Class BoundaryFeeForm
             ADOFLG(8) = 1
             ADOSTR(8) = CStr(WorkDataC(2))
             '金額計算
-            tmpint = BscToti.KingakuCalcFnc(WorkDataC(0), WorkDataC(1), WorkDataC(2))
+            tmpint = ZalbefenToti.KingakuCalcFnc(WorkDataC(0), WorkDataC(1), WorkDataC(2))
             ADOFLG(9) = 1
             ADOSTR(9) = CStr(tmpint)
             '合計額
             GokeKng = GokeKng + tmpint
-            Call PELROTEC.BSCStart.ADO_UPD(PELROTEC.BSCSHR.JB08)
+            Call PELROTEC.ZALBEFENStart.ADO_UPD(PELROTEC.BSCSHR.JB08)
         End If
 
         '事業費集計へ
@@ -156,7 +156,7 @@ Partial Public Class BoundaryFeeForm
         ADOSTR(3) = rcvKey3
         ADOFLG(17) = 1
         ADOSTR(17) = CStr(GokeKng)
-        Call PELROTEC.BSCStart.ADO_UPD(PELROTEC.BSCSHR.JB01)
+        Call PELROTEC.ZALBEFENStart.ADO_UPD(PELROTEC.BSCSHR.JB01)
         '
         Cursor.Current = Cursors.Default
         '
@@ -344,7 +344,7 @@ Partial Public Class BoundaryFeeForm
                 Call TxtSetSub("Tb2", CInt(i), 1)
                 TxtTb2(i).Enabled = True
                 '事業費計算
-                Kngk = BscToti.KingakuCalcFnc(WorkTableCol0(i + VSBar1.Value), WorkTableCol1(i + VSBar1.Value), WorkTableCol2(i + VSBar1.Value))
+                Kngk = ZalbefenToti.KingakuCalcFnc(WorkTableCol0(i + VSBar1.Value), WorkTableCol1(i + VSBar1.Value), WorkTableCol2(i + VSBar1.Value))
                 LblDtB(i).Text = Format(Kngk, "#,##0")
             Else
                 ' An empty row shows 0 in columns 0 and 2 and an amount of 0 on screen. The work
@@ -376,13 +376,13 @@ Partial Public Class BoundaryFeeForm
         Next
 
         '事業費計(A)
-        Kngk = BscToti.KingakuCalcFnc(WorkDataA(0), WorkDataA(1), WorkDataA(2))
+        Kngk = ZalbefenToti.KingakuCalcFnc(WorkDataA(0), WorkDataA(1), WorkDataA(2))
         '事業費内訳
-        KngkB = BscToti.KingakuCalcFnc(WorkDataC(0), WorkDataC(1), WorkDataC(2))
+        KngkB = ZalbefenToti.KingakuCalcFnc(WorkDataC(0), WorkDataC(1), WorkDataC(2))
 
         GokeKng = 0
         For i = 0 To MaxRowIndex          ' 0 To 14
-            KngkB1(i) = BscToti.KingakuCalcFnc(WorkTableCol0(i), WorkTableCol1(i), WorkTableCol2(i))
+            KngkB1(i) = ZalbefenToti.KingakuCalcFnc(WorkTableCol0(i), WorkTableCol1(i), WorkTableCol2(i))
             GokeKng = GokeKng + KngkB1(i)
         Next
         '

@@ -224,20 +224,20 @@ Partial Public Class BoundaryFeeForm
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
-        BSCStart.ArgsGenerate(System.Environment.CommandLine)
+        ZALBEFENStart.ArgsGenerate(System.Environment.CommandLine)
 
         SetEvent(Me)
 
         ' A nonzero result ends startup: the form is closed and End stops the whole process.
-        If BSCStart.PG_StartUp(0) <> 0 Then
+        If ZALBEFENStart.PG_StartUp(0) <> 0 Then
             End_Sub()
             End
         End If
 
-        Dim exename As String = BSCStart.ExeArgument.ExeName.Trim
+        Dim exename As String = ZALBEFENStart.ExeArgument.ExeName.Trim
 
-        If BSCStart.ExeArgument.ExeName.Trim.Equals("") Then
-            If BSCStart.appSettings.DebugMode = False Then
+        If ZALBEFENStart.ExeArgument.ExeName.Trim.Equals("") Then
+            If ZALBEFENStart.appSettings.DebugMode = False Then
                 MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.Critical)
                 End_Sub()
                 End
@@ -248,17 +248,17 @@ Partial Public Class BoundaryFeeForm
             If exename.StartsWith("TOTJB") Then
                 RUNEXENM = "TOTJB01"
             Else
-                If BSCStart.appSettings.DebugMode = False Then
+                If ZALBEFENStart.appSettings.DebugMode = False Then
                     MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.OkOnly)
                     End_Sub()
                     End
                 Else
-                    BSCStart.ExeArgument.PgName = "TOTJB08"
+                    ZALBEFENStart.ExeArgument.PgName = "TOTJB08"
                 End If
             End If
         End If
 
-        If BSCStart.appSettings.DebugMode And BSCStart.ExeArgument.SendCode1 = "" Then
+        If ZALBEFENStart.appSettings.DebugMode And ZALBEFENStart.ExeArgument.SendCode1 = "" Then
             JikenKey0 = "2019"
             JikenKey1 = "01112"
             JikenKey2 = "0"
@@ -267,15 +267,15 @@ Partial Public Class BoundaryFeeForm
         Else
             ' SendCode1 is a fixed-position key. "201901112008" gives year "2019", number "01112",
             ' split "0" and "08" from position 11, the same values as the debug defaults.
-            JikenKey0 = Mid$(BSCStart.ExeArgument.SendCode1, 1, 4) '　年
-            JikenKey1 = Mid$(BSCStart.ExeArgument.SendCode1, 5, 5) ' 事件Ｎｏ
-            JikenKey2 = Mid$(BSCStart.ExeArgument.SendCode1, 10, 1) ' 分割
+            JikenKey0 = Mid$(ZALBEFENStart.ExeArgument.SendCode1, 1, 4) '　年
+            JikenKey1 = Mid$(ZALBEFENStart.ExeArgument.SendCode1, 5, 5) ' 事件Ｎｏ
+            JikenKey2 = Mid$(ZALBEFENStart.ExeArgument.SendCode1, 10, 1) ' 分割
             ' The start position 11 is taken from MaxFkyCount, which is 11.
-            JikenKey3 = Mid$(BSCStart.ExeArgument.SendCode1, MaxFkyCount, 2)
-            If BSCStart.ExeArgument.SendCode2 <> "" Then
+            JikenKey3 = Mid$(ZALBEFENStart.ExeArgument.SendCode1, MaxFkyCount, 2)
+            If ZALBEFENStart.ExeArgument.SendCode2 <> "" Then
                 ' SendCode2 must be numeric when present; any other text makes Integer.Parse
                 ' throw. A value of zero hides the year labels.
-                NENJI_KEY = Integer.Parse(BSCStart.ExeArgument.SendCode2)
+                NENJI_KEY = Integer.Parse(ZALBEFENStart.ExeArgument.SendCode2)
             Else
                 NENJI_KEY = 0
             End If
@@ -290,7 +290,7 @@ Partial Public Class BoundaryFeeForm
             NendoLbl.Visible = True
         End If
 
-        BscToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 0)
+        ZalbefenToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 0)
 
         IntSetSub()
 
@@ -307,7 +307,7 @@ Partial Public Class BoundaryFeeForm
     End Sub
 
     Private Sub Form_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        BSCStart.FormClosingFunc(Me, RUNEXENM)
+        ZALBEFENStart.FormClosingFunc(Me, RUNEXENM)
         SetDtA = Nothing
         WorkDataA = Nothing
         SetTb0 = Nothing

@@ -142,7 +142,7 @@ Public Class BSCPREF
                 DlgMSG = DlgMSG + vbCrLf + "設定を変更するかまたは、BSCまでご連絡ください。"
 
                 MsgBox(DlgMSG, MsgBoxStyle.Critical, DlgTTL)
-                End
+                Environment.Exit(0)
 
                 '=========================================================================
             End Try

@@ -260,22 +260,22 @@ Partial Public Class TOTJB01F
         ''起動しているプログラム名のセット============================================================
         Dim cmdstr As String = Environment.CommandLine
         ' The command line must be parsed before PG_StartUp and before ExeArgument is read below.
-        PELROTEC.BSCStart.ArgsGenerate(cmdstr)
+        PELROTEC.ZALBEFENStart.ArgsGenerate(cmdstr)
 
         ''イベント設定
         SetEvent(Me)
 
         '起動チェック
 
-        If BSCStart.PG_StartUp(0) <> 0 Then
+        If ZALBEFENStart.PG_StartUp(0) <> 0 Then
             ' End stops the process right after closing, so no later part of the load runs.
             Call End_Sub()
             End
 
         End If
-        Dim tmpStr As String = BSCStart.ExeArgument.ExeName.Trim
+        Dim tmpStr As String = ZALBEFENStart.ExeArgument.ExeName.Trim
         If tmpStr.Equals("") Then
-            If BSCStart.appSettings.DebugMode = False Then
+            If ZALBEFENStart.appSettings.DebugMode = False Then
                 MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.Critical)
                 Call End_Sub()
                 End
@@ -292,8 +292,8 @@ Partial Public Class TOTJB01F
                     If tmpStr.StartsWith("TOTJB") Or tmpStr = "TOTPSEI" Then
                         RUNEXENM = "WELDETIA"
                     Else
-                        If BSCStart.appSettings.DebugMode Then
-                            BSCStart.ExeArgument.PgName = "TOTJB01"
+                        If ZALBEFENStart.appSettings.DebugMode Then
+                            ZALBEFENStart.ExeArgument.PgName = "TOTJB01"
                         Else
                             MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.OkOnly)
                             Call End_Sub()
@@ -320,18 +320,18 @@ Partial Public Class TOTJB01F
         ChangeNenjiData(False)
 
         '呼び出し側のプログラムでセットされた値を確認
-        If BSCStart.ExeArgument.SendCode1 = "" Then
+        If ZALBEFENStart.ExeArgument.SendCode1 = "" Then
             Call Focus_Set(Me.TxtKey(0))
             Me.ActiveControl = Me.TxtKey(0)
         Else
             '契約者コードセット
-            WrkKey(0) = Mid(BSCStart.ExeArgument.SendCode1, 1, 4)
-            WrkKey(1) = Mid(BSCStart.ExeArgument.SendCode1, 5, 5)
-            WrkKey(2) = Mid(BSCStart.ExeArgument.SendCode1, 10, 1)
+            WrkKey(0) = Mid(ZALBEFENStart.ExeArgument.SendCode1, 1, 4)
+            WrkKey(1) = Mid(ZALBEFENStart.ExeArgument.SendCode1, 5, 5)
+            WrkKey(2) = Mid(ZALBEFENStart.ExeArgument.SendCode1, 10, 1)
             ' The tenth character selects the combo value. A non-numeric character becomes "0".
             Me.CmbDat(0).SelectedValue = Format(Val(WrkKey(2)), "0")
             ' Here MAXFKY is used only as the start position 11.
-            WrkKey(3) = Mid(BSCStart.ExeArgument.SendCode1, MAXFKY, 2)
+            WrkKey(3) = Mid(ZALBEFENStart.ExeArgument.SendCode1, MAXFKY, 2)
             'データの取得
             Call DAT_GET(0)
             ' After a passed-in code is loaded, focus starts on TxtDat(0) instead of the key
@@ -348,7 +348,7 @@ Partial Public Class TOTJB01F
                                  Handles Me.FormClosing
 
         ' RUNEXENM is passed on so the closing step knows which program started this screen.
-        Call BSCStart.FormClosingFunc(Me, RUNEXENM)
+        Call ZALBEFENStart.FormClosingFunc(Me, RUNEXENM)
 
         ' オブジェクトの破棄    
         Me.SetKey = Nothing

@@ -1,7 +1,7 @@
 Imports System.Math
 Imports PELROTEC
-Imports PELROTEC.BSCShr
-Imports PELROTEC.BSCStart
+Imports PELROTEC.BSCSHR
+Imports PELROTEC.ZALBEFENStart
 
 Partial Public Class TOTJB01F
     Inherits System.Windows.Forms.Form
@@ -368,7 +368,7 @@ Partial Public Class TOTJB01F
                                         ' rate is just shown again.
                                         If Val(WrkDat(15)) <> 0 Then
                                             If WrkDat(FcsInd) <> wStr Then
-                                                WrkDat(18) = BscToti.GLBTAXGET(wStr)
+                                                WrkDat(18) = ZalbefenToti.GLBTAXGET(wStr)
                                             End If
 
                                             Call TxtSetSub("Dat", 18, 1)
@@ -378,7 +378,7 @@ Partial Public Class TOTJB01F
                                             ' A cleared field 15 keeps the old rate in WrkDat(18)
                                             ' but still refreshes the display of field 18.
                                             If wStr <> "" Then
-                                                WrkDat(18) = BscToti.GLBTAXGET(wStr)
+                                                WrkDat(18) = ZalbefenToti.GLBTAXGET(wStr)
                                             End If
 
                                             Call TxtSetSub("Dat", 18, 1)

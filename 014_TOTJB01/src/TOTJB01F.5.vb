@@ -23,7 +23,7 @@ Partial Public Class TOTJB01F
         Dim i, pFILENO As Integer
         Dim pACTION As Integer = 0
         '
-        If Not (NENJI_KEY = 1) And BSCStart.ExeArgument.AccKbn = 0 Then
+        If Not (NENJI_KEY = 1) And ZALBEFENStart.ExeArgument.AccKbn = 0 Then
             '
             Select Case SW
                 Case 0      'INSERT/UPDATE処理
@@ -78,7 +78,7 @@ Partial Public Class TOTJB01F
                         End If
                         'SATTELライン対応
                         'UPDATE
-                        Call BSCStart.ADO_UPD(BSCSHR.JB01)
+                        Call ZALBEFENStart.ADO_UPD(BSCSHR.JB01)
                         '
                         ReDim BSCSHR.ADOSTR(BSCSHR.DEFTBL(2, BSCSHR.JB00))
                         ' This is the same reset for JB00, whose key is only the first two parts
@@ -166,7 +166,7 @@ Partial Public Class TOTJB01F
                         'SATTELライン対応
 
                         'UPDATE
-                        Call BSCStart.ADO_UPD(BSCSHR.JB00)
+                        Call ZALBEFENStart.ADO_UPD(BSCSHR.JB00)
 
                         '事件簿の件数を取得して、1件以上ある場合は請求筆頭者コピーを実施
                         If SyrKbn = 1 Then
@@ -180,7 +180,7 @@ Partial Public Class TOTJB01F
                             pSQL = pSQL & vbCrLf & $" WHERE {BSCSHR.FILITM(BSCSHR.HIRI, 0)} = @KEY0"
                             pSQL = pSQL & vbCrLf & $"   AND {BSCSHR.FILITM(BSCSHR.HIRI, 1)} = @KEY1"
 
-                            Using pADOC As New SQLite.SQLiteConnection(BSCStart.GetConnectionString)
+                            Using pADOC As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString)
                                 pADOC.Open()
                                 Using pADOM As SQLite.SQLiteCommand = pADOC.CreateCommand         ' コマンドオブジェクト
 
@@ -198,12 +198,12 @@ Partial Public Class TOTJB01F
                             ' The dialog appears only when HIRI rows exist and IsChanged is set.
                             ' Otherwise HIRI is not touched.
                             If exists And BeforeIraiInfo.IsChanged Then
-                                BSCStart.DlgTTL = "実行確認"
-                                BSCStart.DlgMSG = "既に請求書・見積書・領収証のいずれかが印刷された事件簿です。"
-                                BSCStart.DlgMSG = BSCStart.DlgMSG & vbCrLf & "依頼者名が変更されました。"
-                                BSCStart.DlgMSG = BSCStart.DlgMSG & vbCrLf & "請求書等印刷の依頼者名01を同じ情報へ変更しますか？"
-                                BSCStart.DlgDEF = vbYesNo + vbQuestion
-                                If MsgBox(BSCStart.DlgMSG, BSCStart.DlgDEF, BSCStart.DlgTTL) = vbYes Then
+                                ZALBEFENStart.DlgTTL = "実行確認"
+                                ZALBEFENStart.DlgMSG = "既に請求書・見積書・領収証のいずれかが印刷された事件簿です。"
+                                ZALBEFENStart.DlgMSG = ZALBEFENStart.DlgMSG & vbCrLf & "依頼者名が変更されました。"
+                                ZALBEFENStart.DlgMSG = ZALBEFENStart.DlgMSG & vbCrLf & "請求書等印刷の依頼者名01を同じ情報へ変更しますか？"
+                                ZALBEFENStart.DlgDEF = vbYesNo + vbQuestion
+                                If MsgBox(ZALBEFENStart.DlgMSG, ZALBEFENStart.DlgDEF, ZALBEFENStart.DlgTTL) = vbYes Then
                                     ReDim BSCSHR.ADOSTR(BSCSHR.DEFTBL(2, BSCSHR.HIRI))
                                     ReDim BSCSHR.ADOFLG(BSCSHR.DEFTBL(2, BSCSHR.HIRI))
                                     BSCSHR.ADOFLG(0) = -1
@@ -228,7 +228,7 @@ Partial Public Class TOTJB01F
                                     BSCSHR.ADOSTR(8) = WrkDat(4) '事件種類
 
                                     'UPDATE
-                                    Call BSCStart.ADO_UPD(BSCSHR.HIRI)
+                                    Call ZALBEFENStart.ADO_UPD(BSCSHR.HIRI)
                                 End If
                             End If
                         End If
@@ -245,7 +245,7 @@ Partial Public Class TOTJB01F
 
                     ' Child tables are cleared first, on all four key parts, so the count below
                     ' sees only other cases that share the first two parts.
-                    Using pADOC As New SQLite.SQLiteConnection(BSCStart.GetConnectionString)
+                    Using pADOC As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString)
                         pADOC.Open()
                         Using pADOM As SQLite.SQLiteCommand = pADOC.CreateCommand         ' コマンドオブジェクト
 
@@ -299,7 +299,7 @@ Partial Public Class TOTJB01F
                     ' shared rows stay.
                     Dim bSiken As Boolean = False
 
-                    Using pADOC As New SQLite.SQLiteConnection(BSCStart.GetConnectionString)
+                    Using pADOC As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString)
                         pADOC.Open()
                         Using pADOM As SQLite.SQLiteCommand = pADOC.CreateCommand         ' コマンドオブジェクト
 
@@ -403,7 +403,7 @@ Partial Public Class TOTJB01F
         '
         Try
             '
-            Using pADOC As New SQLite.SQLiteConnection(BSCStart.GetConnectionString)
+            Using pADOC As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString)
                 pADOC.Open()
                 Using pADOM As SQLite.SQLiteCommand = pADOC.CreateCommand         ' コマンドオブジェクト
                     '

@@ -70,7 +70,7 @@ Partial Public Class TOTJB02F
                     Case Else
                         Exit Sub
                 End Select
-                PELROTEC.BSCStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, TextBox), KepInd, KbnInd, KpsChr, e)
+                PELROTEC.ZALBEFENStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, TextBox), KepInd, KbnInd, KpsChr, e)
         End Select
 
     End Sub
@@ -194,9 +194,9 @@ Partial Public Class TOTJB02F
 		LblMsg(1).Text = ""
 		Select Case FcsNam
 			Case "DtA"
-				RtnVal = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtA(FcsInd), SetDat, 0)
+				RtnVal = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtA(FcsInd), SetDat, 0)
 			Case "DtB"
-				RtnVal = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtB(FcsInd), SetDat, 1)
+				RtnVal = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtB(FcsInd), SetDat, 1)
 		End Select
 		' Errors are reported and block the cursor only on a forward move. Otherwise the check
 		' result is discarded and 0 is returned.
@@ -261,7 +261,7 @@ Partial Public Class TOTJB02F
 					Case "DtB"
 						WrkVal = WrkDtB(FInd)
 				End Select
-				WrkVal = PELROTEC.BSCStart.TxtObj.TxtDspSub(WrkVal, FrmVal, SW)
+				WrkVal = PELROTEC.ZALBEFENStart.TxtObj.TxtDspSub(WrkVal, FrmVal, SW)
 			Case 2 ' CtoD
 				Select Case FNam
 					Case "DtA"
@@ -269,7 +269,7 @@ Partial Public Class TOTJB02F
 					Case "DtB"
 						WrkVal = TxtDtB(FInd).Text
 				End Select
-				WrkVal = PELROTEC.BSCStart.TxtObj.TxtBufSub(WrkVal, FrmVal)
+				WrkVal = PELROTEC.ZALBEFENStart.TxtObj.TxtBufSub(WrkVal, FrmVal)
 		End Select
 		Select Case SW
 			Case 0, 1 ' DtoD DtoW
@@ -415,7 +415,7 @@ Partial Public Class TOTJB02F
         End Select
         ' With NENJI_KEY 1 only F7, F8 and F12 stay available.
         If NENJI_KEY = 1 Then PosCod = "000000110001"
-        If PELROTEC.BSCStart.ExeArgument.AccKbn <> 0 Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn <> 0 Then
             ' A nonzero AccKbn disables F1 to F3.
             Mid(PosCod, 1, 3) = "000"
         End If

@@ -2,7 +2,7 @@ Option Explicit On
 
 Imports PELROTEC.clsJiken
 Imports PELROTEC.BSCSHR
-Imports PELROTEC.BSCStart
+Imports PELROTEC.ZALBEFENStart
 Imports PELROTEC.BSCPrint
 Imports System.Data.SQLite
 

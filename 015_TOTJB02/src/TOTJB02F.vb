@@ -236,13 +236,13 @@ Partial Public Class TOTJB02F
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         '起動時のコマンドラインチェック処理
-        PELROTEC.BSCStart.ArgsGenerate(Environment.CommandLine)
+        PELROTEC.ZALBEFENStart.ArgsGenerate(Environment.CommandLine)
 
         '１．初期処理
         Call SetEvent(Me)
 
         Dim retc As Integer
-        retc = PELROTEC.BSCStart.PG_StartUp(0)
+        retc = PELROTEC.ZALBEFENStart.PG_StartUp(0)
         ' Any nonzero result stops the program; End terminates the process right after the close
         ' request.
         If retc <> 0 Then
@@ -253,11 +253,11 @@ Partial Public Class TOTJB02F
 
 
         '---- 20120727 TOTJB01チェック処理追加 -------------------------------------------------
-        Dim RunProg As String = PELROTEC.BSCStart.ExeArgument.ExeName.Trim
+        Dim RunProg As String = PELROTEC.ZALBEFENStart.ExeArgument.ExeName.Trim
         ' An empty launcher name is accepted only in debug mode, which then acts as if started
         ' from TOTJB01.
         If RunProg.Equals("") = True Then
-            If PELROTEC.BSCStart.appSettings.DebugMode = False Then
+            If PELROTEC.ZALBEFENStart.appSettings.DebugMode = False Then
                 MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
                 Call End_Sub()
                 End
@@ -270,12 +270,12 @@ Partial Public Class TOTJB02F
             If RunProg.StartsWith("TOTJB") = True Then
                 RUNEXENM = "TOTJB01"
             Else
-                If PELROTEC.BSCStart.appSettings.DebugMode = False Then
+                If PELROTEC.ZALBEFENStart.appSettings.DebugMode = False Then
                     MsgBox("このプログラムは正しく起動されていません。")
                     Call End_Sub()
                     End
                 Else
-                    PELROTEC.BSCStart.ExeArgument.PgName = "TOTJB02"
+                    PELROTEC.ZALBEFENStart.ExeArgument.PgName = "TOTJB02"
                 End If
             End If
         End If
@@ -283,7 +283,7 @@ Partial Public Class TOTJB02F
         'この時点では事件のキーが確定していない
         '引数チェックを行う
 
-        If PELROTEC.BSCStart.appSettings.DebugMode And PELROTEC.BSCStart.ExeArgument.SendCode1 = "" Then
+        If PELROTEC.ZALBEFENStart.appSettings.DebugMode And PELROTEC.ZALBEFENStart.ExeArgument.SendCode1 = "" Then
             '初期のキーを設定
             JikenKey0 = "2023"
             JikenKey1 = "00069"
@@ -293,14 +293,14 @@ Partial Public Class TOTJB02F
         Else
             ' SendCode1 is read as fixed positions: 1-4, 5-9, 10 and 11-12. Mid returns a shorter
             ' or empty string, not an error, when SendCode1 is too short.
-            JikenKey0 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, 1, 4)
-            JikenKey1 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, 5, 5)
-            JikenKey2 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, 10, 1)
-            JikenKey3 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, 11, 2)
+            JikenKey0 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 1, 4)
+            JikenKey1 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 5, 5)
+            JikenKey2 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 10, 1)
+            JikenKey3 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 11, 2)
 
-            If PELROTEC.BSCStart.ExeArgument.SendCode2 <> "" Then
+            If PELROTEC.ZALBEFENStart.ExeArgument.SendCode2 <> "" Then
                 ' Integer.Parse throws if SendCode2 is present but not numeric.
-                NENJI_KEY = Integer.Parse(PELROTEC.BSCStart.ExeArgument.SendCode2)
+                NENJI_KEY = Integer.Parse(PELROTEC.ZALBEFENStart.ExeArgument.SendCode2)
 
             Else
                 NENJI_KEY = 0
@@ -316,7 +316,7 @@ Partial Public Class TOTJB02F
             NendoLbl.Visible = True
         End If
 
-        Call PELROTEC.BscToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 9)
+        Call PELROTEC.ZalbefenToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 9)
 
         SyrKbn = 0
         ' IntSetSub must run before CLR_SUB, since it allocates WrkDtA and WrkDtB and builds
@@ -340,7 +340,7 @@ Partial Public Class TOTJB02F
     ''クローズボタン押下処理 20090911
     ''
     Private Sub Form_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Call PELROTEC.BSCStart.FormClosingFunc(Me, RUNEXENM)
+        Call PELROTEC.ZALBEFENStart.FormClosingFunc(Me, RUNEXENM)
 
         ' Releases the work arrays once the shared closing routine has run.
         SetDat = Nothing
@@ -430,7 +430,7 @@ Partial Public Class TOTJB02F
         ctlInpMsg.Add("TxtDtB11", "受託内容・申請者本人確認／数量を入力して下さい。")
 
         ' With AccKbn 0, keys 0 and 2 get captions; otherwise they show only a blank line.
-        If PELROTEC.BSCStart.ExeArgument.AccKbn = 0 Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn = 0 Then
             CmdFky(0).Text = vbNewLine & "更新･基本"
             CmdFky(1).Text = vbNewLine
             CmdFky(2).Text = vbNewLine & "更　新"

@@ -1,9 +1,9 @@
 Option Strict Off
 Option Explicit On 
 
-Imports CommonHelpers = PELROTEC.CommonHelpers
-Imports PELROTEC.BSCStart
-Imports PELROTEC.BscToti
+Imports BSCSHR = PELROTEC.BSCSHR
+Imports PELROTEC.ZALBEFENStart
+Imports PELROTEC.ZalbefenToti
 
 Partial Public Class BalanceDisplayForm
 	Inherits System.Windows.Forms.Form

@@ -144,7 +144,7 @@ Partial Public Class BalanceDisplayForm
                             e.Handled = True
                             Exit Sub
                     End Select
-                    PELROTEC.BSCStart.TxtObj.ChkKpsSub(ActiveControl, SetDat1, SetDat6, strChar, e)
+                    PELROTEC.ZALBEFENStart.TxtObj.ChkKpsSub(ActiveControl, SetDat1, SetDat6, strChar, e)
                 Else
                     Beep()
                     e.Handled = True
@@ -246,36 +246,36 @@ Partial Public Class BalanceDisplayForm
                         ' first-column value that Val reads as 0, including an empty one, skips
                         ' the rest of the row and jumps to the first field of the next panel.
                         If Val(WorkBufferTa0(_focusIndex + VSBar1.Value)) = 0 Then
-                            PELROTEC.CommonHelpers.Focus_Set(TxtTb0(0))
+                            PELROTEC.BSCSHR.Focus_Set(TxtTb0(0))
                         Else
-                            PELROTEC.CommonHelpers.Focus_Set(TxtTa1(_focusIndex))
+                            PELROTEC.BSCSHR.Focus_Set(TxtTa1(_focusIndex))
                         End If
                     Case 3, 4
                         MoveFocus(0, _cursorControl)
                     Case Else
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTa0(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTa0(_focusIndex))
                 End Select
             Case "Ta1"
                 Select Case _cursorControl
                     Case 1
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTa0(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTa0(_focusIndex))
                     Case 2
                         MoveFocus(0, 4)
                     Case 3, 4
                         MoveFocus(0, _cursorControl)
                     Case Else
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTa1(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTa1(_focusIndex))
                 End Select
             Case "Ta2"
                 Select Case _cursorControl
                     Case 1
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTa1(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTa1(_focusIndex))
                     Case 2
                         MoveFocus(0, 4)
                     Case 3, 4
                         MoveFocus(0, _cursorControl)
                     Case Else
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTa2(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTa2(_focusIndex))
                 End Select
             Case "Tb0"
                 Select Case _cursorControl
@@ -283,36 +283,36 @@ Partial Public Class BalanceDisplayForm
                         MoveFocus(1, 3)
                     Case 2
                         If Val(WorkBufferTb0(_focusIndex + VSBar2.Value)) = 0 Then
-                            PELROTEC.CommonHelpers.Focus_Set(TxtTc0(0))
+                            PELROTEC.BSCSHR.Focus_Set(TxtTc0(0))
                         Else
-                            PELROTEC.CommonHelpers.Focus_Set(TxtTb1(_focusIndex))
+                            PELROTEC.BSCSHR.Focus_Set(TxtTb1(_focusIndex))
                         End If
                     Case 3, 4
                         MoveFocus(1, _cursorControl)
                     Case Else
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTb0(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTb0(_focusIndex))
                 End Select
             Case "Tb1"
                 Select Case _cursorControl
                     Case 1
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTb0(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTb0(_focusIndex))
                     Case 2
                         MoveFocus(1, 4)
                     Case 3, 4
                         MoveFocus(1, _cursorControl)
                     Case Else
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTb1(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTb1(_focusIndex))
                 End Select
             Case "Tb2"
                 Select Case _cursorControl
                     Case 1
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTb1(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTb1(_focusIndex))
                     Case 2
                         MoveFocus(1, 4)
                     Case 3, 4
                         MoveFocus(1, _cursorControl)
                     Case Else
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTb2(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTb2(_focusIndex))
                 End Select
             Case "Tc0"
                 Select Case _cursorControl
@@ -322,36 +322,36 @@ Partial Public Class BalanceDisplayForm
                         ' In the last panel, a zero first column ends entry by moving to
                         ' ConfirmTextBox.
                         If Val(WorkBufferTc0(_focusIndex + VSBar3.Value)) = 0 Then
-                            PELROTEC.CommonHelpers.Focus_Set(ConfirmTextBox)
+                            PELROTEC.BSCSHR.Focus_Set(ConfirmTextBox)
                         Else
-                            PELROTEC.CommonHelpers.Focus_Set(TxtTc1(_focusIndex))
+                            PELROTEC.BSCSHR.Focus_Set(TxtTc1(_focusIndex))
                         End If
                     Case 3, 4
                         MoveFocus(2, _cursorControl)
                     Case Else
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTc0(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTc0(_focusIndex))
                 End Select
             Case "Tc1"
                 Select Case _cursorControl
                     Case 1
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTc0(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTc0(_focusIndex))
                     Case 2
                         MoveFocus(2, 4)
                     Case 3, 4
                         MoveFocus(2, _cursorControl)
                     Case Else
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTc1(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTc1(_focusIndex))
                 End Select
             Case "Tc2"
                 Select Case _cursorControl
                     Case 1
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTc1(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTc1(_focusIndex))
                     Case 2
                         MoveFocus(2, 4)
                     Case 3, 4
                         MoveFocus(2, _cursorControl)
                     Case Else
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTc2(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTc2(_focusIndex))
                 End Select
             Case "Kak", "Cmd"
                 Select Case _cursorControl
@@ -361,21 +361,21 @@ Partial Public Class BalanceDisplayForm
                         ' searched, and row 0 is the fallback.
                         For CTLNo = 4 To 1 Step -1
                             If WorkBufferTc0(CTLNo + VSBar3.Value) <> 0 Then
-                                PELROTEC.CommonHelpers.Focus_Set(TxtTc1(CTLNo))
+                                PELROTEC.BSCSHR.Focus_Set(TxtTc1(CTLNo))
                                 Exit Sub
                             End If
                         Next CTLNo
-                        PELROTEC.CommonHelpers.Focus_Set(TxtTc1(0))
+                        PELROTEC.BSCSHR.Focus_Set(TxtTc1(0))
                     Case 2
                         ' Moving forward from "Kak" goes to CmdFky(7). From "Cmd" it goes to
                         ' CmdFky(0).
                         If _focusName = "Kak" Then
-                            PELROTEC.CommonHelpers.Focus_Set(CmdFky(7))
+                            PELROTEC.BSCSHR.Focus_Set(CmdFky(7))
                         Else
-                            PELROTEC.CommonHelpers.Focus_Set(CmdFky(0))
+                            PELROTEC.BSCSHR.Focus_Set(CmdFky(0))
                         End If
                     Case Else
-                        PELROTEC.CommonHelpers.Focus_Set(CmdFky(_focusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(CmdFky(_focusIndex))
                 End Select
         End Select
         ' The direction is reset after each move so a later call does not reuse it.
@@ -404,23 +404,23 @@ Partial Public Class BalanceDisplayForm
         LblMsg(1).Text = ""
         Select Case _focusName
             Case "Ta0"
-                CHK_RESULT = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTa0(_focusIndex), SetTa, 0)
+                CHK_RESULT = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTa0(_focusIndex), SetTa, 0)
             Case "Ta1"
-                CHK_RESULT = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTa1(_focusIndex), SetTa, 1)
+                CHK_RESULT = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTa1(_focusIndex), SetTa, 1)
             Case "Ta2"
-                CHK_RESULT = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTa2(_focusIndex), SetTa, 2)
+                CHK_RESULT = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTa2(_focusIndex), SetTa, 2)
             Case "Tb0"
-                CHK_RESULT = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTb0(_focusIndex), SetTb, 0)
+                CHK_RESULT = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTb0(_focusIndex), SetTb, 0)
             Case "Tb1"
-                CHK_RESULT = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTb1(_focusIndex), SetTb, 1)
+                CHK_RESULT = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTb1(_focusIndex), SetTb, 1)
             Case "Tb2"
-                CHK_RESULT = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTb2(_focusIndex), SetTb, 2)
+                CHK_RESULT = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTb2(_focusIndex), SetTb, 2)
             Case "Tc0"
-                CHK_RESULT = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTc0(_focusIndex), SetTc, 0)
+                CHK_RESULT = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTc0(_focusIndex), SetTc, 0)
             Case "Tc1"
-                CHK_RESULT = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTc1(_focusIndex), SetTc, 1)
+                CHK_RESULT = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTc1(_focusIndex), SetTc, 1)
             Case "Tc2"
-                CHK_RESULT = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTc2(_focusIndex), SetTc, 2)
+                CHK_RESULT = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTc2(_focusIndex), SetTc, 2)
         End Select
 
         ' The check result only decides the return value when moving forward. For any other
@@ -448,23 +448,23 @@ Partial Public Class BalanceDisplayForm
 
         Select Case _focusName
             Case "Ta0"
-                PELROTEC.CommonHelpers.Sel_Set(TxtTa0(_focusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtTa0(_focusIndex))
             Case "Ta1"
-                PELROTEC.CommonHelpers.Sel_Set(TxtTa1(_focusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtTa1(_focusIndex))
             Case "Ta2"
-                PELROTEC.CommonHelpers.Sel_Set(TxtTa2(_focusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtTa2(_focusIndex))
             Case "Tb0"
-                PELROTEC.CommonHelpers.Sel_Set(TxtTb0(_focusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtTb0(_focusIndex))
             Case "Tb1"
-                PELROTEC.CommonHelpers.Sel_Set(TxtTb1(_focusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtTb1(_focusIndex))
             Case "Tb2"
-                PELROTEC.CommonHelpers.Sel_Set(TxtTb2(_focusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtTb2(_focusIndex))
             Case "Tc0"
-                PELROTEC.CommonHelpers.Sel_Set(TxtTc0(_focusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtTc0(_focusIndex))
             Case "Tc1"
-                PELROTEC.CommonHelpers.Sel_Set(TxtTc1(_focusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtTc1(_focusIndex))
             Case "Tc2"
-                PELROTEC.CommonHelpers.Sel_Set(TxtTc2(_focusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtTc2(_focusIndex))
         End Select
         _focusName = WrkFcsNam : _focusIndex = WrkFcsInd
 

@@ -61,7 +61,7 @@ Partial Public Class BalanceDisplayForm
                     Case "Tc2"
                         Wrk1 = WorkBufferTc2(FInd + VSBar3.Value)
                 End Select
-                Wrk1 = PELROTEC.BSCStart.TxtObj.TxtDspSub(Wrk1, Wrk2, SW)
+                Wrk1 = PELROTEC.ZALBEFENStart.TxtObj.TxtDspSub(Wrk1, Wrk2, SW)
 
             Case 2
                 Select Case FNam
@@ -84,7 +84,7 @@ Partial Public Class BalanceDisplayForm
                     Case "Tc2"
                         Wrk1 = TxtTc2(FInd).Text()
                 End Select
-                Wrk1 = PELROTEC.BSCStart.TxtObj.TxtBufSub(Wrk1, Wrk2)
+                Wrk1 = PELROTEC.ZALBEFENStart.TxtObj.TxtBufSub(Wrk1, Wrk2)
 
         End Select
 
@@ -374,11 +374,11 @@ Partial Public Class BalanceDisplayForm
                     Case 8
                         'データ再読込
                         Call DAT_GET(JikenKey2, JikenKey3)
-                        Call PELROTEC.CommonHelpers.Focus_Set(TxtTa0(0))
+                        Call PELROTEC.BSCSHR.Focus_Set(TxtTa0(0))
 
                     Case 11
                         '取消
-                        If PELROTEC.BSCStart.appSettings.DebugMode = False Then
+                        If PELROTEC.ZALBEFENStart.appSettings.DebugMode = False Then
                             RUNEXENM = "TOTJB01.EXE"
                         Else
                             RUNEXENM = ""

@@ -73,7 +73,7 @@ Partial Public Class BalanceDisplayForm
             WrkFNO = "000000110001"                                   '2005/6/30変更
         End If
         ' Any AccKbn other than 0 turns off the first three keys.
-        If PELROTEC.BSCStart.ExeArgument.AccKbn <> 0 Then                                           '実行以外は、前後次無し
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn <> 0 Then                                           '実行以外は、前後次無し
             ' The Mid statement overwrites characters 1 to 3 in place, so "101000111001" becomes
             ' "000000111001". It runs after the NENJI_KEY override, so both rules can apply
             ' together.
@@ -188,7 +188,7 @@ Partial Public Class BalanceDisplayForm
         Next
 
         '単価、数量取得用カーソル作成
-        Using cn As New SQLiteConnection(PELROTEC.BSCStart.GetConnectionString)
+        Using cn As New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString)
             cn.Open()
             Using com As SQLiteCommand = cn.CreateCommand
                 LblDpA(0).Text = RyoukinControl1.HousyuNM
@@ -197,22 +197,22 @@ Partial Public Class BalanceDisplayForm
 
                 SelSql = ""
                 SelSql &= ControlChars.CrLf & "SELECT "
-                SelSql &= ControlChars.CrLf & "   IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 0) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 0) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 1) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 1) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 2) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 2) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 3) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 3) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 4) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 4) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 6) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 6) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 7) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 7) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 8) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 8) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 9) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 9) & "'"
-                SelSql &= ControlChars.CrLf & "  FROM " & PELROTEC.CommonHelpers.FILTBL(PELROTEC.CommonHelpers.JB04)
-                SelSql &= ControlChars.CrLf & " WHERE " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 0) & " = @JikenKey0"
-                SelSql &= ControlChars.CrLf & "   AND " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 1) & " = @JikenKey1"
-                SelSql &= ControlChars.CrLf & "   AND " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 2) & " = @rcvKey2"
-                SelSql &= ControlChars.CrLf & "   AND " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 3) & " = @rcvKey3"
-                SelSql &= ControlChars.CrLf & " ORDER BY " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 4) & " , " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5)
+                SelSql &= ControlChars.CrLf & "   IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 0) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 0) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 1) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 1) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 2) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 2) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 3) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 3) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 4) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 4) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 6) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 6) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 7) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 7) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 8) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 8) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 9) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 9) & "'"
+                SelSql &= ControlChars.CrLf & "  FROM " & PELROTEC.BSCSHR.FILTBL(PELROTEC.BSCSHR.JB04)
+                SelSql &= ControlChars.CrLf & " WHERE " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 0) & " = @JikenKey0"
+                SelSql &= ControlChars.CrLf & "   AND " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 1) & " = @JikenKey1"
+                SelSql &= ControlChars.CrLf & "   AND " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 2) & " = @rcvKey2"
+                SelSql &= ControlChars.CrLf & "   AND " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 3) & " = @rcvKey3"
+                SelSql &= ControlChars.CrLf & " ORDER BY " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 4) & " , " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5)
 
                 com.CommandText = SelSql
                 ' Keys that are Nothing are bound as empty strings, so the query still runs with
@@ -231,31 +231,31 @@ Partial Public Class BalanceDisplayForm
                             ' Column 4 picks the group: 0 fills Ta, 1 fills Tb and 2 fills Tc. Any
                             ' other value is skipped. A null comes back as '' and Val reads that
                             ' as 0, so it lands in the cash group.
-                            If Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 4))) = 0 Then
+                            If Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 4))) = 0 Then
                                 ' Column 5 is used directly as the buffer index. A stored value
                                 ' outside the buffer bounds raises IndexOutOfRangeException and
                                 ' stops the load.
-                                WorkBufferTa0(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5)))) = Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 6)))
-                                WorkBufferTa1(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5)))) = Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 7)))
+                                WorkBufferTa0(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5)))) = Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 6)))
+                                WorkBufferTa1(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5)))) = Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 7)))
 
                                 '2022/07/06 税率対応
-                                WorkBufferTa2(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5)))) = Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 8)))
+                                WorkBufferTa2(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5)))) = Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 8)))
 
                             End If
-                            If Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 4))) = 1 Then
-                                WorkBufferTb0(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5)))) = Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 6)))
-                                WorkBufferTb1(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5)))) = Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 7)))
+                            If Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 4))) = 1 Then
+                                WorkBufferTb0(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5)))) = Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 6)))
+                                WorkBufferTb1(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5)))) = Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 7)))
 
                                 '2022/07/06 税率対応
-                                WorkBufferTb2(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5)))) = Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 8)))
+                                WorkBufferTb2(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5)))) = Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 8)))
 
                             End If
-                            If Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 4))) = 2 Then
-                                WorkBufferTc0(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5)))) = Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 6)))
-                                WorkBufferTc1(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5)))) = Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 7)))
+                            If Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 4))) = 2 Then
+                                WorkBufferTc0(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5)))) = Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 6)))
+                                WorkBufferTc1(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5)))) = Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 7)))
 
                                 '2022/07/06 税率対応
-                                WorkBufferTc2(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 5)))) = Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 8)))
+                                WorkBufferTc2(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 5)))) = Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 8)))
 
                             End If
 
@@ -274,7 +274,7 @@ Partial Public Class BalanceDisplayForm
 
         ' This must come after the reader block. AccKbn = 2 forces ProcessKind to 2 whether or not
         ' rows were found.
-        If PELROTEC.BSCStart.ExeArgument.AccKbn = 2 Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn = 2 Then
             ProcessKind = 2
         End If
 
@@ -324,23 +324,23 @@ Partial Public Class BalanceDisplayForm
         WrkPrice0 = 0
         WrkPrice1 = 0
         WrkPrice2 = 0
-        Using cn As New SQLiteConnection(PELROTEC.BSCStart.GetConnectionString)
+        Using cn As New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString)
             cn.Open()
             Using com As SQLiteCommand = cn.CreateCommand
 
                 SelSql = ""
                 SelSql &= ControlChars.CrLf & "SELECT "
-                SelSql &= ControlChars.CrLf & "   IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 0) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 0) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 1) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 1) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 2) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 2) & "'"
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 3) & ",'') AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 3) & "'"
+                SelSql &= ControlChars.CrLf & "   IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 0) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 0) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 1) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 1) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 2) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 2) & "'"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 3) & ",'') AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 3) & "'"
                 ' A null amount is read as 0, not as ''.
-                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 4) & ",0) AS '" & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 4) & "'"
-                SelSql &= ControlChars.CrLf & "  FROM " & PELROTEC.CommonHelpers.FILTBL(PELROTEC.CommonHelpers.MTNK)
-                SelSql &= ControlChars.CrLf & "  WHERE " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 0) & " = @rcvKey2"
+                SelSql &= ControlChars.CrLf & "  ,IFNULL(" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 4) & ",0) AS '" & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 4) & "'"
+                SelSql &= ControlChars.CrLf & "  FROM " & PELROTEC.BSCSHR.FILTBL(PELROTEC.BSCSHR.MTNK)
+                SelSql &= ControlChars.CrLf & "  WHERE " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 0) & " = @rcvKey2"
                 ' Only rows whose column 1 is '2' are read.
-                SelSql &= ControlChars.CrLf & "    AND " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 1) & " = '2'"
-                SelSql &= ControlChars.CrLf & "  ORDER BY " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 0) & "," & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 1) & "," & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 2)
+                SelSql &= ControlChars.CrLf & "    AND " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 1) & " = '2'"
+                SelSql &= ControlChars.CrLf & "  ORDER BY " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 0) & "," & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 1) & "," & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 2)
 
                 com.CommandText = SelSql
                 com.Parameters.AddWithValue("@rcvKey2", If(rcvKey2, ""))
@@ -348,7 +348,7 @@ Partial Public Class BalanceDisplayForm
                     If readerA.HasRows Then
                         Do While readerA.Read()
                             '2022/07/06 税率対応
-                            Select Case readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 2))
+                            Select Case readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 2))
                                 ' Column 2 picks the target: "01" sets WrkPrice0, "02" sets
                                 ' WrkPrice1 and "03" sets WrkPrice2. Other codes are ignored. When
                                 ' a code appears more than once, the last row read wins.
@@ -357,11 +357,11 @@ Partial Public Class BalanceDisplayForm
                                     ' with halves going to the even neighbour. So 10.5 becomes 10
                                     ' and 11.5 becomes 12. A value outside the Long range raises
                                     ' OverflowException.
-                                    WrkPrice0 = CLng(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 4))))
+                                    WrkPrice0 = CLng(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 4))))
                                 Case "02"
-                                    WrkPrice1 = CLng(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 4))))
+                                    WrkPrice1 = CLng(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 4))))
                                 Case "03"
-                                    WrkPrice2 = CLng(Val(readerA(PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.MTNK, 4))))
+                                    WrkPrice2 = CLng(Val(readerA(PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.MTNK, 4))))
                             End Select
                         Loop
                     End If

@@ -48,16 +48,16 @@ Partial Public Class BalanceDisplayForm
                 ' The wait cursor is set back to the default only at the end of this branch.
                 System.Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
 
-                Using cn = New SQLiteConnection(PELROTEC.BSCStart.GetConnectionString())
+                Using cn = New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString())
                     cn.Open()
                     Using cm As SQLiteCommand = cn.CreateCommand()
                         '削除
                         WrkSQL = "DELETE "
-                        WrkSQL += "  FROM " & PELROTEC.CommonHelpers.FILTBL(PELROTEC.CommonHelpers.JB04)
-                        WrkSQL += " WHERE " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 0) & " = @JikenKey0"
-                        WrkSQL += " AND " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 1) & " = @JikenKey1"
-                        WrkSQL += " AND " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 2) & " = @rcvKey2"
-                        WrkSQL += " AND " & PELROTEC.CommonHelpers.FILITM(PELROTEC.CommonHelpers.JB04, 3) & " = @rcvKey3"
+                        WrkSQL += "  FROM " & PELROTEC.BSCSHR.FILTBL(PELROTEC.BSCSHR.JB04)
+                        WrkSQL += " WHERE " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 0) & " = @JikenKey0"
+                        WrkSQL += " AND " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 1) & " = @JikenKey1"
+                        WrkSQL += " AND " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 2) & " = @rcvKey2"
+                        WrkSQL += " AND " & PELROTEC.BSCSHR.FILITM(PELROTEC.BSCSHR.JB04, 3) & " = @rcvKey3"
 
                         cm.CommandText = WrkSQL
                         cm.Parameters.AddWithValue("@JikenKey0", JikenKey0)
@@ -76,90 +76,90 @@ Partial Public Class BalanceDisplayForm
                             ' The arrays are reallocated for each row so that no flag or value
                             ' from the previous row carries into this one. The size comes from the
                             ' table definition for JB04.
-                            ReDim PELROTEC.CommonHelpers.ADOSTR(PELROTEC.CommonHelpers.DEFTBL(2, PELROTEC.CommonHelpers.JB04))
-                            ReDim PELROTEC.CommonHelpers.ADOFLG(PELROTEC.CommonHelpers.DEFTBL(2, PELROTEC.CommonHelpers.JB04))
+                            ReDim PELROTEC.BSCSHR.ADOSTR(PELROTEC.BSCSHR.DEFTBL(2, PELROTEC.BSCSHR.JB04))
+                            ReDim PELROTEC.BSCSHR.ADOFLG(PELROTEC.BSCSHR.DEFTBL(2, PELROTEC.BSCSHR.JB04))
                             ' Entries 0 to 3 carry the same four keys the delete matched on,
                             ' flagged -1. Entry 4 is the panel ("0" Ta, "1" Tb, "2" Tc). Entry 5
                             ' is the row as two digits, so row 7 becomes "07".
-                            PELROTEC.CommonHelpers.ADOFLG(0) = -1 : PELROTEC.CommonHelpers.ADOSTR(0) = JikenKey0
-                            PELROTEC.CommonHelpers.ADOFLG(1) = -1 : PELROTEC.CommonHelpers.ADOSTR(1) = JikenKey1
-                            PELROTEC.CommonHelpers.ADOFLG(2) = -1 : PELROTEC.CommonHelpers.ADOSTR(2) = rcvKey2
-                            PELROTEC.CommonHelpers.ADOFLG(3) = -1 : PELROTEC.CommonHelpers.ADOSTR(3) = rcvKey3
-                            PELROTEC.CommonHelpers.ADOFLG(4) = -1 : PELROTEC.CommonHelpers.ADOSTR(4) = "0"
-                            PELROTEC.CommonHelpers.ADOFLG(5) = -1 : PELROTEC.CommonHelpers.ADOSTR(5) = Format(J, "00")
+                            PELROTEC.BSCSHR.ADOFLG(0) = -1 : PELROTEC.BSCSHR.ADOSTR(0) = JikenKey0
+                            PELROTEC.BSCSHR.ADOFLG(1) = -1 : PELROTEC.BSCSHR.ADOSTR(1) = JikenKey1
+                            PELROTEC.BSCSHR.ADOFLG(2) = -1 : PELROTEC.BSCSHR.ADOSTR(2) = rcvKey2
+                            PELROTEC.BSCSHR.ADOFLG(3) = -1 : PELROTEC.BSCSHR.ADOSTR(3) = rcvKey3
+                            PELROTEC.BSCSHR.ADOFLG(4) = -1 : PELROTEC.BSCSHR.ADOSTR(4) = "0"
+                            PELROTEC.BSCSHR.ADOFLG(5) = -1 : PELROTEC.BSCSHR.ADOSTR(5) = Format(J, "00")
                             ' Entries 6 to 9 hold the three column values and their computed
                             ' amount, all flagged 1.
-                            PELROTEC.CommonHelpers.ADOFLG(6) = 1 : PELROTEC.CommonHelpers.ADOSTR(6) = WorkBufferTa0(J)
-                            PELROTEC.CommonHelpers.ADOFLG(7) = 1 : PELROTEC.CommonHelpers.ADOSTR(7) = WorkBufferTa1(J)
-                            PELROTEC.CommonHelpers.ADOFLG(8) = 1 : PELROTEC.CommonHelpers.ADOSTR(8) = WorkBufferTa2(J)
-                            knzK = PELROTEC.BscToti.KingakuCalcFnc(WorkBufferTa0(J), WorkBufferTa1(J), WorkBufferTa2(J))
-                            PELROTEC.CommonHelpers.ADOFLG(9) = 1 : PELROTEC.CommonHelpers.ADOSTR(9) = knzK
+                            PELROTEC.BSCSHR.ADOFLG(6) = 1 : PELROTEC.BSCSHR.ADOSTR(6) = WorkBufferTa0(J)
+                            PELROTEC.BSCSHR.ADOFLG(7) = 1 : PELROTEC.BSCSHR.ADOSTR(7) = WorkBufferTa1(J)
+                            PELROTEC.BSCSHR.ADOFLG(8) = 1 : PELROTEC.BSCSHR.ADOSTR(8) = WorkBufferTa2(J)
+                            knzK = PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkBufferTa0(J), WorkBufferTa1(J), WorkBufferTa2(J))
+                            PELROTEC.BSCSHR.ADOFLG(9) = 1 : PELROTEC.BSCSHR.ADOSTR(9) = knzK
                             knztk = knztk + knzK
-                            Call PELROTEC.BSCStart.ADO_UPD(PELROTEC.CommonHelpers.JB04)
+                            Call PELROTEC.ZALBEFENStart.ADO_UPD(PELROTEC.BSCSHR.JB04)
                         End If
                     End If
                 Next
                 For J = 0 To MaxRows
                     If Integer.TryParse(WorkBufferTb0(J), BASKEY0) Then
                         If BASKEY0 <> 0 Then
-                            ReDim PELROTEC.CommonHelpers.ADOSTR(PELROTEC.CommonHelpers.DEFTBL(2, PELROTEC.CommonHelpers.JB04))
-                            ReDim PELROTEC.CommonHelpers.ADOFLG(PELROTEC.CommonHelpers.DEFTBL(2, PELROTEC.CommonHelpers.JB04))
-                            PELROTEC.CommonHelpers.ADOFLG(0) = -1 : PELROTEC.CommonHelpers.ADOSTR(0) = JikenKey0
-                            PELROTEC.CommonHelpers.ADOFLG(1) = -1 : PELROTEC.CommonHelpers.ADOSTR(1) = JikenKey1
-                            PELROTEC.CommonHelpers.ADOFLG(2) = -1 : PELROTEC.CommonHelpers.ADOSTR(2) = rcvKey2
-                            PELROTEC.CommonHelpers.ADOFLG(3) = -1 : PELROTEC.CommonHelpers.ADOSTR(3) = rcvKey3
-                            PELROTEC.CommonHelpers.ADOFLG(4) = -1 : PELROTEC.CommonHelpers.ADOSTR(4) = "1"
-                            PELROTEC.CommonHelpers.ADOFLG(5) = -1 : PELROTEC.CommonHelpers.ADOSTR(5) = Format(J, "00")
-                            PELROTEC.CommonHelpers.ADOFLG(6) = 1 : PELROTEC.CommonHelpers.ADOSTR(6) = WorkBufferTb0(J)
-                            PELROTEC.CommonHelpers.ADOFLG(7) = 1 : PELROTEC.CommonHelpers.ADOSTR(7) = WorkBufferTb1(J)
-                            PELROTEC.CommonHelpers.ADOFLG(8) = 1 : PELROTEC.CommonHelpers.ADOSTR(8) = WorkBufferTb2(J)
-                            knzK = PELROTEC.BscToti.KingakuCalcFnc(WorkBufferTb0(J), WorkBufferTb1(J), WorkBufferTb2(J))
-                            PELROTEC.CommonHelpers.ADOFLG(9) = 1 : PELROTEC.CommonHelpers.ADOSTR(9) = knzK
+                            ReDim PELROTEC.BSCSHR.ADOSTR(PELROTEC.BSCSHR.DEFTBL(2, PELROTEC.BSCSHR.JB04))
+                            ReDim PELROTEC.BSCSHR.ADOFLG(PELROTEC.BSCSHR.DEFTBL(2, PELROTEC.BSCSHR.JB04))
+                            PELROTEC.BSCSHR.ADOFLG(0) = -1 : PELROTEC.BSCSHR.ADOSTR(0) = JikenKey0
+                            PELROTEC.BSCSHR.ADOFLG(1) = -1 : PELROTEC.BSCSHR.ADOSTR(1) = JikenKey1
+                            PELROTEC.BSCSHR.ADOFLG(2) = -1 : PELROTEC.BSCSHR.ADOSTR(2) = rcvKey2
+                            PELROTEC.BSCSHR.ADOFLG(3) = -1 : PELROTEC.BSCSHR.ADOSTR(3) = rcvKey3
+                            PELROTEC.BSCSHR.ADOFLG(4) = -1 : PELROTEC.BSCSHR.ADOSTR(4) = "1"
+                            PELROTEC.BSCSHR.ADOFLG(5) = -1 : PELROTEC.BSCSHR.ADOSTR(5) = Format(J, "00")
+                            PELROTEC.BSCSHR.ADOFLG(6) = 1 : PELROTEC.BSCSHR.ADOSTR(6) = WorkBufferTb0(J)
+                            PELROTEC.BSCSHR.ADOFLG(7) = 1 : PELROTEC.BSCSHR.ADOSTR(7) = WorkBufferTb1(J)
+                            PELROTEC.BSCSHR.ADOFLG(8) = 1 : PELROTEC.BSCSHR.ADOSTR(8) = WorkBufferTb2(J)
+                            knzK = PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkBufferTb0(J), WorkBufferTb1(J), WorkBufferTb2(J))
+                            PELROTEC.BSCSHR.ADOFLG(9) = 1 : PELROTEC.BSCSHR.ADOSTR(9) = knzK
                             knztk += knzK
-                            Call PELROTEC.BSCStart.ADO_UPD(PELROTEC.CommonHelpers.JB04)
+                            Call PELROTEC.ZALBEFENStart.ADO_UPD(PELROTEC.BSCSHR.JB04)
                         End If
                     End If
                 Next
                 For J = 0 To MaxRows
                     If Integer.TryParse(WorkBufferTc0(J), BASKEY0) Then
                         If BASKEY0 <> 0 Then
-                            ReDim PELROTEC.CommonHelpers.ADOSTR(PELROTEC.CommonHelpers.DEFTBL(2, PELROTEC.CommonHelpers.JB04))
-                            ReDim PELROTEC.CommonHelpers.ADOFLG(PELROTEC.CommonHelpers.DEFTBL(2, PELROTEC.CommonHelpers.JB04))
-                            PELROTEC.CommonHelpers.ADOFLG(0) = -1 : PELROTEC.CommonHelpers.ADOSTR(0) = JikenKey0
-                            PELROTEC.CommonHelpers.ADOFLG(1) = -1 : PELROTEC.CommonHelpers.ADOSTR(1) = JikenKey1
-                            PELROTEC.CommonHelpers.ADOFLG(2) = -1 : PELROTEC.CommonHelpers.ADOSTR(2) = rcvKey2
-                            PELROTEC.CommonHelpers.ADOFLG(3) = -1 : PELROTEC.CommonHelpers.ADOSTR(3) = rcvKey3
-                            PELROTEC.CommonHelpers.ADOFLG(4) = -1 : PELROTEC.CommonHelpers.ADOSTR(4) = "2"
-                            PELROTEC.CommonHelpers.ADOFLG(5) = -1 : PELROTEC.CommonHelpers.ADOSTR(5) = Format(J, "00")
-                            PELROTEC.CommonHelpers.ADOFLG(6) = 1 : PELROTEC.CommonHelpers.ADOSTR(6) = WorkBufferTc0(J)
-                            PELROTEC.CommonHelpers.ADOFLG(7) = 1 : PELROTEC.CommonHelpers.ADOSTR(7) = WorkBufferTc1(J)
-                            PELROTEC.CommonHelpers.ADOFLG(8) = 1 : PELROTEC.CommonHelpers.ADOSTR(8) = WorkBufferTc2(J)
-                            knzK = PELROTEC.BscToti.KingakuCalcFnc(WorkBufferTc0(J), WorkBufferTc1(J), WorkBufferTc2(J))
-                            PELROTEC.CommonHelpers.ADOFLG(9) = 1 : PELROTEC.CommonHelpers.ADOSTR(9) = knzK
+                            ReDim PELROTEC.BSCSHR.ADOSTR(PELROTEC.BSCSHR.DEFTBL(2, PELROTEC.BSCSHR.JB04))
+                            ReDim PELROTEC.BSCSHR.ADOFLG(PELROTEC.BSCSHR.DEFTBL(2, PELROTEC.BSCSHR.JB04))
+                            PELROTEC.BSCSHR.ADOFLG(0) = -1 : PELROTEC.BSCSHR.ADOSTR(0) = JikenKey0
+                            PELROTEC.BSCSHR.ADOFLG(1) = -1 : PELROTEC.BSCSHR.ADOSTR(1) = JikenKey1
+                            PELROTEC.BSCSHR.ADOFLG(2) = -1 : PELROTEC.BSCSHR.ADOSTR(2) = rcvKey2
+                            PELROTEC.BSCSHR.ADOFLG(3) = -1 : PELROTEC.BSCSHR.ADOSTR(3) = rcvKey3
+                            PELROTEC.BSCSHR.ADOFLG(4) = -1 : PELROTEC.BSCSHR.ADOSTR(4) = "2"
+                            PELROTEC.BSCSHR.ADOFLG(5) = -1 : PELROTEC.BSCSHR.ADOSTR(5) = Format(J, "00")
+                            PELROTEC.BSCSHR.ADOFLG(6) = 1 : PELROTEC.BSCSHR.ADOSTR(6) = WorkBufferTc0(J)
+                            PELROTEC.BSCSHR.ADOFLG(7) = 1 : PELROTEC.BSCSHR.ADOSTR(7) = WorkBufferTc1(J)
+                            PELROTEC.BSCSHR.ADOFLG(8) = 1 : PELROTEC.BSCSHR.ADOSTR(8) = WorkBufferTc2(J)
+                            knzK = PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkBufferTc0(J), WorkBufferTc1(J), WorkBufferTc2(J))
+                            PELROTEC.BSCSHR.ADOFLG(9) = 1 : PELROTEC.BSCSHR.ADOSTR(9) = knzK
                             knztk += knzK
-                            Call PELROTEC.BSCStart.ADO_UPD(PELROTEC.CommonHelpers.JB04)
+                            Call PELROTEC.ZALBEFENStart.ADO_UPD(PELROTEC.BSCSHR.JB04)
                         End If
                     End If
                 Next
 
                 ' ReDim without Preserve clears both arrays, so only the four keys and the one
                 ' total column carry values into the summary update.
-                ReDim PELROTEC.CommonHelpers.ADOSTR(PELROTEC.CommonHelpers.DEFTBL(2, PELROTEC.CommonHelpers.JB01))
-                ReDim PELROTEC.CommonHelpers.ADOFLG(PELROTEC.CommonHelpers.DEFTBL(2, PELROTEC.CommonHelpers.JB01))
+                ReDim PELROTEC.BSCSHR.ADOSTR(PELROTEC.BSCSHR.DEFTBL(2, PELROTEC.BSCSHR.JB01))
+                ReDim PELROTEC.BSCSHR.ADOFLG(PELROTEC.BSCSHR.DEFTBL(2, PELROTEC.BSCSHR.JB01))
 
-                PELROTEC.CommonHelpers.ADOFLG(0) = -1 : PELROTEC.CommonHelpers.ADOSTR(0) = JikenKey0
-                PELROTEC.CommonHelpers.ADOFLG(1) = -1 : PELROTEC.CommonHelpers.ADOSTR(1) = JikenKey1
-                PELROTEC.CommonHelpers.ADOFLG(2) = -1 : PELROTEC.CommonHelpers.ADOSTR(2) = rcvKey2
-                PELROTEC.CommonHelpers.ADOFLG(3) = -1 : PELROTEC.CommonHelpers.ADOSTR(3) = rcvKey3
+                PELROTEC.BSCSHR.ADOFLG(0) = -1 : PELROTEC.BSCSHR.ADOSTR(0) = JikenKey0
+                PELROTEC.BSCSHR.ADOFLG(1) = -1 : PELROTEC.BSCSHR.ADOSTR(1) = JikenKey1
+                PELROTEC.BSCSHR.ADOFLG(2) = -1 : PELROTEC.BSCSHR.ADOSTR(2) = rcvKey2
+                PELROTEC.BSCSHR.ADOFLG(3) = -1 : PELROTEC.BSCSHR.ADOSTR(3) = rcvKey3
 
                 ' The summary column that gets the total depends on rcvKey2: column 13 when it is
                 ' "0", column 12 otherwise. Only one of the two is flagged on each save.
                 If rcvKey2 = "0" Then
-                    PELROTEC.CommonHelpers.ADOFLG(13) = 1 : PELROTEC.CommonHelpers.ADOSTR(13) = knztk
+                    PELROTEC.BSCSHR.ADOFLG(13) = 1 : PELROTEC.BSCSHR.ADOSTR(13) = knztk
                 Else
-                    PELROTEC.CommonHelpers.ADOFLG(12) = 1 : PELROTEC.CommonHelpers.ADOSTR(12) = knztk
+                    PELROTEC.BSCSHR.ADOFLG(12) = 1 : PELROTEC.BSCSHR.ADOSTR(12) = knztk
                 End If
-                Call PELROTEC.BSCStart.ADO_UPD(PELROTEC.CommonHelpers.JB01)
+                Call PELROTEC.ZALBEFENStart.ADO_UPD(PELROTEC.BSCSHR.JB01)
 
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 
@@ -183,12 +183,12 @@ Partial Public Class BalanceDisplayForm
                         If Mid(_focusName, 1, 2) = "Ta" Then
                             If CheckTable(0) = 0 Then
                                 If _focusIndex > 0 Then
-                                    Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTa1(_focusIndex - 1))
+                                    Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTa1(_focusIndex - 1))
                                 Else
                                     ' The absolute row is _focusIndex plus the scroll value. At
                                     ' row 0 focus stays on the first field.
                                     If _focusIndex + VSBar1.Value = 0 Then
-                                        Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTa0(0))
+                                        Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTa0(0))
                                     Else
                                         ' Changing the value fires VSBar1_ValueChanged, which
                                         ' refills the rows and refocuses the same visible index.
@@ -197,10 +197,10 @@ Partial Public Class BalanceDisplayForm
                                         VSBar1.Value = VSBar1.Value - 1
                                         If TxtTa0(_focusIndex).Focused = True Then
                                             Call TxtSetSub(_focusName, _focusIndex, 0)
-                                            Call PELROTEC.CommonHelpers.Sel_Set(Me.TxtTa0(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Sel_Set(Me.TxtTa0(_focusIndex))
                                             TxtTa0(_focusIndex).Tag = True
                                         Else
-                                            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTa0(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTa0(_focusIndex))
                                         End If
                                     End If
                                 End If
@@ -212,20 +212,20 @@ Partial Public Class BalanceDisplayForm
                                 ' At absolute row MaxRows (20), a next-row move leaves the panel
                                 ' for the first field of Tb.
                                 If _focusIndex + VSBar1.Value = MaxRows Then
-                                    Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTb0(0))
+                                    Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTb0(0))
                                 Else
                                     ' Visible indexes run 0 to 4. From 4 the panel scrolls one row
                                     ' instead.
                                     If _focusIndex < 4 Then
-                                        Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTa0(_focusIndex + 1))
+                                        Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTa0(_focusIndex + 1))
                                     Else
                                         VSBar1.Value = VSBar1.Value + 1
                                         If TxtTa0(_focusIndex).Focused = True Then
                                             Call TxtSetSub(_focusName, _focusIndex, 0)
-                                            Call PELROTEC.CommonHelpers.Sel_Set(Me.TxtTa0(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Sel_Set(Me.TxtTa0(_focusIndex))
                                             TxtTa0(_focusIndex).Tag = True
                                         Else
-                                            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTa0(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTa0(_focusIndex))
                                         End If
                                     End If
                                 End If
@@ -238,7 +238,7 @@ Partial Public Class BalanceDisplayForm
                         If Mid(_focusName, 1, 2) = "Tb" Then
                             If CheckTable(1) = 0 Then
                                 If _focusIndex > 0 Then
-                                    Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTb1(_focusIndex - 1))
+                                    Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTb1(_focusIndex - 1))
                                 Else
                                     ' From the top of Tb, focus returns to Ta at the lowest
                                     ' visible row, searched from 4 down to 1, whose first column
@@ -248,19 +248,19 @@ Partial Public Class BalanceDisplayForm
                                         Dim IX As Integer
                                         For IX = 4 To 1 Step -1
                                             If WorkBufferTa0(IX + VSBar1.Value) <> 0 Then
-                                                Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTa1(IX))
+                                                Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTa1(IX))
                                                 Exit Sub
                                             End If
                                         Next
-                                        Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTa1(0))
+                                        Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTa1(0))
                                     Else
                                         VSBar2.Value = VSBar2.Value - 1
                                         If TxtTb0(_focusIndex).Focused = True Then
                                             Call TxtSetSub(_focusName, _focusIndex, 0)
-                                            Call PELROTEC.CommonHelpers.Sel_Set(Me.TxtTb0(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Sel_Set(Me.TxtTb0(_focusIndex))
                                             TxtTb0(_focusIndex).Tag = True
                                         Else
-                                            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTb1(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTb1(_focusIndex))
                                         End If
                                     End If
                                 End If
@@ -270,18 +270,18 @@ Partial Public Class BalanceDisplayForm
                         If Mid(_focusName, 1, 2) = "Tb" Then
                             If CheckTable(1) = 0 Then
                                 If _focusIndex + VSBar2.Value = MaxRows Then
-                                    Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTc0(0))
+                                    Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTc0(0))
                                 Else
                                     If _focusIndex < 4 Then
-                                        Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTb0(_focusIndex + 1))
+                                        Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTb0(_focusIndex + 1))
                                     Else
                                         VSBar2.Value = VSBar2.Value + 1
                                         If TxtTb0(_focusIndex).Focused = True Then
                                             Call TxtSetSub(_focusName, _focusIndex, 0)
-                                            Call PELROTEC.CommonHelpers.Sel_Set(Me.TxtTb0(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Sel_Set(Me.TxtTb0(_focusIndex))
                                             TxtTb0(_focusIndex).Tag = True
                                         Else
-                                            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTb0(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTb0(_focusIndex))
                                         End If
                                     End If
                                 End If
@@ -294,7 +294,7 @@ Partial Public Class BalanceDisplayForm
                         If Mid(_focusName, 1, 2) = "Tc" Then
                             If CheckTable(2) = 0 Then
                                 If _focusIndex > 0 Then
-                                    Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTc1(_focusIndex - 1))
+                                    Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTc1(_focusIndex - 1))
                                 Else
                                     ' From the top of Tc, focus returns to Tb in the same way as
                                     ' from Tb to Ta.
@@ -302,19 +302,19 @@ Partial Public Class BalanceDisplayForm
                                         Dim IX As Integer
                                         For IX = 4 To 1 Step -1
                                             If WorkBufferTb0(IX + VSBar2.Value) <> 0 Then
-                                                Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTb1(IX))
+                                                Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTb1(IX))
                                                 Exit Sub
                                             End If
                                         Next
-                                        Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTb1(0))
+                                        Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTb1(0))
                                     Else
                                         VSBar3.Value = VSBar3.Value - 1
                                         If TxtTc0(_focusIndex).Focused = True Then
                                             Call TxtSetSub(_focusName, _focusIndex, 0)
-                                            Call PELROTEC.CommonHelpers.Sel_Set(Me.TxtTc0(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Sel_Set(Me.TxtTc0(_focusIndex))
                                             TxtTc0(_focusIndex).Tag = True
                                         Else
-                                            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTc0(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTc0(_focusIndex))
                                         End If
                                     End If
                                 End If
@@ -325,18 +325,18 @@ Partial Public Class BalanceDisplayForm
                             If CheckTable(2) = 0 Then
                                 If _focusIndex + VSBar3.Value = MaxRows Then
                                     ' After the last row of Tc focus goes to ConfirmTextBox.
-                                    Call PELROTEC.CommonHelpers.Focus_Set(Me.ConfirmTextBox)
+                                    Call PELROTEC.BSCSHR.Focus_Set(Me.ConfirmTextBox)
                                 Else
                                     If _focusIndex < 4 Then
-                                        Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTc0(_focusIndex + 1))
+                                        Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTc0(_focusIndex + 1))
                                     Else
                                         VSBar3.Value = VSBar3.Value + 1
                                         If TxtTc0(_focusIndex).Focused = True Then
                                             Call TxtSetSub(_focusName, _focusIndex, 0)
-                                            Call PELROTEC.CommonHelpers.Sel_Set(Me.TxtTc0(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Sel_Set(Me.TxtTc0(_focusIndex))
                                             TxtTc0(_focusIndex).Tag = True
                                         Else
-                                            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTc0(_focusIndex))
+                                            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTc0(_focusIndex))
                                         End If
                                     End If
                                 End If
@@ -354,30 +354,30 @@ Partial Public Class BalanceDisplayForm
         ' Focus is parked on CursorTextBox so no row field holds focus while the rows are
         ' refilled. It then returns to the same visible index, or to row 0 when the focused field
         ' was in another panel. The data under the cursor therefore shifts by one row.
-        Call PELROTEC.CommonHelpers.Focus_Set(Me.CursorTextBox)
+        Call PELROTEC.BSCSHR.Focus_Set(Me.CursorTextBox)
         Call UpdateRowDisplay(0)
         If Mid(_focusName, 1, 2) <> "Ta" Then
-            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTa0(0))
+            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTa0(0))
         Else
-            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTa0(_focusIndex))
+            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTa0(_focusIndex))
         End If
     End Sub
     Private Sub VSBar2_ValueChanged(sender As Object, e As EventArgs) Handles VSBar2.ValueChanged
-        Call PELROTEC.CommonHelpers.Focus_Set(Me.CursorTextBox)
+        Call PELROTEC.BSCSHR.Focus_Set(Me.CursorTextBox)
         Call UpdateRowDisplay(1)
         If Mid(_focusName, 1, 2) <> "Tb" Then
-            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTb0(0))
+            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTb0(0))
         Else
-            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTb0(_focusIndex))
+            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTb0(_focusIndex))
         End If
     End Sub
     Private Sub VSBar3_ValueChanged(sender As Object, e As EventArgs) Handles VSBar3.ValueChanged
-        Call PELROTEC.CommonHelpers.Focus_Set(Me.CursorTextBox)
+        Call PELROTEC.BSCSHR.Focus_Set(Me.CursorTextBox)
         Call UpdateRowDisplay(2)
         If Mid(_focusName, 1, 2) <> "Tc" Then
-            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTc0(0))
+            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTc0(0))
         Else
-            Call PELROTEC.CommonHelpers.Focus_Set(Me.TxtTc0(_focusIndex))
+            Call PELROTEC.BSCSHR.Focus_Set(Me.TxtTc0(_focusIndex))
         End If
     End Sub
 #End Region

@@ -1,6 +1,6 @@
 Imports System.Runtime.InteropServices
-Imports PELROTEC.BscToti
-Imports PELROTEC.CommonHelpers
+Imports PELROTEC.ZalbefenToti
+Imports PELROTEC.BSCSHR
 Imports PELROTEC.BSCXCL
 
 Partial Public Class BalanceDisplayForm

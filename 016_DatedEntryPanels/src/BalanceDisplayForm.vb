@@ -1,4 +1,4 @@
-Imports PELROTEC.CommonHelpers
+Imports PELROTEC.BSCSHR
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class BalanceDisplayForm

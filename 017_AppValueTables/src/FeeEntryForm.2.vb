@@ -251,21 +251,21 @@ Partial Public Class FeeEntryForm
     Private Sub Form_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         'コマンドライン分解
-        BSCStart.ArgsGenerate(System.Environment.CommandLine)
+        ZALBEFENStart.ArgsGenerate(System.Environment.CommandLine)
 
         'フォーカス処理イベント作成
         Call SetEvent(Me)
 
         'スタートアップ共通処理
-        If BSCStart.PG_StartUp(0) <> 0 Then
+        If ZALBEFENStart.PG_StartUp(0) <> 0 Then
             ' End stops the program here, so nothing after this point in Form_Load runs.
             Call End_Sub()
             End
         End If
         '実行元チェック
-        Dim ArgsExeName As String = BSCStart.ExeArgument.ExeName.Trim
-        If BSCStart.ExeArgument.ExeName.Trim.Equals("") Then    '変数が空白の場合
-            If Not BSCStart.appSettings.DebugMode Then
+        Dim ArgsExeName As String = ZALBEFENStart.ExeArgument.ExeName.Trim
+        If ZALBEFENStart.ExeArgument.ExeName.Trim.Equals("") Then    '変数が空白の場合
+            If Not ZALBEFENStart.appSettings.DebugMode Then
                 MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.Critical)
                 Call End_Sub()
                 End
@@ -278,13 +278,13 @@ Partial Public Class FeeEntryForm
             If ArgsExeName.StartsWith("TOTJB") Then
                 RUNEXENM = "TOTJB01"
             Else
-                If Not BSCStart.appSettings.DebugMode Then
+                If Not ZALBEFENStart.appSettings.DebugMode Then
                     MsgBox("このプログラムは正しく起動されていません。")
                     Call End_Sub()
                     End
                 Else
                     '起動元を本プログラムに設定する
-                    BSCStart.ExeArgument.PgName = "TOTJB05"
+                    ZALBEFENStart.ExeArgument.PgName = "TOTJB05"
                 End If
             End If
         End If
@@ -293,7 +293,7 @@ Partial Public Class FeeEntryForm
 
         ' In debug mode with an empty SendCode1, fixed keys are used instead of parsing, and
         ' NENJI_KEY stays 0.
-        If BSCStart.appSettings.DebugMode = True And BSCStart.ExeArgument.SendCode1 = "" Then
+        If ZALBEFENStart.appSettings.DebugMode = True And ZALBEFENStart.ExeArgument.SendCode1 = "" Then
             JikenKey0 = "2019"
             JikenKey1 = "01112"
             JikenKey2 = "0"
@@ -303,15 +303,15 @@ Partial Public Class FeeEntryForm
             ' SendCode1 is split by position: characters 1–4, 5–9, 10 and 11–12, e.g.
             ' "201901112008" gives "2019", "01112", "0" and "08". Mid returns a shorter or empty
             ' string when the code is short, without raising an error.
-            JikenKey0 = Mid(BSCStart.ExeArgument.SendCode1, 1, 4)
-            JikenKey1 = Mid(BSCStart.ExeArgument.SendCode1, 5, 5)
-            JikenKey2 = Mid(BSCStart.ExeArgument.SendCode1, 10, 1)
+            JikenKey0 = Mid(ZALBEFENStart.ExeArgument.SendCode1, 1, 4)
+            JikenKey1 = Mid(ZALBEFENStart.ExeArgument.SendCode1, 5, 5)
+            JikenKey2 = Mid(ZALBEFENStart.ExeArgument.SendCode1, 10, 1)
             ' FunctionKeyLastIndex is 11 and serves here as the Mid start position, so changing
             ' that constant also moves this two-character field.
-            JikenKey3 = Mid(BSCStart.ExeArgument.SendCode1, FunctionKeyLastIndex, 2)
+            JikenKey3 = Mid(ZALBEFENStart.ExeArgument.SendCode1, FunctionKeyLastIndex, 2)
             'キーコードの１桁をチェック（年次表示キー）
-            If BSCStart.ExeArgument.SendCode2 <> "" Then
-                keyBuffer = BSCStart.ExeArgument.SendCode2
+            If ZALBEFENStart.ExeArgument.SendCode2 <> "" Then
+                keyBuffer = ZALBEFENStart.ExeArgument.SendCode2
                 ' SendCode2 must hold an integer string; anything else makes Integer.Parse throw
                 ' inside Form_Load.
                 NENJI_KEY = Integer.Parse(keyBuffer)
@@ -329,7 +329,7 @@ Partial Public Class FeeEntryForm
         End If
 
         '事件タブページ生成
-        Call BscToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 0)
+        Call ZalbefenToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 0)
 
         '処理モード
         _paymentKind = 0
@@ -364,7 +364,7 @@ Partial Public Class FeeEntryForm
     Private Sub Form_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         'クローズ処理
-        BSCStart.FormClosingFunc(Me, RUNEXENM)
+        ZALBEFENStart.FormClosingFunc(Me, RUNEXENM)
 
         SetTa = Nothing
         WorkTa0 = Nothing
@@ -628,7 +628,7 @@ Partial Public Class FeeEntryForm
         VSBar4.Maximum = 7
 
         '----- ﾌｧﾝｸｼｮﾝｷｰ設定 -----
-        If BSCStart.ExeArgument.AccKbn = 0 Then
+        If ZALBEFENStart.ExeArgument.AccKbn = 0 Then
             ' When AccKbn is 0, F1–F3 get update captions. Any other value leaves them blank.
             FindFunctionButton(0).Text = vbCrLf & "更新･基本"
             FindFunctionButton(1).Text = vbCrLf & ""

@@ -151,7 +151,7 @@ Partial Public Class FeeEntryForm
                         Case Else
                             Exit Sub
                     End Select
-                    PELROTEC.BSCStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, TextBox), KpsPos, KpsSu, Moji, e)
+                    PELROTEC.ZALBEFENStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, TextBox), KpsPos, KpsSu, Moji, e)
                 End If
             End If
         Else
@@ -228,38 +228,38 @@ Partial Public Class FeeEntryForm
                         ' the first column sends Next past the rest of the row to the first row of
                         ' the next group.
                         If Val(WorkTa0(_focusIndex + VSBar1.Value)) = 0 Then
-                            FocusHelper.Focus_Set(TxtTb0(0))
+                            BSCSHR.Focus_Set(TxtTb0(0))
                         Else
-                            FocusHelper.Focus_Set(TxtTa1(_focusIndex))
+                            BSCSHR.Focus_Set(TxtTa1(_focusIndex))
                         End If
                     Case 3, 4
                         ' Codes 3 and 4 pass straight through to MoveFocusByKey with the group
                         ' number.
                         Call MoveFocusByKey(0, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTa0(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTa0(_focusIndex))
                 End Select
             Case "Ta1"
                 Select Case _cursorControl
                     Case 1
-                        FocusHelper.Focus_Set(TxtTa0(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTa0(_focusIndex))
                     Case 2
                         Call MoveFocusByKey(0, 4)
                     Case 3, 4
                         Call MoveFocusByKey(0, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTa1(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTa1(_focusIndex))
                 End Select
             Case "Ta2"
                 Select Case _cursorControl
                     Case 1
-                        FocusHelper.Focus_Set(TxtTa1(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTa1(_focusIndex))
                     Case 2
                         Call MoveFocusByKey(0, 4)
                     Case 3, 4
                         Call MoveFocusByKey(0, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTa2(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTa2(_focusIndex))
                 End Select
             Case "Tb0"
                 Select Case _cursorControl
@@ -267,36 +267,36 @@ Partial Public Class FeeEntryForm
                         Call MoveFocusByKey(1, 3)
                     Case 2
                         If Val(WorkTb0(_focusIndex + VSBar2.Value)) = 0 Then
-                            FocusHelper.Focus_Set(TxtTc0(0))
+                            BSCSHR.Focus_Set(TxtTc0(0))
                         Else
-                            FocusHelper.Focus_Set(TxtTb1(_focusIndex))
+                            BSCSHR.Focus_Set(TxtTb1(_focusIndex))
                         End If
                     Case 3, 4
                         Call MoveFocusByKey(1, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTb0(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTb0(_focusIndex))
                 End Select
             Case "Tb1"
                 Select Case _cursorControl
                     Case 1
-                        FocusHelper.Focus_Set(TxtTb0(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTb0(_focusIndex))
                     Case 2
                         Call MoveFocusByKey(1, 4)
                     Case 3, 4
                         Call MoveFocusByKey(1, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTb1(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTb1(_focusIndex))
                 End Select
             Case "Tb2"
                 Select Case _cursorControl
                     Case 1
-                        FocusHelper.Focus_Set(TxtTb1(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTb1(_focusIndex))
                     Case 2
                         Call MoveFocusByKey(1, 4)
                     Case 3, 4
                         Call MoveFocusByKey(1, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTb2(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTb2(_focusIndex))
                 End Select
             Case "Tc0"
                 Select Case _cursorControl
@@ -304,36 +304,36 @@ Partial Public Class FeeEntryForm
                         Call MoveFocusByKey(2, 3)
                     Case 2
                         If Val(WorkTc0(_focusIndex + VSBar3.Value)) = 0 Then
-                            FocusHelper.Focus_Set(TxtTd0(0))
+                            BSCSHR.Focus_Set(TxtTd0(0))
                         Else
-                            FocusHelper.Focus_Set(TxtTc1(_focusIndex))
+                            BSCSHR.Focus_Set(TxtTc1(_focusIndex))
                         End If
                     Case 3, 4
                         Call MoveFocusByKey(2, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTc0(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTc0(_focusIndex))
                 End Select
             Case "Tc1"
                 Select Case _cursorControl
                     Case 1
-                        FocusHelper.Focus_Set(TxtTc0(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTc0(_focusIndex))
                     Case 2
                         Call MoveFocusByKey(2, 4)
                     Case 3, 4
                         Call MoveFocusByKey(2, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTc1(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTc1(_focusIndex))
                 End Select
             Case "Tc2"
                 Select Case _cursorControl
                     Case 1
-                        FocusHelper.Focus_Set(TxtTc1(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTc1(_focusIndex))
                     Case 2
                         Call MoveFocusByKey(2, 4)
                     Case 3, 4
                         Call MoveFocusByKey(2, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTc2(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTc2(_focusIndex))
                 End Select
             Case "Td0"
                 Select Case _cursorControl
@@ -343,36 +343,36 @@ Partial Public Class FeeEntryForm
                         ' In the last group, Next from an empty row goes to ConfirmTextBox instead
                         ' of another table.
                         If Val(WorkTd0(_focusIndex + VSBar4.Value)) = 0 Then
-                            FocusHelper.Focus_Set(ConfirmTextBox)
+                            BSCSHR.Focus_Set(ConfirmTextBox)
                         Else
-                            FocusHelper.Focus_Set(TxtTd1(_focusIndex))
+                            BSCSHR.Focus_Set(TxtTd1(_focusIndex))
                         End If
                     Case 3, 4
                         Call MoveFocusByKey(3, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTd0(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTd0(_focusIndex))
                 End Select
             Case "Td1"
                 Select Case _cursorControl
                     Case 1
-                        FocusHelper.Focus_Set(TxtTd0(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTd0(_focusIndex))
                     Case 2
                         Call MoveFocusByKey(3, 4)
                     Case 3, 4
                         Call MoveFocusByKey(3, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTd1(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTd1(_focusIndex))
                 End Select
             Case "Td2"
                 Select Case _cursorControl
                     Case 1
-                        FocusHelper.Focus_Set(TxtTd1(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTd1(_focusIndex))
                     Case 2
                         Call MoveFocusByKey(3, 4)
                     Case 3, 4
                         Call MoveFocusByKey(3, _cursorControl)
                     Case Else
-                        FocusHelper.Focus_Set(TxtTd2(_focusIndex))
+                        BSCSHR.Focus_Set(TxtTd2(_focusIndex))
                 End Select
             Case "Kak", "Cmd"
                 Select Case _cursorControl
@@ -382,20 +382,20 @@ Partial Public Class FeeEntryForm
                         ' none is. Exit Sub returns before the reset at the end of this method.
                         For i = 3 To 1 Step -1
                             If WorkTd0(i + VSBar4.Value) <> 0 Then
-                                FocusHelper.Focus_Set(TxtTd1(i))
+                                BSCSHR.Focus_Set(TxtTd1(i))
                                 Exit Sub
                             End If
                         Next i
-                        FocusHelper.Focus_Set(TxtTd1(0))
+                        BSCSHR.Focus_Set(TxtTd1(0))
                     Case 2
                         ' Next from Kak goes to function button 7, and from Cmd to button 0.
                         If _focusName = "Kak" Then
-                            FocusHelper.Focus_Set(FindFunctionButton(7))
+                            BSCSHR.Focus_Set(FindFunctionButton(7))
                         Else
-                            FocusHelper.Focus_Set(FindFunctionButton(0))
+                            BSCSHR.Focus_Set(FindFunctionButton(0))
                         End If
                     Case Else
-                        FocusHelper.Focus_Set(FindFunctionButton(_focusIndex))
+                        BSCSHR.Focus_Set(FindFunctionButton(_focusIndex))
                 End Select
         End Select
         ' Reset after every move, so a later SET_CSR with no direction set falls to Case Else and

@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
 
-Imports PELROTEC.BSCStart
-Imports PELROTEC.FocusHelper
+Imports PELROTEC.ZALBEFENStart
+Imports PELROTEC.BSCSHR
 Imports MsgBoxStyle = Microsoft.VisualBasic.MsgBoxStyle
 Imports MsgBoxResult = Microsoft.VisualBasic.MsgBoxResult
 Partial Public Class FeeEntryForm

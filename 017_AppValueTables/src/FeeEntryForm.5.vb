@@ -1,6 +1,6 @@
-Imports BS = PELROTEC.FocusHelper
+Imports BS = PELROTEC.BSCSHR
 Imports System.Data.SQLite
-Imports PELROTEC.BSCStart
+Imports PELROTEC.ZALBEFENStart
 Imports PELROTEC
 
 Partial Public Class FeeEntryForm

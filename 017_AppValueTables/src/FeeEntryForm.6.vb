@@ -116,12 +116,12 @@ Partial Public Class FeeEntryForm
                     End_Sub()
                 Case 8
                     Call DAT_GET(JikenKey2, JikenKey3)
-                    FocusHelper.Focus_Set(TxtTa0(0))
+                    BSCSHR.Focus_Set(TxtTa0(0))
                 Case 9
                 Case 10
                 Case 11
                     ' In debug mode the program name is left empty.
-                    If BSCStart.appSettings.DebugMode Then RUNEXENM = "" Else RUNEXENM = "TOTJB01.EXE"
+                    If ZALBEFENStart.appSettings.DebugMode Then RUNEXENM = "" Else RUNEXENM = "TOTJB01.EXE"
                     End_Sub()
                 Case Else
             End Select
@@ -159,7 +159,7 @@ Partial Public Class FeeEntryForm
         ' This replaces the mask chosen above, leaving only keys 6, 7 and 11.
         If NENJI_KEY = 1 Then KEYDISP = "000000110001"
 
-        If BSCStart.ExeArgument.AccKbn Then
+        If ZALBEFENStart.ExeArgument.AccKbn Then
             ' Runs after the override above, so keys 0 to 2 stay off whichever mask was chosen.
             Mid$(KEYDISP, 1, 3) = "000"
         End If

@@ -1,6 +1,6 @@
 Imports System.Data.SQLite
-Imports PELROTEC.BSCStart
-Imports PELROTEC.FocusHelper
+Imports PELROTEC.ZALBEFENStart
+Imports PELROTEC.BSCSHR
 
 Partial Public Class FeeEntryForm
     Inherits System.Windows.Forms.Form
@@ -112,7 +112,7 @@ Partial Public Class FeeEntryForm
         End Using
 
         '初期表示
-        If PELROTEC.BSCStart.ExeArgument.AccKbn = 2 Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn = 2 Then
             _paymentKind = 2
         End If
 

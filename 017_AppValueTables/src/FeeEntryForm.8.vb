@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
-Imports PELROTEC.BSCStart
-Imports PELROTEC.FocusHelper
-Imports PELROTEC.BscToti
+Imports PELROTEC.ZALBEFENStart
+Imports PELROTEC.BSCSHR
+Imports PELROTEC.ZalbefenToti
 Partial Public Class FeeEntryForm
     Inherits System.Windows.Forms.Form
 

@@ -230,7 +230,7 @@ Partial Public Class FeeEntryForm
                         TxtTa1(Index).Enabled = True
                         TxtSetSub("Ta2", Index, 1)
                         TxtTa2(Index).Enabled = True
-                        FindLabelDtA(Index).Text = Format(PELROTEC.BscToti.KingakuCalcFnc(WorkTa0(Index + VSBar1.Value), WorkTa1(Index + VSBar1.Value), WorkTa2(Index + VSBar1.Value)), "#,##0")
+                        FindLabelDtA(Index).Text = Format(PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkTa0(Index + VSBar1.Value), WorkTa1(Index + VSBar1.Value), WorkTa2(Index + VSBar1.Value)), "#,##0")
                     Else
                         TxtTa0(Index).Text = ""
                         TxtSetSub("Ta0", Index, 1)
@@ -249,7 +249,7 @@ Partial Public Class FeeEntryForm
                         TxtTb1(Index).Enabled = True
                         TxtSetSub("Tb2", Index, 1)
                         TxtTb2(Index).Enabled = True
-                        FindLabelDtB(Index).Text = Format(PELROTEC.BscToti.KingakuCalcFnc(WorkTb0(Index + VSBar2.Value), WorkTb1(Index + VSBar2.Value), WorkTb2(Index + VSBar2.Value)), "#,##0")
+                        FindLabelDtB(Index).Text = Format(PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkTb0(Index + VSBar2.Value), WorkTb1(Index + VSBar2.Value), WorkTb2(Index + VSBar2.Value)), "#,##0")
                     Else
                         TxtTb0(Index).Text = ""
                         TxtSetSub("Tb0", Index, 1)
@@ -268,7 +268,7 @@ Partial Public Class FeeEntryForm
                         TxtTc1(Index).Enabled = True
                         TxtSetSub("Tc2", Index, 1)
                         TxtTc2(Index).Enabled = True
-                        FindLabelDtC(Index).Text = Format(PELROTEC.BscToti.KingakuCalcFnc(WorkTc0(Index + VSBar3.Value), WorkTc1(Index + VSBar3.Value), WorkTc2(Index + VSBar3.Value)), "#,##0")
+                        FindLabelDtC(Index).Text = Format(PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkTc0(Index + VSBar3.Value), WorkTc1(Index + VSBar3.Value), WorkTc2(Index + VSBar3.Value)), "#,##0")
                     Else
                         TxtTc0(Index).Text = ""
                         TxtSetSub("Tc0", Index, 1)
@@ -287,7 +287,7 @@ Partial Public Class FeeEntryForm
                         TxtTd1(Index).Enabled = True
                         TxtSetSub("Td2", Index, 1)
                         TxtTd2(Index).Enabled = True
-                        FindLabelDtD(Index).Text = Format(PELROTEC.BscToti.KingakuCalcFnc(WorkTd0(Index + VSBar4.Value), WorkTd1(Index + VSBar4.Value), WorkTd2(Index + VSBar4.Value)), "#,##0")
+                        FindLabelDtD(Index).Text = Format(PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkTd0(Index + VSBar4.Value), WorkTd1(Index + VSBar4.Value), WorkTd2(Index + VSBar4.Value)), "#,##0")
                     Else
                         TxtTd0(Index).Text = ""
                         TxtSetSub("Td0", Index, 1)
@@ -317,10 +317,10 @@ Partial Public Class FeeEntryForm
 
         For IniInd = 0 To 7
             ' The total covers all 8 slots of every category, including rows scrolled out of view.
-            WKDtA(IniInd) = PELROTEC.BscToti.KingakuCalcFnc(WorkTa0(IniInd), WorkTa1(IniInd), WorkTa2(IniInd))
-            WKDtB(IniInd) = PELROTEC.BscToti.KingakuCalcFnc(WorkTb0(IniInd), WorkTb1(IniInd), WorkTb2(IniInd))
-            WKDtC(IniInd) = PELROTEC.BscToti.KingakuCalcFnc(WorkTc0(IniInd), WorkTc1(IniInd), WorkTc2(IniInd))
-            WKDtD(IniInd) = PELROTEC.BscToti.KingakuCalcFnc(WorkTd0(IniInd), WorkTd1(IniInd), WorkTd2(IniInd))
+            WKDtA(IniInd) = PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkTa0(IniInd), WorkTa1(IniInd), WorkTa2(IniInd))
+            WKDtB(IniInd) = PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkTb0(IniInd), WorkTb1(IniInd), WorkTb2(IniInd))
+            WKDtC(IniInd) = PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkTc0(IniInd), WorkTc1(IniInd), WorkTc2(IniInd))
+            WKDtD(IniInd) = PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkTd0(IniInd), WorkTd1(IniInd), WorkTd2(IniInd))
             WKDtT = WKDtT + WKDtA(IniInd) + WKDtB(IniInd) + WKDtC(IniInd) + WKDtD(IniInd)
         Next
 
@@ -364,7 +364,7 @@ Partial Public Class FeeEntryForm
                 DAT_GET(JikenKey2, JikenKey3)
 
                 ' After a reload the cursor always starts at the first cell of category A.
-                FocusHelper.Focus_Set(TxtTa0(0))
+                BSCSHR.Focus_Set(TxtTa0(0))
             End If
         End If
     End Sub

@@ -41,10 +41,10 @@ Partial Class FeeEntryForm
     Private Const FunctionKeyLastIndex As Integer = 11          'Fキー数
 
     'テーブル
-    Private SetTa() As FocusHelper.SetDef                         'テーブル定義
-    Private SetTb() As FocusHelper.SetDef                         'テーブル定義
-    Private SetTc() As FocusHelper.SetDef                         'テーブル定義
-    Private SetTd() As FocusHelper.SetDef                         'テーブル定義
+    Private SetTa() As BSCSHR.SetDef                         'テーブル定義
+    Private SetTb() As BSCSHR.SetDef                         'テーブル定義
+    Private SetTc() As BSCSHR.SetDef                         'テーブル定義
+    Private SetTd() As BSCSHR.SetDef                         'テーブル定義
 
     '作業テーブル
 

@@ -1,6 +1,6 @@
 Imports PELROTEC.BSCSHR
-Imports PELROTEC.BscToti
-Imports PELROTEC.BSCStart
+Imports PELROTEC.ZalbefenToti
+Imports PELROTEC.ZALBEFENStart
 
 Partial Public Class DataEntryForm
     Inherits System.Windows.Forms.Form

@@ -178,23 +178,23 @@ Partial Public Class DataEntryForm
         '
         Select Case FocusName
             Case "Ta0"
-                wIchi = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTa0(FocusIndex), SetTa0, FocusIndex)
+                wIchi = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTa0(FocusIndex), SetTa0, FocusIndex)
             Case "Ta1"
-                wIchi = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTa1(FocusIndex), SetTa1, FocusIndex)
+                wIchi = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTa1(FocusIndex), SetTa1, FocusIndex)
             Case "Ta2"
-                wIchi = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTa2(FocusIndex), SetTa2, FocusIndex)
+                wIchi = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTa2(FocusIndex), SetTa2, FocusIndex)
             Case "Tb0"
-                wIchi = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTb0(FocusIndex), SetTb0, FocusIndex)
+                wIchi = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTb0(FocusIndex), SetTb0, FocusIndex)
             Case "Tb1"
-                wIchi = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTb1(FocusIndex), SetTb1, FocusIndex)
+                wIchi = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTb1(FocusIndex), SetTb1, FocusIndex)
             Case "Tb2"
-                wIchi = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTb2(FocusIndex), SetTb2, FocusIndex)
+                wIchi = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTb2(FocusIndex), SetTb2, FocusIndex)
             Case "Tc0"
-                wIchi = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTc0(FocusIndex), SetTc0, FocusIndex)
+                wIchi = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTc0(FocusIndex), SetTc0, FocusIndex)
             Case "Tc1"
-                wIchi = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTc1(FocusIndex), SetTc1, FocusIndex)
+                wIchi = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTc1(FocusIndex), SetTc1, FocusIndex)
             Case "Tc2"
-                wIchi = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtTc2(FocusIndex), SetTc2, FocusIndex)
+                wIchi = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtTc2(FocusIndex), SetTc2, FocusIndex)
         End Select
         '
         If CursorControl = 2 Then

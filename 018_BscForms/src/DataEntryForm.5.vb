@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports PelroTec.BSCStart
+Imports PelroTec.ZALBEFENStart
 Imports PelroTec.BSCSHR
 
 Partial Public Class DataEntryForm

@@ -36,7 +36,7 @@ Partial Public Class DataEntryForm
         '---------------------------------------------------------------------------
         Dim J As Integer
 
-        Using DBCN As New SQLite.SQLiteConnection(BSCStart.GetConnectionString())
+        Using DBCN As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString())
             DBCN.Open()
             Using DBCM As SQLite.SQLiteCommand = DBCN.CreateCommand
                 'ラベル設定
@@ -101,7 +101,7 @@ Partial Public Class DataEntryForm
         End Using
 
         ' This check comes after the read so that it overrides 0 or 1.
-        If BSCStart.ExeArgument.AccKbn = 2 Then
+        If ZALBEFENStart.ExeArgument.AccKbn = 2 Then
             ProcessingKind = 2
         End If
 
@@ -147,10 +147,10 @@ Partial Public Class DataEntryForm
         Me.WrkPrice1 = 0
         Me.WrkPrice2 = 0
 
-        Using DBCN As New SQLite.SQLiteConnection(BSCStart.GetConnectionString())
+        Using DBCN As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString())
             DBCN.Open()
             Using DBCM As SQLite.SQLiteCommand = DBCN.CreateCommand()
-                SQL = BscToti.CreateSQL_TnkGet(CStr(rcvKey2), 4)
+                SQL = ZalbefenToti.CreateSQL_TnkGet(CStr(rcvKey2), 4)
                 DBCM.CommandText = SQL
 
                 Using DBDR As SQLite.SQLiteDataReader = DBCM.ExecuteReader()
@@ -190,7 +190,7 @@ Partial Public Class DataEntryForm
         '合計レコード作成済時はデータ更新を行わない
         If NENJI_KEY <> 1 And ProcessingKind <> 2 Then
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-            Using DBCN As New SQLite.SQLiteConnection(BSCStart.GetConnectionString())
+            Using DBCN As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString())
                 DBCN.Open()
                 Using DBCM As SQLite.SQLiteCommand = DBCN.CreateCommand
                     '   旧データの削除
@@ -255,7 +255,7 @@ Partial Public Class DataEntryForm
 
                     ' The same amount is stored on the row and added to the total, so the job
                     ' total always equals the sum of the saved rows.
-                    Ryou = BscToti.KingakuCalcFnc(Me.TaQuantity(I), Me.TaUnitPrice(I), Me.TaAdjustment(I))
+                    Ryou = ZalbefenToti.KingakuCalcFnc(Me.TaQuantity(I), Me.TaUnitPrice(I), Me.TaAdjustment(I))
                     BSCSHR.ADOFLG(9) = 1
                     BSCSHR.ADOSTR(9) = Ryou
                     ' SumRec collects the amounts of all three kinds and is written to the job
@@ -263,7 +263,7 @@ Partial Public Class DataEntryForm
                     SumRec += Ryou
 
                     '   データ更新処理
-                    Call BSCStart.ADO_UPD(JB06)
+                    Call ZALBEFENStart.ADO_UPD(JB06)
                 End If
             Next I
             For I = 0 To 7
@@ -299,13 +299,13 @@ Partial Public Class DataEntryForm
                     BSCSHR.ADOFLG(8) = 1
                     BSCSHR.ADOSTR(8) = TbAdjustment(I)
 
-                    Ryou = BscToti.KingakuCalcFnc(Me.TbQuantity(I), Me.TbUnitPrice(I), Me.TbAdjustment(I))
+                    Ryou = ZalbefenToti.KingakuCalcFnc(Me.TbQuantity(I), Me.TbUnitPrice(I), Me.TbAdjustment(I))
                     BSCSHR.ADOFLG(9) = 1
                     BSCSHR.ADOSTR(9) = Ryou
                     SumRec += Ryou
 
                     '   データ更新処理
-                    Call BSCStart.ADO_UPD(JB06)
+                    Call ZALBEFENStart.ADO_UPD(JB06)
                 End If
             Next I
             For I = 0 To 7
@@ -341,13 +341,13 @@ Partial Public Class DataEntryForm
                     BSCSHR.ADOFLG(8) = 1
                     BSCSHR.ADOSTR(8) = TcAdjustment(I)
 
-                    Ryou = BscToti.KingakuCalcFnc(Me.TcQuantity(I), Me.TcUnitPrice(I), Me.TcAdjustment(I))
+                    Ryou = ZalbefenToti.KingakuCalcFnc(Me.TcQuantity(I), Me.TcUnitPrice(I), Me.TcAdjustment(I))
                     BSCSHR.ADOFLG(9) = 1
                     BSCSHR.ADOSTR(9) = Ryou
                     SumRec += Ryou
 
                     '   データ更新処理
-                    Call BSCStart.ADO_UPD(JB06)
+                    Call ZALBEFENStart.ADO_UPD(JB06)
                 End If
             Next I
 
@@ -372,7 +372,7 @@ Partial Public Class DataEntryForm
             ' The total is written even when no row was saved, in which case it is 0.
             BSCSHR.ADOFLG(TotalFieldIndex) = 1
             BSCSHR.ADOSTR(TotalFieldIndex) = SumRec
-            Call BSCStart.ADO_UPD(JB01)
+            Call ZALBEFENStart.ADO_UPD(JB01)
 
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         End If

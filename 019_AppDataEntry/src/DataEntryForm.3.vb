@@ -2,16 +2,16 @@ Option Strict Off
 Option Explicit On
 
 Imports System
-Imports PELROTEC.SharedHelpers
-Imports PELROTEC.SharedHelpers.StrConvNum
-Imports PELROTEC.SharedHelpers.BSCIniFile
+Imports PELROTEC.BSCSHR
+Imports PELROTEC.BSCSHR.StrConvNum
+Imports PELROTEC.BSCSHR.BSCIniFile
 Imports PELROTEC.OraDB.OraDB
 Imports PELROTEC.ValueData
-Imports PELROTEC.BSCToti
+Imports PELROTEC.ZalbefenToti
 Imports PELROTEC.BSCSub
-Imports PELROTEC.BSCStart
-Imports PELROTEC.BSCStart.AppSettings
-Imports PELROTEC.BSCStart.ExecArgment
+Imports PELROTEC.ZALBEFENStart
+Imports PELROTEC.ZALBEFENStart.AppSettings
+Imports PELROTEC.ZALBEFENStart.ExecArgment
 Partial Public Class DataEntryForm
     Inherits Form
 
@@ -240,18 +240,18 @@ Partial Public Class DataEntryForm
     '----< ﾌｫｰﾑﾛｰﾄﾞ >------------------------------------------------------------------------------*
     Private Sub Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Arguments are parsed before PG_StartUp and before the ExeArgument checks below.
-        PELROTEC.BSCStart.ArgsGenerate(Environment.CommandLine)
+        PELROTEC.ZALBEFENStart.ArgsGenerate(Environment.CommandLine)
         SetEvent(Me)
-        If PELROTEC.BSCStart.PG_StartUp(0) <> 0 Then
+        If PELROTEC.ZALBEFENStart.PG_StartUp(0) <> 0 Then
             ' End stops the process, so the rest of Load never runs after a failed start.
             End_Sub()
             End
         End If
 
-        Dim sExe As String = PELROTEC.BSCStart.ExeArgument.ExeName.Trim()
+        Dim sExe As String = PELROTEC.ZALBEFENStart.ExeArgument.ExeName.Trim()
         ' An empty caller name is accepted only in DebugMode.
-        If PELROTEC.BSCStart.ExeArgument.ExeName.Trim().Equals("") Then
-            If Not PELROTEC.BSCStart.appSettings.DebugMode Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.ExeName.Trim().Equals("") Then
+            If Not PELROTEC.ZALBEFENStart.appSettings.DebugMode Then
                 MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.Critical)
                 End_Sub()
                 End
@@ -260,16 +260,16 @@ Partial Public Class DataEntryForm
             End If
         ElseIf sExe.StartsWith("TOTJB") Then
             RUNEXENM = "TOTJB01"
-        ElseIf Not PELROTEC.BSCStart.appSettings.DebugMode Then
+        ElseIf Not PELROTEC.ZALBEFENStart.appSettings.DebugMode Then
             MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.OkOnly)
             End_Sub()
             End
         Else
-            PELROTEC.BSCStart.ExeArgument.PgName = "TOTJB07"
+            PELROTEC.ZALBEFENStart.ExeArgument.PgName = "TOTJB07"
         End If
 
         ' In DebugMode with no SendCode1, a fixed case key is used.
-        If PELROTEC.BSCStart.appSettings.DebugMode And PELROTEC.BSCStart.ExeArgument.SendCode1 = "" Then
+        If PELROTEC.ZALBEFENStart.appSettings.DebugMode And PELROTEC.ZALBEFENStart.ExeArgument.SendCode1 = "" Then
             JikenKey0 = "2019"
             JikenKey1 = "01112"
             JikenKey2 = "0"
@@ -279,13 +279,13 @@ Partial Public Class DataEntryForm
             ' SendCode1 positions are 1-based: 1-4 go to JikenKey0, 5-9 to JikenKey1, 10 to
             ' JikenKey2, and two characters from EscapeButtonIndex to JikenKey3. A short string
             ' gives short or empty keys.
-            JikenKey0 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, 1, 4)
-            JikenKey1 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, 5, 5)
-            JikenKey2 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, 10, 1)
-            JikenKey3 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, EscapeButtonIndex, 2)
-            If PELROTEC.BSCStart.ExeArgument.SendCode2 <> "" Then
+            JikenKey0 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 1, 4)
+            JikenKey1 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 5, 5)
+            JikenKey2 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 10, 1)
+            JikenKey3 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, EscapeButtonIndex, 2)
+            If PELROTEC.ZALBEFENStart.ExeArgument.SendCode2 <> "" Then
                 ' Integer.Parse throws on a non-numeric SendCode2.
-                NENJI_KEY = Integer.Parse(PELROTEC.BSCStart.ExeArgument.SendCode2)
+                NENJI_KEY = Integer.Parse(PELROTEC.ZALBEFENStart.ExeArgument.SendCode2)
             Else
                 NENJI_KEY = 0
             End If
@@ -300,7 +300,7 @@ Partial Public Class DataEntryForm
             NendoLbl.Visible = True
         End If
 
-        PELROTEC.BscToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 9)
+        PELROTEC.ZalbefenToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 9)
         _processingKind = 0
         IntSetSub()
 
@@ -333,7 +333,7 @@ Partial Public Class DataEntryForm
     '----< ﾌｫｰﾑｸﾛｰｽﾞ >-----------------------------------------------------------------------------*
     Private Sub Form_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' FormClosingFunc gets RUNEXENM before the arrays are released.
-        PELROTEC.BSCStart.FormClosingFunc(Me, RUNEXENM)
+        PELROTEC.ZALBEFENStart.FormClosingFunc(Me, RUNEXENM)
         SetDat = Nothing
         DatValues = Nothing
         SetDtA = Nothing
@@ -562,7 +562,7 @@ Partial Public Class DataEntryForm
         Next
 
         ' Only when AccKbn is 0 do buttons 0 and 2 get update captions; otherwise they stay blank.
-        If PELROTEC.BSCStart.ExeArgument.AccKbn = 0 Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn = 0 Then
             CmdFky(0).Text = vbCrLf & "更新･基本"
             CmdFky(1).Text = vbCrLf
             CmdFky(2).Text = vbCrLf & "更　新"

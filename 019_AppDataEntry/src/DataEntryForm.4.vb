@@ -89,7 +89,7 @@ Partial Public Class DataEntryForm
                 Case Else
                     Exit Sub
             End Select
-            Call PELROTEC.BSCStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, System.Windows.Forms.TextBox), NumVal, MojVal, KeyAscii, e)
+            Call PELROTEC.ZALBEFENStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, System.Windows.Forms.TextBox), NumVal, MojVal, KeyAscii, e)
         Else
             ' Typed characters are swallowed in every control that is not a text box. Form_KeyDown
             ' still handles their navigation keys.
@@ -165,86 +165,86 @@ Partial Public Class DataEntryForm
                         ' rows go back to the previous row's DtB field.
                         If FocusIndex = 0 Then
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDat(0))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDat(0))
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDtB(FocusIndex - 1))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtB(FocusIndex - 1))
                         End If
                     Case 2
                         ' CSR_NEXT runs DatSetFnc before this, so this test sees the value after
                         ' that call's TxtSetSub. A zero skips the rest of the row.
                         If Val(DatValues(FocusIndex)) = 0 Then
                             ' フォーカス移動 btn
-                            PELROTEC.SharedHelpers.Focus_Set(InputTextBox)
+                            PELROTEC.BSCSHR.Focus_Set(InputTextBox)
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDtA(FocusIndex))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtA(FocusIndex))
                         End If
                     Case Else
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDat(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDat(FocusIndex))
                 End Select
             Case "DtA"
                 Select Case CursorControl
                     Case 1
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDat(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDat(FocusIndex))
                     Case 2
                         If Val(DtAValues(FocusIndex)) = 0 Then
                             ' フォーカス移動 btn
-                            PELROTEC.SharedHelpers.Focus_Set(InputTextBox)
+                            PELROTEC.BSCSHR.Focus_Set(InputTextBox)
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDtB(FocusIndex))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtB(FocusIndex))
                         End If
                     Case Else
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtA(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtA(FocusIndex))
                 End Select
             Case "DtB"
                 Select Case CursorControl
                     Case 1
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtA(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtA(FocusIndex))
                     Case 2
                         ' Row 9 is the last row, so a forward move leaves the grid.
                         If FocusIndex = 9 Then
                             ' フォーカス移動 btn
-                            PELROTEC.SharedHelpers.Focus_Set(InputTextBox)
+                            PELROTEC.BSCSHR.Focus_Set(InputTextBox)
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDat(FocusIndex + 1))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDat(FocusIndex + 1))
                         End If
                     Case Else
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtB(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtB(FocusIndex))
                 End Select
             Case "DtC"
                 Select Case CursorControl
                     Case 1
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtB(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtB(FocusIndex))
                     Case 2
                         If FocusIndex = 9 Then
                             ' フォーカス移動 btn
-                            PELROTEC.SharedHelpers.Focus_Set(InputTextBox)
+                            PELROTEC.BSCSHR.Focus_Set(InputTextBox)
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDat(FocusIndex + 1))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDat(FocusIndex + 1))
                         End If
                     Case Else
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtC(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtC(FocusIndex))
                 End Select
             Case "DtD"
                 Select Case CursorControl
                     Case 1
                         If FocusIndex = 0 Then
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDtD(0))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtD(0))
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDtD(FocusIndex - 1))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtD(FocusIndex - 1))
                         End If
                     Case 2
                         Select Case FocusIndex
@@ -252,94 +252,94 @@ Partial Public Class DataEntryForm
                             Case 0, 1 'FocusIndex = 0,1
                                 If Val(DtDValues(FocusIndex)) = 0 Then
                                     ' フォーカス移動 txt
-                                    PELROTEC.SharedHelpers.Focus_Set(TxtDtE(0))
+                                    PELROTEC.BSCSHR.Focus_Set(TxtDtE(0))
                                 Else
                                     ' フォーカス移動 txt
-                                    PELROTEC.SharedHelpers.Focus_Set(TxtDtD(FocusIndex + 1))
+                                    PELROTEC.BSCSHR.Focus_Set(TxtDtD(FocusIndex + 1))
                                 End If
                             Case 2, 3
                                 ' フォーカス移動 txt
-                                PELROTEC.SharedHelpers.Focus_Set(TxtDtE(0))
+                                PELROTEC.BSCSHR.Focus_Set(TxtDtE(0))
                             Case Else
                                 ' フォーカス移動 txt
-                                PELROTEC.SharedHelpers.Focus_Set(TxtDtD(FocusIndex + 1))
+                                PELROTEC.BSCSHR.Focus_Set(TxtDtD(FocusIndex + 1))
                         End Select
                     Case Else
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtD(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtD(FocusIndex))
                 End Select
             Case "DtE"
                 Select Case CursorControl
                     Case 1
                         If FocusIndex = 0 Then
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDtD(2))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtD(2))
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDtG(FocusIndex - 1))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtG(FocusIndex - 1))
                         End If
                     Case 2
                         If Val(DtEValues(FocusIndex)) = 0 Then
                             ' フォーカス移動 btn
-                            PELROTEC.SharedHelpers.Focus_Set(InputTextBox)
+                            PELROTEC.BSCSHR.Focus_Set(InputTextBox)
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDtF(FocusIndex))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtF(FocusIndex))
                         End If
                     Case Else
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtE(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtE(FocusIndex))
                 End Select
             Case "DtF"
                 Select Case CursorControl
                     Case 1
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtE(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtE(FocusIndex))
                     Case 2
                         If Val(DtFValues(FocusIndex)) = 0 Then
                             ' フォーカス移動 btn
-                            PELROTEC.SharedHelpers.Focus_Set(InputTextBox)
+                            PELROTEC.BSCSHR.Focus_Set(InputTextBox)
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDtG(FocusIndex))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtG(FocusIndex))
                         End If
                     Case Else
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtF(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtF(FocusIndex))
                 End Select
             Case "DtG"
                 Select Case CursorControl
                     Case 1
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtF(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtF(FocusIndex))
                     Case 2
                         If FocusIndex = 9 Then
                             ' フォーカス移動 btn
-                            PELROTEC.SharedHelpers.Focus_Set(InputTextBox)
+                            PELROTEC.BSCSHR.Focus_Set(InputTextBox)
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDtE(FocusIndex + 1))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtE(FocusIndex + 1))
                         End If
                     Case Else
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtG(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtG(FocusIndex))
                 End Select
             Case "DtH"
                 Select Case CursorControl
                     Case 1
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtG(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtG(FocusIndex))
                     Case 2
                         If FocusIndex = 9 Then
                             ' フォーカス移動 btn
-                            PELROTEC.SharedHelpers.Focus_Set(InputTextBox)
+                            PELROTEC.BSCSHR.Focus_Set(InputTextBox)
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.SharedHelpers.Focus_Set(TxtDtG(FocusIndex + 1))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtG(FocusIndex + 1))
                         End If
                     Case Else
                         ' フォーカス移動 txt
-                        PELROTEC.SharedHelpers.Focus_Set(TxtDtH(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtH(FocusIndex))
                 End Select
             Case "Cmd", "Kak"
                 Select Case CursorControl
@@ -354,38 +354,38 @@ Partial Public Class DataEntryForm
                                 Do
                                     If DtAValues(I) <> 0 Then
                                         ' フォーカス移動 txt
-                                        PELROTEC.SharedHelpers.Focus_Set(TxtDtB(I))
+                                        PELROTEC.BSCSHR.Focus_Set(TxtDtB(I))
                                         Exit Sub
                                     End If
                                     I = I - 1
                                 Loop While (I >= 1)
                                 ' フォーカス移動 txt
-                                PELROTEC.SharedHelpers.Focus_Set(TxtDtB(0))
+                                PELROTEC.BSCSHR.Focus_Set(TxtDtB(0))
                             Case "1"
                                 Dim I As Integer = 9
                                 Do
                                     If DtFValues(I) <> 0 Then
                                         ' フォーカス移動 txt
-                                        PELROTEC.SharedHelpers.Focus_Set(TxtDtG(I))
+                                        PELROTEC.BSCSHR.Focus_Set(TxtDtG(I))
                                         Exit Sub
                                     End If
                                     I = I - 1
                                 Loop While (I >= 1)
                                 ' フォーカス移動 txt
-                                PELROTEC.SharedHelpers.Focus_Set(TxtDtG(0))
+                                PELROTEC.BSCSHR.Focus_Set(TxtDtG(0))
                         End Select
                     Case 2 '確定
                         ' フォーカス移動 btn
                         If FocusName = "Kak" Then
                             ' A forward move from the confirm area goes to the F8 button, and from
                             ' the command area to the F1 button.
-                            PELROTEC.SharedHelpers.Focus_Set(CmdFky(7))
+                            PELROTEC.BSCSHR.Focus_Set(CmdFky(7))
                         Else
-                            PELROTEC.SharedHelpers.Focus_Set(CmdFky(0))
+                            PELROTEC.BSCSHR.Focus_Set(CmdFky(0))
                         End If
                     Case Else
                         ' フォーカス移動 btn
-                        PELROTEC.SharedHelpers.Focus_Set(CmdFky(FocusIndex))
+                        PELROTEC.BSCSHR.Focus_Set(CmdFky(FocusIndex))
                 End Select
         End Select
         ' The move is reset so that a later SET_CSR call with no direction only refocuses the
@@ -417,18 +417,18 @@ Partial Public Class DataEntryForm
         ' For any other JikenKey2, kouinfo and lotinfo stay 0, so no lot surcharge is ever added.
         Select Case JikenKey2
             Case "0"  '発注
-                kouinfo = PELROTEC.BSCStart.MasterSettings.KAI032
-                lotinfo = PELROTEC.BSCStart.MasterSettings.KAI033
-                tanka = Convert.ToInt64(PELROTEC.BSCStart.MasterSettings.KAI034)
+                kouinfo = PELROTEC.ZALBEFENStart.MSTKAI.KAI032
+                lotinfo = PELROTEC.ZALBEFENStart.MSTKAI.KAI033
+                tanka = Convert.ToInt64(PELROTEC.ZALBEFENStart.MSTKAI.KAI034)
             Case "1"
-                kouinfo = PELROTEC.BSCStart.MasterSettings.KAI035
-                lotinfo = PELROTEC.BSCStart.MasterSettings.KAI036
-                tanka = Convert.ToInt64(PELROTEC.BSCStart.MasterSettings.KAI037)
+                kouinfo = PELROTEC.ZALBEFENStart.MSTKAI.KAI035
+                lotinfo = PELROTEC.ZALBEFENStart.MSTKAI.KAI036
+                tanka = Convert.ToInt64(PELROTEC.ZALBEFENStart.MSTKAI.KAI037)
         End Select
 
         Select Case FocusName
             Case "Dat"
-                KeyOff = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDat(FocusIndex), SetDat, FocusIndex)
+                KeyOff = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDat(FocusIndex), SetDat, FocusIndex)
                 If KeyOff = 0 Then
                     ' The amount is recalculated only when the numeric value has changed. Leaving
                     ' the field without a change keeps the DtC value.
@@ -444,21 +444,21 @@ Partial Public Class DataEntryForm
                         ' conditions are evaluated, but no division happens unless lotinfo is
                         ' nonzero.
                         If QIYMD > kouinfo And kouinfo <> 0 And lotinfo <> 0 Then
-                            DtCValues(FocusIndex) = PELROTEC.BscToti.GLBMENGET(JikenKey2, QIYMD) +
+                            DtCValues(FocusIndex) = PELROTEC.ZalbefenToti.GLBMENGET(JikenKey2, QIYMD) +
                                 (Int((QIYMD - (kouinfo + 0.01)) / lotinfo) + 1) * tanka
                         Else
-                            DtCValues(FocusIndex) = PELROTEC.BscToti.GLBMENGET(JikenKey2, QIYMD)
+                            DtCValues(FocusIndex) = PELROTEC.ZalbefenToti.GLBMENGET(JikenKey2, QIYMD)
                         End If
 
                         Call TxtSetSub("DtC", FocusIndex, 1)
                     End If
                 End If
             Case "DtA"
-                KeyOff = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtA(FocusIndex), SetDtA, FocusIndex)
+                KeyOff = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtA(FocusIndex), SetDtA, FocusIndex)
             Case "DtB"
-                KeyOff = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtB(FocusIndex), SetDtB, FocusIndex)
+                KeyOff = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtB(FocusIndex), SetDtB, FocusIndex)
             Case "DtD"
-                KeyOff = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtD(FocusIndex), SetDtD, FocusIndex)
+                KeyOff = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtD(FocusIndex), SetDtD, FocusIndex)
                 If KeyOff = 0 Then
                     '####UPD####
                     Select Case FocusIndex
@@ -470,17 +470,17 @@ Partial Public Class DataEntryForm
                                 Dim QIYMD As Decimal
                                 If Not Decimal.TryParse(TxtDtD(FocusIndex).Text, QIYMD) Then QIYMD = Nothing
                                 If QIYMD > kouinfo And kouinfo <> 0 And lotinfo <> 0 Then
-                                    DtDValues(3) = PELROTEC.BscToti.GLBMENGET(JikenKey2, QIYMD) +
+                                    DtDValues(3) = PELROTEC.ZalbefenToti.GLBMENGET(JikenKey2, QIYMD) +
                                         (Int((QIYMD - (kouinfo + 0.01)) / lotinfo) + 1) * tanka
                                 Else
-                                    DtDValues(3) = PELROTEC.BscToti.GLBMENGET(JikenKey2, QIYMD)
+                                    DtDValues(3) = PELROTEC.ZalbefenToti.GLBMENGET(JikenKey2, QIYMD)
                                 End If
                                 Call TxtSetSub("DtD", 3, 1)
                             End If
                     End Select
                 End If
             Case "DtE"
-                KeyOff = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtE(FocusIndex), SetDtE, FocusIndex)
+                KeyOff = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtE(FocusIndex), SetDtE, FocusIndex)
                 If KeyOff = 0 Then
                     If Val(TxtDtE(FocusIndex).Text) <> Val(DtEValues(FocusIndex)) Then
                         '####UPD####
@@ -488,19 +488,19 @@ Partial Public Class DataEntryForm
                         If Not Decimal.TryParse(TxtDtE(FocusIndex).Text, QIYMD) Then QIYMD = Nothing
                         If QIYMD > kouinfo And kouinfo <> 0 And lotinfo <> 0 Then
                             ' The result is stored in the DtH field of the same row, not in DtE.
-                            DtHValues(FocusIndex) = PELROTEC.BscToti.GLBMENGET(JikenKey2, QIYMD) +
+                            DtHValues(FocusIndex) = PELROTEC.ZalbefenToti.GLBMENGET(JikenKey2, QIYMD) +
                                 (Int((QIYMD - (kouinfo + 0.01)) / lotinfo) + 1) * tanka
                         Else
-                            DtHValues(FocusIndex) = PELROTEC.BscToti.GLBMENGET(JikenKey2, QIYMD)
+                            DtHValues(FocusIndex) = PELROTEC.ZalbefenToti.GLBMENGET(JikenKey2, QIYMD)
                         End If
 
                         Call TxtSetSub("DtH", FocusIndex, 1)
                     End If
                 End If
             Case "DtF"
-                KeyOff = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtF(FocusIndex), SetDtF, FocusIndex)
+                KeyOff = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtF(FocusIndex), SetDtF, FocusIndex)
             Case "DtG"
-                KeyOff = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtG(FocusIndex), SetDtG, FocusIndex)
+                KeyOff = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtG(FocusIndex), SetDtG, FocusIndex)
         End Select
         ' Errors are reported only on a forward move. For any other move, the function returns 0
         ' whatever KeyOff holds.
@@ -530,23 +530,23 @@ Partial Public Class DataEntryForm
         ' テキスト選択
         Select Case FocusName
             Case "Dat"
-                PELROTEC.SharedHelpers.Sel_Set(TxtDat(FocusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtDat(FocusIndex))
             Case "DtA"
-                PELROTEC.SharedHelpers.Sel_Set(TxtDtA(FocusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtDtA(FocusIndex))
             Case "DtB"
-                PELROTEC.SharedHelpers.Sel_Set(TxtDtB(FocusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtDtB(FocusIndex))
             Case "DtC"
-                PELROTEC.SharedHelpers.Sel_Set(TxtDtC(FocusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtDtC(FocusIndex))
             Case "DtD"
-                PELROTEC.SharedHelpers.Sel_Set(TxtDtD(FocusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtDtD(FocusIndex))
             Case "DtE"
-                PELROTEC.SharedHelpers.Sel_Set(TxtDtE(FocusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtDtE(FocusIndex))
             Case "DtF"
-                PELROTEC.SharedHelpers.Sel_Set(TxtDtF(FocusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtDtF(FocusIndex))
             Case "DtG"
-                PELROTEC.SharedHelpers.Sel_Set(TxtDtG(FocusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtDtG(FocusIndex))
             Case "DtH"
-                PELROTEC.SharedHelpers.Sel_Set(TxtDtH(FocusIndex))
+                PELROTEC.BSCSHR.Sel_Set(TxtDtH(FocusIndex))
         End Select
         FocusName = ctlNam
         FocusIndex = ctlInd

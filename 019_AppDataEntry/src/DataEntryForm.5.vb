@@ -86,7 +86,7 @@ Partial Public Class DataEntryForm
                 End Select
 
                 ' SW is passed through, so modes 0 and 1 go to TxtDspSub as distinct values.
-                WrkObjData = PELROTEC.BSCStart.TxtObj.TxtDspSub(WrkObjData, WrkSetDtaT1, SW)
+                WrkObjData = PELROTEC.ZALBEFENStart.TxtObj.TxtDspSub(WrkObjData, WrkSetDtaT1, SW)
 
             Case 2 ' txt -> buf
                 Select Case FNam
@@ -109,7 +109,7 @@ Partial Public Class DataEntryForm
                     Case "DtH"
                         WrkObjData = TxtDtH(FInd).Text
                 End Select
-                WrkObjData = PELROTEC.BSCStart.TxtObj.TxtBufSub(WrkObjData, WrkSetDtaT1)
+                WrkObjData = PELROTEC.ZALBEFENStart.TxtObj.TxtBufSub(WrkObjData, WrkSetDtaT1)
         End Select
 
         Select Case SW
@@ -300,7 +300,7 @@ Partial Public Class DataEntryForm
                         End Select
                     Case 11 '終了
                         ' Key 11 exits without saving. In debug mode no next program is set.
-                        If Not PELROTEC.BSCStart.appSettings.DebugMode Then
+                        If Not PELROTEC.ZALBEFENStart.appSettings.DebugMode Then
                             RUNEXENM = "TOTJB01.EXE"
                         Else
                             RUNEXENM = ""
@@ -360,7 +360,7 @@ Partial Public Class DataEntryForm
         End If
         ' This runs after the NENJI_KEY override, so AccKbn <> 0 always clears keys 0 to 2,
         ' whichever mask was chosen.
-        If PELROTEC.BSCStart.ExeArgument.AccKbn <> 0 Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn <> 0 Then
             Mid(WrkFNC, 1, 3) = "000"
         End If
 

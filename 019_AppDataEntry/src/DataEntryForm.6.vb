@@ -1,8 +1,8 @@
 Imports System.Data.SQLite
 Imports PELROTEC
-Imports PELROTEC.SharedHelpers
-Imports PELROTEC.BSCStart
-Imports PELROTEC.BscToti
+Imports PELROTEC.BSCSHR
+Imports PELROTEC.ZALBEFENStart
+Imports PELROTEC.ZalbefenToti
 
 Partial Public Class DataEntryForm
     Inherits System.Windows.Forms.Form
@@ -18,7 +18,7 @@ Partial Public Class DataEntryForm
 
         Call CLR_SUB(1)
 
-        Using Cn = New SQLiteConnection(BSCStart.GetConnectionString())
+        Using Cn = New SQLiteConnection(ZALBEFENStart.GetConnectionString())
             Cn.Open()
             Using Cm As SQLiteCommand = Cn.CreateCommand()
                 Sql = ""
@@ -87,7 +87,7 @@ Partial Public Class DataEntryForm
         End Using
 
         ' This check comes after the read so that it overrides whatever the read found.
-        If BSCStart.ExeArgument.AccKbn = 2 Then _processingKind = 2
+        If ZALBEFENStart.ExeArgument.AccKbn = 2 Then _processingKind = 2
 
         Select Case rcvKey2
             Case "0"
@@ -146,7 +146,7 @@ Partial Public Class DataEntryForm
 
         Cursor.Current = Cursors.WaitCursor
 
-        Using Cn = New SQLiteConnection(BSCStart.GetConnectionString())
+        Using Cn = New SQLiteConnection(ZALBEFENStart.GetConnectionString())
             Cn.Open()
             Using Cm As SQLiteCommand = Cn.CreateCommand()
                 ' Every row for this case and tab is deleted first, then only the lines that pass

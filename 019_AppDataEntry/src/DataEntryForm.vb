@@ -2,7 +2,7 @@ Imports System.Data.SQLite
 
 Imports PELROTEC.BSCLOG
 Imports PELROTEC.BSCCON
-Imports PELROTEC.SharedHelpers
+Imports PELROTEC.BSCSHR
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class DataEntryForm
@@ -118,15 +118,15 @@ Partial Public Class DataEntryForm
     ''' These arrays are declared without bounds and stay Nothing until they are sized with ReDim.
     ''' Indexing one before that throws NullReferenceException.
     ''' </summary>
-    Private SetDat() As PELROTEC.SharedHelpers.SetDef                    ' 質問設定項目構造体
-    Private SetDtA() As PELROTEC.SharedHelpers.SetDef                    ' 質問設定項目構造体
-    Private SetDtB() As PELROTEC.SharedHelpers.SetDef                    ' 質問設定項目構造体
-    Private SetDtC() As PELROTEC.SharedHelpers.SetDef                    ' 質問設定項目構造体
-    Private SetDtD() As PELROTEC.SharedHelpers.SetDef                    ' 質問設定項目構造体
-    Private SetDtE() As PELROTEC.SharedHelpers.SetDef                    ' 質問設定項目構造体
-    Private SetDtF() As PELROTEC.SharedHelpers.SetDef                    ' 質問設定項目構造体
-    Private SetDtG() As PELROTEC.SharedHelpers.SetDef                    ' 質問設定項目構造体
-    Private SetDtH() As PELROTEC.SharedHelpers.SetDef                    ' 質問設定項目構造体
+    Private SetDat() As PELROTEC.BSCSHR.SetDef                    ' 質問設定項目構造体
+    Private SetDtA() As PELROTEC.BSCSHR.SetDef                    ' 質問設定項目構造体
+    Private SetDtB() As PELROTEC.BSCSHR.SetDef                    ' 質問設定項目構造体
+    Private SetDtC() As PELROTEC.BSCSHR.SetDef                    ' 質問設定項目構造体
+    Private SetDtD() As PELROTEC.BSCSHR.SetDef                    ' 質問設定項目構造体
+    Private SetDtE() As PELROTEC.BSCSHR.SetDef                    ' 質問設定項目構造体
+    Private SetDtF() As PELROTEC.BSCSHR.SetDef                    ' 質問設定項目構造体
+    Private SetDtG() As PELROTEC.BSCSHR.SetDef                    ' 質問設定項目構造体
+    Private SetDtH() As PELROTEC.BSCSHR.SetDef                    ' 質問設定項目構造体
 
     ''' <summary>
     ''' 入力データ格納配列

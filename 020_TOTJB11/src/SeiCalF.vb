@@ -1,6 +1,6 @@
 Imports System.Data.SQLite
 Imports System.Collections
-Imports PELROTEC.BSCStart
+Imports PELROTEC.ZALBEFENStart
 Imports PELROTEC.BSCSHR
 
 Public Class SeiCalF

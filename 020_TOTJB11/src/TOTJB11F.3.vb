@@ -24,13 +24,13 @@ Partial Public Class TOTJB11F
     '==========================================================================
     Private Sub Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'オプションコマンド解析
-        PELROTEC.BSCStart.ArgsGenerate(Environment.CommandLine)
+        PELROTEC.ZALBEFENStart.ArgsGenerate(Environment.CommandLine)
         'Form及び子コントロールのイベント設定（全て）
         SetEvent(Me)
 
         Dim Ret As Integer
         '初期処理
-        Ret = PELROTEC.BSCStart.PG_StartUp(0)
+        Ret = PELROTEC.ZALBEFENStart.PG_StartUp(0)
         '初期処理が失敗した場合、終了
         If Ret <> 0 Then
             ' End follows Close and stops the process at once, so no later step of Form_Load runs.
@@ -42,10 +42,10 @@ Partial Public Class TOTJB11F
 
         Dim RUN_EXE As String
 
-        RUN_EXE = PELROTEC.BSCStart.ExeArgument.ExeName.Trim
+        RUN_EXE = PELROTEC.ZALBEFENStart.ExeArgument.ExeName.Trim
         ' An empty caller name is accepted only in debug mode.
-        If PELROTEC.BSCStart.ExeArgument.ExeName.Trim.Equals("") Then
-            If PELROTEC.BSCStart.appSettings.DebugMode = False Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.ExeName.Trim.Equals("") Then
+            If PELROTEC.ZALBEFENStart.appSettings.DebugMode = False Then
                 MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.Critical)
                 Call End_Sub()
                 End
@@ -61,20 +61,20 @@ Partial Public Class TOTJB11F
             If RUN_EXE.StartsWith("TOTJB") Then
                 RUNEXENM = "TOTJB01"        '相手先(RUN)
             Else
-                If PELROTEC.BSCStart.appSettings.DebugMode = False Then
+                If PELROTEC.ZALBEFENStart.appSettings.DebugMode = False Then
                     MsgBox("このプログラムは正しく起動されていません。")
                     Call End_Sub()
                     End
                 Else
                     ' In this branch RUNEXENM stays Nothing.
-                    PELROTEC.BSCStart.ExeArgument.PgName = "TOTJB11"
+                    PELROTEC.ZALBEFENStart.ExeArgument.PgName = "TOTJB11"
                 End If
             End If
         End If
 
         '   17/03/30 AddStart
         ' 　　パラメータ設定（それぞれ、年度、学校ＣＤ、その他１、その他３）
-        If PELROTEC.BSCStart.appSettings.DebugMode And PELROTEC.BSCStart.ExeArgument.SendCode1 = "" Then
+        If PELROTEC.ZALBEFENStart.appSettings.DebugMode And PELROTEC.ZALBEFENStart.ExeArgument.SendCode1 = "" Then
             JikenKey0 = "2023"                      '年度
             JikenKey1 = "00055"                     '事業所コード（管理用）
             JikenKey2 = "1"                         '回数
@@ -84,13 +84,13 @@ Partial Public Class TOTJB11F
             ' SendCode1 is read by fixed position: year 4 characters, office code 5, count 1,
             ' month 2, 12 in total. The debug values above would arrive as "202300055104". Mid
             ' returns a shorter or empty string when SendCode1 is shorter, without an error.
-            JikenKey0 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, 1, 4)   'KEY0 年度
-            JikenKey1 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, 5, 5)   'KEY1 学校CD
-            JikenKey2 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, 10, 1)   'KEY2 その他１
-            JikenKey3 = Mid(PELROTEC.BSCStart.ExeArgument.SendCode1, 11, 2)  'KEY3 その他３
-            If PELROTEC.BSCStart.ExeArgument.SendCode2 <> "" Then
+            JikenKey0 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 1, 4)   'KEY0 年度
+            JikenKey1 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 5, 5)   'KEY1 学校CD
+            JikenKey2 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 10, 1)   'KEY2 その他１
+            JikenKey3 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 11, 2)  'KEY3 その他３
+            If PELROTEC.ZALBEFENStart.ExeArgument.SendCode2 <> "" Then
                 ' Integer.Parse raises FormatException when SendCode2 is not a whole number.
-                NENJI_KEY = Integer.Parse(PELROTEC.BSCStart.ExeArgument.SendCode2)
+                NENJI_KEY = Integer.Parse(PELROTEC.ZALBEFENStart.ExeArgument.SendCode2)
             Else
                 NENJI_KEY = 0
             End If
@@ -108,7 +108,7 @@ Partial Public Class TOTJB11F
         End If
 
         '   17/03/30 AddEnd
-        PELROTEC.BscToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 9)
+        PELROTEC.ZalbefenToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 9)
 
 
         Call IntSetSub()
@@ -135,7 +135,7 @@ Partial Public Class TOTJB11F
     '==========================================================================
     Private Sub Form_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' FormClosingFunc receives RUNEXENM before the arrays are released.
-        PELROTEC.BSCStart.FormClosingFunc(Me, RUNEXENM)
+        PELROTEC.ZALBEFENStart.FormClosingFunc(Me, RUNEXENM)
 
         '以下、任意のコードを追加
 
@@ -284,7 +284,7 @@ Partial Public Class TOTJB11F
 
         ' With AccKbn other than 0, the update captions on F1, F3 and F10 are blanked. Only the
         ' text changes here, not Enabled.
-        If PELROTEC.BSCStart.ExeArgument.AccKbn = 0 Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn = 0 Then
             CmdFky(0).Text = vbCrLf & "更新･基本"
             CmdFky(1).Text = vbCrLf & ""
             CmdFky(2).Text = vbCrLf & "更　新"
@@ -512,7 +512,7 @@ Partial Public Class TOTJB11F
                         Exit Sub
                 End Select
 
-                PELROTEC.BSCStart.TxtObj.ChkKpsSub(Me.ActiveControl, PicType, MojiLen, MsgStr, e)
+                PELROTEC.ZALBEFENStart.TxtObj.ChkKpsSub(Me.ActiveControl, PicType, MojiLen, MsgStr, e)
             End If
         Else
             ' Characters typed into any control other than a TextBox are discarded.
@@ -770,13 +770,13 @@ Partial Public Class TOTJB11F
 
         Select Case FcsNam
             Case "Dat"
-                ErrChk = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDat(FcsInd), SetDat, FcsInd)         '属性チェック*************'
+                ErrChk = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDat(FcsInd), SetDat, FcsInd)         '属性チェック*************'
             Case "DtA"
-                ErrChk = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtA(FcsInd), SetDtA, FcsInd)         '属性チェック*************'
+                ErrChk = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtA(FcsInd), SetDtA, FcsInd)         '属性チェック*************'
             Case "DtB"
-                ErrChk = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtB(FcsInd), SetDtB, FcsInd)         '属性チェック*************'
+                ErrChk = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtB(FcsInd), SetDtB, FcsInd)         '属性チェック*************'
             Case "DtC"
-                ErrChk = PELROTEC.BSCStart.TxtObj.ChkDatFnc(TxtDtC(FcsInd), SetDtC, FcsInd)         '属性チェック*************'
+                ErrChk = PELROTEC.ZALBEFENStart.TxtObj.ChkDatFnc(TxtDtC(FcsInd), SetDtC, FcsInd)         '属性チェック*************'
 
         End Select
 
@@ -867,7 +867,7 @@ Partial Public Class TOTJB11F
                         SetVal = WrkDtC(FInd)
 
                 End Select
-                SetVal = PELROTEC.BSCStart.TxtObj.TxtDspSub(SetVal, SetFmt, SW)        '2017.5.31
+                SetVal = PELROTEC.ZALBEFENStart.TxtObj.TxtDspSub(SetVal, SetFmt, SW)        '2017.5.31
 
             Case 2          '表示用→ﾜｰｸ変換
                 Select Case FNam
@@ -883,7 +883,7 @@ Partial Public Class TOTJB11F
 
                 End Select
 
-                SetVal = PELROTEC.BSCStart.TxtObj.TxtBufSub(SetVal, SetFmt)        '2017.5.31
+                SetVal = PELROTEC.ZALBEFENStart.TxtObj.TxtBufSub(SetVal, SetFmt)        '2017.5.31
             Case 3
             Case Else
         End Select

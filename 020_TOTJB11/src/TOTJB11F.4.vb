@@ -118,7 +118,7 @@ Partial Public Class TOTJB11F
                         RUNEXENM = ""
                         ' In debug mode RUNEXENM stays empty. Otherwise key 11 leads to TOTJB01
                         ' like key 0.
-                        If PELROTEC.BSCStart.appSettings.DebugMode = False Then
+                        If PELROTEC.ZALBEFENStart.appSettings.DebugMode = False Then
                             RUNEXENM = "TOTJB01.EXE"
                         End If
                         Call End_Sub()
@@ -152,7 +152,7 @@ Partial Public Class TOTJB11F
         End If
 
         'アクセス区分による制御パート
-        If PELROTEC.BSCStart.ExeArgument.AccKbn <> 0 Then
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn <> 0 Then
             Mid(FNC_MAT, 1, 3) = "000"
             ' Position 10 is key 9 (再計算). With the first three positions zeroed, a nonzero access
             ' class turns off keys 0 to 2 and key 9 whatever field has focus.
@@ -281,7 +281,7 @@ Partial Public Class TOTJB11F
         WrkDtB(1) = Get_WrkDtB(1, JikenKey2, JikenKey3)
 
 
-        Using cn As New SQLiteConnection(PELROTEC.BSCStart.GetConnectionString)
+        Using cn As New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString)
             cn.Open()
             Using cm As SQLiteCommand = cn.CreateCommand
                 LblDpA(0).Text = RyoukinControl1.HousyuNM
@@ -362,7 +362,7 @@ Partial Public Class TOTJB11F
         End Using
         ' This runs after both queries, so access class 2 always overrides the found or not-found
         ' result.
-        If PELROTEC.BSCStart.ExeArgument.AccKbn = 2 Then SyrKbn = 2
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn = 2 Then SyrKbn = 2
         For LineNo = 0 To MAXTBL
             Call TxtSetSub("Dat", LineNo, 1)
             TxtDat(LineNo).Enabled = True
@@ -384,10 +384,10 @@ Partial Public Class TOTJB11F
         Dim IDX As Integer
         LineCnt = 0
         'ﾃﾞｰﾀ検索
-        Using cn As New SQLiteConnection(PELROTEC.BSCStart.GetConnectionString)
+        Using cn As New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString)
             cn.Open()
             Using cm As SQLiteCommand = cn.CreateCommand
-                strSQL = PELROTEC.BscToti.CreateSQL_TtkGet(JikenKey2, 1, SW, TTK_KEY)
+                strSQL = PELROTEC.ZalbefenToti.CreateSQL_TtkGet(JikenKey2, 1, SW, TTK_KEY)
                 cm.CommandText = strSQL
                 Using dc As SQLiteDataReader = cm.ExecuteReader
                     If dc.HasRows = True Then

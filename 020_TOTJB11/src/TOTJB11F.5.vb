@@ -1,6 +1,6 @@
 Imports System.Data.SQLite
 Imports PELROTEC.BSCSHR
-Imports PELROTEC.BSCStart
+Imports PELROTEC.ZALBEFENStart
 
 Partial Public Class TOTJB11F
     Inherits System.Windows.Forms.Form

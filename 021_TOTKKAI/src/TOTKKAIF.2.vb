@@ -276,7 +276,7 @@ Partial Public Class TOTKKAIF
         ctlInpMsg.Add("CmbDat08", "請求書の合計額(報酬額と印紙代・立替金の合計)を印字する位置を選択して下さい。(0:印紙代・立替金の右、1:印紙代・立替金の下)")
 
         'tbNݒ
-        If PELROTEC.BSCStart.ExeArgument.AccKbn = 0 Then     '   敪F0F敪F0 --> xs(˼ނ/)
+        If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn = 0 Then     '   敪F0F敪F0 --> xs(˼ނ/)
             ' The leading vbNewLine puts each caption on the button's second line.
             CmdFky(0).Text = vbNewLine & "更　新"  'uX
             CmdFky(1).Text = vbNewLine & "削　除"  'uX

@@ -13,7 +13,7 @@ Partial Public Class TOTKKAIF
         Dim setsql As String = String.Empty
         Dim i As Integer
 
-        Using sqlCon As New System.Data.SQLite.SQLiteConnection(BSCStart.GetConnectionString)
+        Using sqlCon As New System.Data.SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString)
             sqlCon.Open()
             Using sqlCmd As SQLiteCommand = sqlCon.CreateCommand
 
@@ -136,7 +136,7 @@ Partial Public Class TOTKKAIF
 
         ' Access level 2 changes only the label text. SyrKbn and the field states are set the same
         ' way as for other levels.
-        If BSCStart.ExeArgument.AccKbn = 2 Then
+        If ZALBEFENStart.ExeArgument.AccKbn = 2 Then
             LblSyr.Text = "参照"
         End If
 
@@ -213,9 +213,9 @@ Partial Public Class TOTKKAIF
         BSCSHR.ADOSTR(42) = WrkDat(27)
 
 
-        Call BSCStart.ADO_UPD(BSCSHR.KKAI)
+        Call ZALBEFENStart.ADO_UPD(BSCSHR.KKAI)
 
-        BSCStart.MSTKAI.Read()
+        ZALBEFENStart.MSTKAI.Read()
 
     End Sub
 
@@ -229,7 +229,7 @@ Partial Public Class TOTKKAIF
         Dim Trg As Boolean = False
 
         Try
-            Using sqlCon As New System.Data.SQLite.SQLiteConnection(BSCStart.GetConnectionString)
+            Using sqlCon As New System.Data.SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString)
                 sqlCon.Open()
                 Using sqlCmd As SQLiteCommand = sqlCon.CreateCommand
 
@@ -266,7 +266,7 @@ Partial Public Class TOTKKAIF
             BSCSHR.ADOFLG(3) = 1
             BSCSHR.ADOSTR(3) = "土地家屋調査士" '顧問名称
 
-            Call BSCStart.ADO_UPD(BSCSHR.MTNT)
+            Call ZALBEFENStart.ADO_UPD(BSCSHR.MTNT)
 
         End If
 

@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports System.Data.SQLite
 Imports System.Windows.Forms
-Imports PELROTEC.BSCStart
+Imports PELROTEC.ZALBEFENStart
 Imports PELROTEC.BSCSHR
 Imports IXRELIA
 
@@ -302,7 +302,7 @@ Public Class BSCPRT
             lbl.Refresh()
 
             Using oConnection As New SQLiteConnection( _
-                PELROTEC.BSCStart.GetConnectionString())
+                PELROTEC.ZALBEFENStart.GetConnectionString())
                 oConnection.Open()
 
                 Using oCommand As SQLiteCommand = oConnection.CreateCommand()
@@ -576,7 +576,7 @@ Public Class BSCPRT
             lbl.Refresh()
 
             Using oConnection As New SQLiteConnection( _
-                PELROTEC.BSCStart.GetConnectionString())
+                PELROTEC.ZALBEFENStart.GetConnectionString())
                 oConnection.Open()
 
                 Using oCommand As SQLiteCommand = oConnection.CreateCommand()
@@ -768,7 +768,7 @@ Public Class BSCPRT
         End If
 
         Using oConnection1 As New SQLiteConnection(
-                PELROTEC.BSCStart.GetConnectionString())
+                PELROTEC.ZALBEFENStart.GetConnectionString())
             oConnection1.Open()
             Using oCommand1 As SQLiteCommand = oConnection1.CreateCommand()
                 oCommand1.CommandText = sSQL
@@ -1193,7 +1193,7 @@ Public Class BSCPRT
             lbl.Refresh()
 
             Using oConnection As New SQLiteConnection( _
-                PELROTEC.BSCStart.GetConnectionString())
+                PELROTEC.ZALBEFENStart.GetConnectionString())
                 oConnection.Open()
 
                 Using oCommand As SQLiteCommand = oConnection.CreateCommand()
@@ -1515,7 +1515,7 @@ Public Class BSCPRT
             lbl.Refresh()
 
             Using oConnection As New SQLiteConnection( _
-                PELROTEC.BSCStart.GetConnectionString())
+                PELROTEC.ZALBEFENStart.GetConnectionString())
                 oConnection.Open()
 
                 Using oCommand As SQLiteCommand = oConnection.CreateCommand()

@@ -46,7 +46,7 @@ Public Class BSCSELF
         ' Lets the labels paint before the report call holds the UI thread.
         My.Application.DoEvents()
 
-        Select Case PELROTEC.BSCStart.ExeArgument.PgName
+        Select Case PELROTEC.ZALBEFENStart.ExeArgument.PgName
             Case "TOTPPRT1"
                 Call BSCPRT.GLBPRT1(LblDsp(2))
             Case "TOTPPRT2"

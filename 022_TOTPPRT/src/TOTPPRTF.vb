@@ -1,7 +1,7 @@
 Imports PELROTEC.BSCSHR
-Imports PELROTEC.BSCStart
+Imports PELROTEC.ZALBEFENStart
 Imports PELROTEC.IXRELIA
-Imports PELROTEC.BscToti
+Imports PELROTEC.ZalbefenToti
 
 Public Class TOTPPRTF
 

@@ -2,7 +2,7 @@ Imports Microsoft.VisualBasic.Strings
 
 Imports System.IO
 
-Imports PELROTEC.SharedSettings
+Imports PELROTEC.BSCSHR
 Imports IXRELIA.BSCPREF
 
 Public Partial Class BSCSELF

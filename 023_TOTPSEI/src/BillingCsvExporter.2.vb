@@ -1,4 +1,4 @@
-Imports SharedSettings
+Imports BSCSHR
 
 Partial Public Class BillingCsvExporter
 
@@ -20,7 +20,7 @@ Partial Public Class BillingCsvExporter
             Next
         Next
 
-        Using con As New System.Data.SQLite.SQLiteConnection(PELROTEC.BSCStart.GetConnectionString)
+        Using con As New System.Data.SQLite.SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString)
             con.Open()
             Using com As System.Data.SQLite.SQLiteCommand = con.CreateCommand
                 ' Both queries run on this command and reuse this one parameter. A null cd

@@ -3,7 +3,7 @@ Imports Microsoft.VisualBasic.Strings
 Imports System.Data.SQLite
 Imports System.Drawing.Printing
 
-Imports PELROTEC.SharedSettings
+Imports PELROTEC.BSCSHR
 
 Imports IXRELIA.BSCPREF
 
@@ -94,12 +94,12 @@ Partial Public Class BillingCsvExporter
                     KeisanKin = pJiken.JikenGoukei.SYOTAX                   '消費税
             End Select
 
-            For j As Integer = 0 To PELROTEC.SharedSettings.PrtIrai(loopCnt).Count - 1  '***********************************************************債権者ループ
+            For j As Integer = 0 To PELROTEC.BSCSHR.PrtIrai(loopCnt).Count - 1  '***********************************************************債権者ループ
                 If calCnt <> 9 Then
                     ' Each share is rounded down. For example, 1,001 split 50% and 50% gives 500
                     ' each, and the leftover 1 goes to party 0 below. Math.Floor returns a whole
                     ' Double, so the Integer conversion does no further rounding.
-                    Zeikin = Math.Floor(Val(KeisanKin) * (PELROTEC.SharedSettings.PrtIrai(loopCnt)(j).BunRitu / 100))
+                    Zeikin = Math.Floor(Val(KeisanKin) * (PELROTEC.BSCSHR.PrtIrai(loopCnt)(j).BunRitu / 100))
                 Else
                     ' Tax is worked out per party from its own Subtotal, not split by ratio. With
                     ' TaxKbn 0 the Subtotal includes tax, so a TaxRitu of 10 takes 10/110 of it;
@@ -211,7 +211,7 @@ Partial Public Class BillingCsvExporter
         Dim Kei As Integer
         Dim Sotoku As Integer
 
-        For jj As Integer = 0 To PELROTEC.SharedSettings.PrtIrai(loopCnt).Count - 1
+        For jj As Integer = 0 To PELROTEC.BSCSHR.PrtIrai(loopCnt).Count - 1
             ' Withholding income tax applies only when HojinKbn is 1; other cases get 0. The
             ' amount is (base − 10,000) × 10% × KAI019/100.
             If pJiken.JikenGoukei.HojinKbn = 1 Then
@@ -220,23 +220,23 @@ Partial Public Class BillingCsvExporter
                         Kei = JikenSeikyu(jj).Subtotal
                         ' The TaxNote text repeats the formula with the same KAI019/100 factor, so
                         ' keep it in step with the calculation below.
-                        JikenSeikyu(jj).TaxNote = "(①－10,000)×10％×" & PELROTEC.BSCStart.MSTKAI.KAI019 / 100
+                        JikenSeikyu(jj).TaxNote = "(①－10,000)×10％×" & PELROTEC.ZALBEFENStart.MSTKAI.KAI019 / 100
                     Case Else
 
                         ' Unless TaxKbn is 1, Subtotal already holds the tax, so the tax is taken
                         ' off to get the base.
                         Kei = JikenSeikyu(jj).Subtotal - JikenSeikyu(jj).ZEIKIN
-                        JikenSeikyu(jj).TaxNote = "((①－②)－10,000)×10％×" & PELROTEC.BSCStart.MSTKAI.KAI019 / 100
+                        JikenSeikyu(jj).TaxNote = "((①－②)－10,000)×10％×" & PELROTEC.ZALBEFENStart.MSTKAI.KAI019 / 100
                 End Select
                 ' KAI020 picks the rounding the same way TaxHsu does: 1 rounds half away from
                 ' zero, 2 rounds up and any other value rounds down.
-                Select Case PELROTEC.BSCStart.MSTKAI.KAI020
+                Select Case PELROTEC.ZALBEFENStart.MSTKAI.KAI020
                     Case 1
-                        Sotoku = Math.Round((Kei - 10000) * (0.1 * Convert.ToDouble(PELROTEC.BSCStart.MSTKAI.KAI019 / 100)), 0, MidpointRounding.AwayFromZero)
+                        Sotoku = Math.Round((Kei - 10000) * (0.1 * Convert.ToDouble(PELROTEC.ZALBEFENStart.MSTKAI.KAI019 / 100)), 0, MidpointRounding.AwayFromZero)
                     Case 2
-                        Sotoku = Math.Ceiling((Kei - 10000) * (0.1 * Convert.ToDouble(PELROTEC.BSCStart.MSTKAI.KAI019 / 100)))
+                        Sotoku = Math.Ceiling((Kei - 10000) * (0.1 * Convert.ToDouble(PELROTEC.ZALBEFENStart.MSTKAI.KAI019 / 100)))
                     Case Else
-                        Sotoku = Math.Floor((Kei - 10000) * (0.1 * Convert.ToDouble(PELROTEC.BSCStart.MSTKAI.KAI019 / 100)))
+                        Sotoku = Math.Floor((Kei - 10000) * (0.1 * Convert.ToDouble(PELROTEC.ZALBEFENStart.MSTKAI.KAI019 / 100)))
                 End Select
                 ' A base at or below 10,000, such as 8,000, gives zero or less, which is held at
                 ' 0.

@@ -1,5 +1,5 @@
 Imports PELROTEC
-Imports PELROTEC.SharedSettings
+Imports PELROTEC.BSCSHR
 
 Partial Public Class TOTPSEIF
     Inherits System.Windows.Forms.Form
@@ -9,13 +9,13 @@ Partial Public Class TOTPSEIF
     'フォーム初期処理
     Private Sub Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'コマンドライン引数とアセンブリ情報を解析してアプリケーション情報を設定
-        BSCStart.ArgsGenerate(Environment.CommandLine)
+        ZALBEFENStart.ArgsGenerate(Environment.CommandLine)
 
         'イベント定義
         SetEvent(Me)
 
         '環境変数設定
-        Dim nReturn As Integer = BSCStart.PG_StartUp(0)
+        Dim nReturn As Integer = ZALBEFENStart.PG_StartUp(0)
         ' End_Sub closes the form, and End then ends the process, so nothing after this line runs
         ' when startup fails.
         If nReturn <> 0 Then
@@ -33,10 +33,10 @@ Partial Public Class TOTPSEIF
             AddHandler Me.CmbTbD(ii).SelectedIndexChanged, AddressOf CmbTbD_SelectedIndexChanged
         Next
 
-        Dim WrkRunEx As String = BSCStart.ExeArgument.ExeName.Trim
+        Dim WrkRunEx As String = ZALBEFENStart.ExeArgument.ExeName.Trim
         If (WrkRunEx.Equals("") = True) Then
-            If BSCStart.appSettings.DebugMode Then
-                BSCStart.ExeArgument.PgName = "TOTPSEI"
+            If ZALBEFENStart.appSettings.DebugMode Then
+                ZALBEFENStart.ExeArgument.PgName = "TOTPSEI"
             Else
                 MsgBox("このプログラムは正しく起動されていません。", MsgBoxStyle.Critical)
                 End_Sub()
@@ -48,12 +48,12 @@ Partial Public Class TOTPSEIF
             If WrkRunEx = "WELDETIA" OrElse WrkRunEx = "TOTJB01" Then
                 RUNEXENM = WrkRunEx
             Else
-                If BSCStart.appSettings.DebugMode = False Then
+                If ZALBEFENStart.appSettings.DebugMode = False Then
                     MsgBox("このプログラムは正しく起動されていません。")
                     End_Sub()
                     End
                 Else
-                    BSCStart.ExeArgument.PgName = "TOTPSEI"
+                    ZALBEFENStart.ExeArgument.PgName = "TOTPSEI"
                 End If
             End If
         End If
@@ -64,26 +64,26 @@ Partial Public Class TOTPSEIF
         Call CLR_SUB(0)
 
         '会社、拠点名称設定
-        SharedSettings.PrtKbn = BSCStart.MSTKAI.KAI039
-        ' The company setting KAI039 is kept in SharedSettings.PrtKbn and also picks the shading
+        BSCSHR.PrtKbn = ZALBEFENStart.MSTKAI.KAI039
+        ' The company setting KAI039 is kept in BSCSHR.PrtKbn and also picks the shading
         ' color of the header label.
-        Me.LblDsp(0).BackColor = BscToti.Get_ShadedColor(SharedSettings.PrtKbn)
+        Me.LblDsp(0).BackColor = ZalbefenToti.Get_ShadedColor(BSCSHR.PrtKbn)
 
         'チェックボックスリストの生成
         Call Create_CHKLSTBOX()
 
         'Split_Call対応
         'パラメータで起動された場合は、セット＆実行
-        If Trim(BSCStart.ExeArgument.SendCode1) <> "" Then
+        If Trim(ZALBEFENStart.ExeArgument.SendCode1) <> "" Then
 
             ' SendCode1 holds the processing month in characters 1-4 and the receipt No in
             ' characters 5-9. Mid does not throw when the string is shorter; it returns a shorter
             ' or empty value.
-            DataValues(0) = Mid(BSCStart.ExeArgument.SendCode1, 1, 4)                      '処理年月
+            DataValues(0) = Mid(ZALBEFENStart.ExeArgument.SendCode1, 1, 4)                      '処理年月
             Call TxtSetSub("Dat", 0, 1)
 
             'Split_Call対応
-            DataValues(1) = Mid(BSCStart.ExeArgument.SendCode1, 5, 5)                      '受付No
+            DataValues(1) = Mid(ZALBEFENStart.ExeArgument.SendCode1, 5, 5)                      '受付No
             Call TxtSetSub("Dat", 1, 1)
 
             'ファンクション実行
@@ -91,7 +91,7 @@ Partial Public Class TOTPSEIF
             Call HsuDat_Get(DataValues(1))
 
         Else
-            DataValues(0) = BSCStart.MSTKAI.SyrNendo
+            DataValues(0) = ZALBEFENStart.MSTKAI.SyrNendo
             Call TxtSetSub("Dat", 0, 1)
         End If
 
@@ -106,7 +106,7 @@ Partial Public Class TOTPSEIF
     End Sub
     Private Sub Form_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         '(2)オブジェクトの解放
-        BSCStart.FormClosingFunc(Me, RUNEXENM)
+        ZALBEFENStart.FormClosingFunc(Me, RUNEXENM)
         ' Arrays are released only after FormClosingFunc has been given RUNEXENM.
         SetDat = Nothing
         DataValues = Nothing
@@ -282,7 +282,7 @@ Partial Public Class TOTPSEIF
 
         'ファンクションボタンカラーセット
         For ii As Integer = 0 To 7
-            Me.BtnDat(ii).BackColor = BscToti.Get_ShadedColor(ii)
+            Me.BtnDat(ii).BackColor = ZalbefenToti.Get_ShadedColor(ii)
         Next
 
         '印刷区分選択コンボボックスのアイテムを設定
@@ -539,7 +539,7 @@ Partial Public Class TOTPSEIF
                             Exit Sub
                     End Select
 
-                    BSCStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, TextBox), intKeta, intDot, strKeyPress, e)
+                    ZALBEFENStart.TxtObj.ChkKpsSub(CType(Me.ActiveControl, TextBox), intKeta, intDot, strKeyPress, e)
                 End If
             End If
         Else

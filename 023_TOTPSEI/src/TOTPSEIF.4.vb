@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
 
-Imports PELROTEC.SharedSettings
-Imports PELROTEC.BSCStart
+Imports PELROTEC.BSCSHR
+Imports PELROTEC.ZALBEFENStart
 
 Partial Public Class TOTPSEIF
     Inherits System.Windows.Forms.Form

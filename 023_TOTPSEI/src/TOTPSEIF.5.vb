@@ -1,8 +1,8 @@
-Imports PELROTEC.BscToti
+Imports PELROTEC.ZalbefenToti
 Imports PELROTEC.BscXfer
-Imports PELROTEC.SharedSettings
+Imports PELROTEC.BSCSHR
 Imports PELROTEC.BSCPRT
-Imports PELROTEC.BSCStart
+Imports PELROTEC.ZALBEFENStart
 Imports BSCINQ0
 
 Partial Public Class TOTPSEIF

@@ -1,8 +1,8 @@
 Option Strict Off
 
 Imports System.Data.SQLite
-Imports PELROTEC.BSCStart
-Imports PELROTEC.SharedSettings
+Imports PELROTEC.ZALBEFENStart
+Imports PELROTEC.BSCSHR
 Imports BSCINQ0.BSCINQ0Y
 Imports IXRELIA.IXRELIA0Y
 

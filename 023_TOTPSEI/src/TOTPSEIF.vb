@@ -53,8 +53,8 @@ Partial Public Class TOTPSEIF
     ''' Arrays declared without a size are Nothing until ReDim. Indexing one before that throws
     ''' NullReferenceException.
     ''' </summary>
-    Private SetDat() As PELROTEC.SharedSettings.SetDef
-    Private SetTbl() As PELROTEC.SharedSettings.SetDef
+    Private SetDat() As PELROTEC.BSCSHR.SetDef
+    Private SetTbl() As PELROTEC.BSCSHR.SetDef
 
     Private FocusIndex As Integer
     Private FocusName As String
