@@ -568,7 +568,7 @@ Public Class BSCLICF
         ' All failure paths share one message box. The title and text come from whichever branch
         ' failed.
         If DAT_CHK <> True Then
-            ZALBEFENStart.DlgDEF = MsgBoxStyle.MsgBoxDefaultButton1 + MsgBoxStyle.OkOnly + MsgBoxStyle.Critical
+            ZALBEFENStart.DlgDEF = MsgBoxStyle.DefaultButton1 + MsgBoxStyle.OkOnly + MsgBoxStyle.Critical
             MsgBox(ZALBEFENStart.DlgMSG, ZALBEFENStart.DlgDEF, ZALBEFENStart.DlgTTL)
 
         End If
