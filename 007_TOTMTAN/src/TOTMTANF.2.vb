@@ -52,6 +52,18 @@ Partial Public Class TOTMTANF
             AddHandler LblBak(w_Idx).Click, AddressOf LblBak_Click
             AddHandler LblDat(w_Idx).Click, AddressOf LblBak_Click
         Next
+        For w_Idx As Integer = 0 To MAXFKY
+            AddHandler CmdFky(w_Idx).Click, AddressOf CmdFky_Click
+            AddHandler LblFky(w_Idx).Click, AddressOf CmdFky_Click
+            AddHandler CmdFky(w_Idx).Enter, AddressOf CmdFky_Enter
+            AddHandler CmdFky(w_Idx).Leave, AddressOf CmdFky_Leave
+        Next
+        AddHandler CmbDat(0).Enter, AddressOf CmbDat_Enter
+        AddHandler CmbDat(0).Leave, AddressOf CmbDat_Leave
+        AddHandler CmbDat(0).SelectedIndexChanged, AddressOf CmbDat_SelectedIndexChanged
+        AddHandler TxtPre.Enter, AddressOf TxtPre_Enter
+        AddHandler TxtNxt.Enter, AddressOf TxtNxt_Enter
+        AddHandler TxtKak.Enter, AddressOf TxtKak_Enter
 
     End Sub
 

@@ -27,6 +27,8 @@ Public Class TestDatabase
         ZALBEFENStart.appSettings.SqlPath = Path.Combine(Root, "data", "SQL") & Path.DirectorySeparatorChar
         ZALBEFENStart.appSettings.DBPATH = Folder
         ZALBEFENStart.appSettings.DataBase = "BSCDATA.db"
+        ZALBEFENStart.appSettings.PrtPath = Folder : ZALBEFENStart.appSettings.PrpPath = Folder
+        ZALBEFENStart.appSettings.OutPath = Folder : ZALBEFENStart.appSettings.CsvPath = Folder
         If ZALBEFENStart.FILTBL_SET() <> 0 Then Throw New InvalidOperationException(ZALBEFENStart.DlgMSG)
         ZALBEFENStart.MSTKAI.Read()
     End Sub
