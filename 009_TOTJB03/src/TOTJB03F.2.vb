@@ -288,8 +288,8 @@ Partial Public Class TOTJB03F
         ctlInpMsg.Add("TxtDtA06", "単価を入力して下さい。")
         ctlInpMsg.Add("TxtDtB00", "分筆後の筆数を入力して下さい。")
         ctlInpMsg.Add("TxtDtB01", "加減率を入力して下さい。")
-        ctlInpMsg.Add("TxtDtB02", "同加算区画数を入力して下さい。")
-        ctlInpMsg.Add("TxtDtB03", "単価を入力して下さい。")
+        ctlInpMsg.Add("TxtDtB02", "単価を入力して下さい。")
+        ctlInpMsg.Add("TxtDtB03", "同加算区画数を入力して下さい。")
         ctlInpMsg.Add("TxtDtB04", "加減率を入力して下さい。")
         ctlInpMsg.Add("TxtDtB05", "単価を入力して下さい。")
 
@@ -742,7 +742,7 @@ Proc_Exit:
 
         ' テキスト表示
         Select Case SW
-            Case 1
+            Case 0, 1
                 Select Case FNam
                     Case "DtA"
                         Fval = WrkDtA(FInd)
@@ -765,7 +765,7 @@ Proc_Exit:
 
         ' テキストボックス表示
         Select Case SW
-            Case 1
+            Case 0, 1
                 Select Case FNam
                     Case "DtA"
                         TxtDtA(FInd).Text = Fval

@@ -12,7 +12,7 @@ Partial Public Class TOTJB03F
 
 #Region "コマンドボタン イベント"
     'コマンドボタン
-    Private Sub CmdFky_Enter(sender As Object, e As EventArgs)
+    Private Sub CmdFky_Enter(sender As Object, e As EventArgs) Handles CmdFky0.Enter, CmdFky1.Enter, CmdFky2.Enter, CmdFky3.Enter, CmdFky4.Enter, CmdFky5.Enter, CmdFky6.Enter, CmdFky7.Enter, CmdFky8.Enter, CmdFky9.Enter, CmdFky10.Enter, CmdFky11.Enter
         Dim Ind As Integer
         Ind = Val(Replace(sender.name, "CmdFky", ""))
         '内部退避（コマンド）
@@ -30,13 +30,13 @@ Partial Public Class TOTJB03F
             FNC_SET()
         End If
     End Sub
-    Private Sub CmdFky_Leave(sender As Object, e As EventArgs)
+    Private Sub CmdFky_Leave(sender As Object, e As EventArgs) Handles CmdFky0.Leave, CmdFky1.Leave, CmdFky2.Leave, CmdFky3.Leave, CmdFky4.Leave, CmdFky5.Leave, CmdFky6.Leave, CmdFky7.Leave, CmdFky8.Leave, CmdFky9.Leave, CmdFky10.Leave, CmdFky11.Leave
         TxtPre.Enabled = True
         TxtNxt.Enabled = True
 
     End Sub
     'クリック時
-    Private Sub CmdFky_Click(sender As Object, e As EventArgs)
+    Private Sub CmdFky_Click(sender As Object, e As EventArgs) Handles CmdFky0.Click, CmdFky1.Click, CmdFky2.Click, CmdFky3.Click, CmdFky4.Click, CmdFky5.Click, CmdFky6.Click, CmdFky7.Click, CmdFky8.Click, CmdFky9.Click, CmdFky10.Click, CmdFky11.Click, LblFky0.Click, LblFky1.Click, LblFky2.Click, LblFky3.Click, LblFky4.Click, LblFky5.Click, LblFky6.Click, LblFky7.Click, LblFky8.Click, LblFky9.Click, LblFky10.Click, LblFky11.Click
         Dim DIdx As Integer
         'デザイントリガーのためボタンとラベルを判定してコントロール名を切り出す。
         If TypeOf (sender) Is Button Then
@@ -140,7 +140,7 @@ Partial Public Class TOTJB03F
 
 #Region "項目 Enter"
     '移動ボタン
-    Private Sub TxtPre_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtPre_Enter(sender As Object, e As EventArgs) Handles TxtPre.Enter
         FcsNam = "Cmd"
         FcsInd = 0
         CSR_CTL = 1
@@ -151,7 +151,7 @@ Partial Public Class TOTJB03F
         TxtPre.Enabled = False
     End Sub
 
-    Private Sub TxtNxt_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtNxt_Enter(sender As Object, e As EventArgs) Handles TxtNxt.Enter
         FcsNam = "Cmd"
         FcsInd = 0
         CSR_CTL = 2
@@ -161,7 +161,7 @@ Partial Public Class TOTJB03F
     End Sub
 
     'リターン時
-    Private Sub TxtKak_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtKak_Enter(sender As Object, e As EventArgs) Handles TxtKak.Enter
         FcsNam = "Kak"
         FcsInd = 0
         CSR_CTL = 2

@@ -237,7 +237,7 @@ Partial Public Class TOTJB03F
         End If
     End Sub
 
-    Private Sub BtnSansyo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnSansyo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSansyo.Click
         Dim SyscodeMtv As String = FcsNam
         Dim FcsIndMtv As Integer = FcsInd
 

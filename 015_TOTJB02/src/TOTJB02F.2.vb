@@ -297,7 +297,7 @@ Partial Public Class TOTJB02F
 		End Select
 	End Sub
 
-    Private Sub LblBkA_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LblBkA05.Click, LblBkA06.Click, LblBkA07.Click, LblBkA08.Click, LblBkA09.Click, LblBkA10.Click, LblBkA11.Click
+    Private Sub LblBkA_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LblBkA00.Click, LblBkA01.Click, LblBkA02.Click, LblBkA03.Click, LblBkA04.Click, LblBkA05.Click, LblBkA06.Click, LblBkA07.Click, LblBkA08.Click, LblBkA09.Click, LblBkA10.Click, LblBkA11.Click
 		Dim KepInd As Integer
 		' The label suffix is the row, so LblBkA07 selects TxtDtA(7).
 		KepInd = Val(Replace(sender.name, "LblBkA", ""))
@@ -309,7 +309,7 @@ Partial Public Class TOTJB02F
 		End If
 	End Sub
 
-    Private Sub LblBkB_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LblBkB05.Click, LblBkB06.Click, LblBkB07.Click, LblBkB08.Click, LblBkB09.Click, LblBkB10.Click, LblBkB11.Click
+    Private Sub LblBkB_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LblBkB00.Click, LblBkB01.Click, LblBkB02.Click, LblBkB03.Click, LblBkB04.Click, LblBkB05.Click, LblBkB06.Click, LblBkB07.Click, LblBkB08.Click, LblBkB09.Click, LblBkB10.Click, LblBkB11.Click
         Dim KepInd As Integer
         KepInd = Val(Replace(sender.name, "LblBkB", ""))
         If TxtDtB(KepInd).Enabled Then
@@ -338,7 +338,7 @@ Partial Public Class TOTJB02F
         TxtPre.Enabled = True
         TxtNxt.Enabled = True
     End Sub
-    Private Sub CmdFky_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFky0.Click, CmdFky1.Click, CmdFky10.Click, CmdFky11.Click, CmdFky2.Click, CmdFky3.Click, CmdFky4.Click, CmdFky5.Click, CmdFky6.Click, CmdFky7.Click, CmdFky8.Click, CmdFky9.Click
+    Private Sub CmdFky_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFky0.Click, CmdFky1.Click, CmdFky10.Click, CmdFky11.Click, CmdFky2.Click, CmdFky3.Click, CmdFky4.Click, CmdFky5.Click, CmdFky6.Click, CmdFky7.Click, CmdFky8.Click, CmdFky9.Click, LblFky0.Click, LblFky1.Click, LblFky2.Click, LblFky3.Click, LblFky4.Click, LblFky5.Click, LblFky6.Click, LblFky7.Click, LblFky8.Click, LblFky9.Click, LblFky10.Click, LblFky11.Click
         Dim KepInd As Integer
         If TypeOf sender Is Button Then
             KepInd = Val(Replace(sender.name, "CmdFky", ""))
@@ -365,8 +365,8 @@ Partial Public Class TOTJB02F
                 If CHK_PUT() = 0 Then
                     Call CLR_SUB(1)
                     Call DAT_GET(JikenKey2, JikenKey3)
-                    FcsNam = "Dat"
-                    FcsInd = 1
+                    FcsNam = "DtB"
+                    FcsInd = 0
                     CSR_CTL = 0
                     SET_CSR()
                 End If
@@ -451,7 +451,7 @@ Partial Public Class TOTJB02F
         TxtNxt.TabStop = False
         TxtNxt.Enabled = False
     End Sub
-    Private Sub TxtKak_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtKak_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles TxtKak.Enter
         FcsNam = "Kak"
         FcsInd = 0
         CSR_CTL = 2

@@ -168,7 +168,7 @@ Partial Public Class TOTJB02F
                     If SQLdr.HasRows = True Then
 
                         Do Until SQLdr.Read = False
-                            If Val(SQLdr.Item(FILITM(MTNK, 2))) <= 11 Then
+                            If Val(SQLdr.Item(FILITM(MTNK, 2))) <= 12 Then
                                 WrkDtA(CInt(Val(SQLdr.Item(FILITM(MTNK, 2))) - 1)) = Val(SQLdr.Item(FILITM(MTNK, 4)))
                             End If
                         Loop

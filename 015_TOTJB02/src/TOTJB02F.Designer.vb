@@ -1963,4 +1963,65 @@ Partial Class TOTJB02F
 
     End Sub
 
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents HeaderControl1 As PELROTEC.HeaderControl
+    Friend WithEvents TxtStr As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDtA00 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDtA01 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDtA02 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDtA03 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDtA04 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDtB00 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDtB01 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDtB02 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDtB03 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDtB04 As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents LblBkA00 As System.Windows.Forms.Label
+    Friend WithEvents LblBkA01 As System.Windows.Forms.Label
+    Friend WithEvents LblBkA02 As System.Windows.Forms.Label
+    Friend WithEvents LblBkA03 As System.Windows.Forms.Label
+    Friend WithEvents LblBkA04 As System.Windows.Forms.Label
+    Friend WithEvents LblBkB00 As System.Windows.Forms.Label
+    Friend WithEvents LblBkB01 As System.Windows.Forms.Label
+    Friend WithEvents LblBkB02 As System.Windows.Forms.Label
+    Friend WithEvents LblBkB03 As System.Windows.Forms.Label
+    Friend WithEvents LblBkB04 As System.Windows.Forms.Label
+    Friend WithEvents LblDpA00 As System.Windows.Forms.Label
+    Friend WithEvents LblDpA01 As System.Windows.Forms.Label
+    Friend WithEvents LblDpA02 As System.Windows.Forms.Label
+    Friend WithEvents LblDsp00 As System.Windows.Forms.Label
+    Friend WithEvents LblDsp01 As System.Windows.Forms.Label
+    Friend WithEvents LblDsp02 As System.Windows.Forms.Label
+    Friend WithEvents LblDtA00 As System.Windows.Forms.Label
+    Friend WithEvents LblDtA01 As System.Windows.Forms.Label
+    Friend WithEvents LblDtA02 As System.Windows.Forms.Label
+    Friend WithEvents LblDtA03 As System.Windows.Forms.Label
+    Friend WithEvents LblDtA04 As System.Windows.Forms.Label
+    Friend WithEvents LblDtB00 As System.Windows.Forms.Label
+    Friend WithEvents LblDtB01 As System.Windows.Forms.Label
+    Friend WithEvents LblFky0 As System.Windows.Forms.Label
+    Friend WithEvents LblFky1 As System.Windows.Forms.Label
+    Friend WithEvents LblFky10 As System.Windows.Forms.Label
+    Friend WithEvents LblFky11 As System.Windows.Forms.Label
+    Friend WithEvents LblFky2 As System.Windows.Forms.Label
+    Friend WithEvents LblFky3 As System.Windows.Forms.Label
+    Friend WithEvents LblFky4 As System.Windows.Forms.Label
+    Friend WithEvents LblFky5 As System.Windows.Forms.Label
+    Friend WithEvents LblFky6 As System.Windows.Forms.Label
+    Friend WithEvents LblFky7 As System.Windows.Forms.Label
+    Friend WithEvents LblFky8 As System.Windows.Forms.Label
+    Friend WithEvents LblFky9 As System.Windows.Forms.Label
 End Class

@@ -41,6 +41,7 @@ Partial Public Class TOTJB02F
     ''' </summary>
     ''' <remarks></remarks>
     Private GridBarSw As Boolean = False
+    Private GridWidth As Integer
     ''' <summary>
     ''' 引数よりTabControl2_Selecting用変数取得
     ''' </summary>
