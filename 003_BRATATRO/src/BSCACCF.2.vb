@@ -511,7 +511,7 @@ Partial Public Class BSCACCF
             Select Case CHK
                 Case 0
                     rtncod = 0
-                    ' SW=2 rewrites the field text in its display format from what was typed.
+                    ' SW=2 stores what was typed in the work value.
                     Call TxtSetSub(FcsNam, FcsInd, 2)
                 Case 1
                     rtncod = 1
@@ -560,10 +560,10 @@ Partial Public Class BSCACCF
                 DspTyp = SetDat(FInd).Set08
         End Select
 
-        ' SW=1 formats the work value for display and also updates labels. SW=2 normalises the
-        ' typed text in place.
+        ' SW=0/1 formats the work value for display (1 also updates labels). SW=2 stores the
+        ' typed text in the work value.
         Select Case SW
-            Case 1
+            Case 0, 1
                 Select Case FNam
                     Case "Key"
                         WrkBuf = WrkKey(FInd)
@@ -582,7 +582,7 @@ Partial Public Class BSCACCF
         End Select
         '
         Select Case SW
-            Case 1, 2
+            Case 0, 1
                 Select Case FNam
                     Case "Key"
                         TxtKey(FInd).Text = CStr(WrkBuf)
@@ -590,7 +590,7 @@ Partial Public Class BSCACCF
                         TxtDat(FInd).Text = CStr(WrkBuf)
                 End Select
 
-            Case 3
+            Case 2
                 Select Case FNam
                     Case "Key"
                         WrkKey(FInd) = WrkBuf

@@ -251,7 +251,7 @@ Partial Public Class BSCACCF
             ZALBEFENStart.ADO_UPD(MACC)
             ' Per-program rows are written only when WrkDat(1) is 1. Otherwise only the START row
             ' is saved, and rights set earlier are gone after this save.
-            If WrkDat(1) = 1 Then
+            If Val(WrkDat(1)) = 1 Then
                 For MIdx = 0 To MAXMNU
                     For KYIdx = 0 To MAXFKY
                         ' Slots with a blank ACCKEY have no row, so on the next load they keep

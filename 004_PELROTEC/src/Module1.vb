@@ -311,9 +311,10 @@ Public Class BscSettings
     '---------------------------------------------------------------------------------------------------
     Public Sub New()
         _DebugMode = False
-        ' Every path ends with "\" so that file names can be appended directly. The help folder
-        ' sits one level above the startup folder.
-        _BinPath = Application.StartupPath & "\"
+        ' Every path ends with a separator so that file names can be appended directly; BinPath
+        ' uses the system's own, as Mono takes a program's folder from the path it is started by.
+        ' The help folder sits one level above the startup folder.
+        _BinPath = Application.StartupPath & IO.Path.DirectorySeparatorChar
         _HlpPath = Application.StartupPath & "\..\HELP\"
         _ImgPath = _BinPath & "IMG\"
         _SqlPath = ""

@@ -532,9 +532,10 @@ PG_START_EXIT:
 
             Try
                 Dim proc As Process = Process.Start(appSettings.BinPath & runExe, strArgs)
-                ' Waits until the child shows its main window or exits. Refresh is needed because
-                ' Process caches MainWindowHandle.
-                While proc.MainWindowHandle = 0 And Not proc.HasExited
+                ' Waits until the child shows its main window or exits, or at most 5 seconds (Mono
+                ' never reports a main window). Refresh is needed because Process caches MainWindowHandle.
+                Dim limit As Date = Now.AddSeconds(5)
+                While proc.MainWindowHandle = 0 And Not proc.HasExited And Now < limit
                     Try
                         System.Threading.Thread.Sleep(1)
                         proc.Refresh()

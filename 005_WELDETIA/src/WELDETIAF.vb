@@ -83,8 +83,9 @@ Public Class WELDETIAF
     ''' </summary>
     Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         '
-        If RUNEXENM = "" Then
-            ' This runs only when no program was chosen. Answering No cancels the close.
+        If RUNEXENM = "" And CmdQuit.Enabled Then
+            ' This runs only when no program was chosen from the built menu (a failed Load closes
+            ' before Shown enables CmdQuit, and asks nothing). Answering No cancels the close.
             DlgTTL = My.Application.Info.ProductName
             DlgMSG = "お疲れ様でした。" & vbCrLf & DlgTTL & "を終了します。"
             DlgDEF = vbYesNo + vbQuestion
@@ -115,6 +116,8 @@ Public Class WELDETIAF
     ''' </summary>
     Private Sub Form_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Dim wkINT As Integer = 0
+        ' A form closed in Load is never shown (Mono still raises Shown for it).
+        If IsDisposed Then Exit Sub
 
         Call PanelW_SET()
         '' 利用者権限取得
@@ -617,6 +620,9 @@ Public Class WELDETIAF
             Dim bscaccfm As Form = New BRATATRO.BSCACCF()
             bscaccfm.ShowDialog()
             bscaccfm.Close()
+            ' BSCACCF loads the viewed users' rights into the shared menu table: the user's own come back.
+            Call PASS_CHK()
+            Call DSP_SUB()
             Return
         Else
             DlgTTL = "福太郎NEO"
