@@ -413,6 +413,7 @@ Partial Public Class TOTJB11F
         '   17/03/30 UpdStart
         LblMsg(1).Text = ""
         ' AddEnd
+        VSBar1.Value = 0
 
         If SW <= 0 Then
 
@@ -724,7 +725,7 @@ Partial Public Class TOTJB11F
 
                         PELROTEC.BSCSHR.Focus_Set(TxtDtC(TxtIdx + 1))
                     Case Else
-                        PELROTEC.BSCSHR.Focus_Set(TxtDtB(FcsInd))
+                        PELROTEC.BSCSHR.Focus_Set(TxtDtC(FcsInd))
                 End Select
             ' From the confirm box or a function button, back returns to the discount field and
             ' forward goes to the F1 button.

@@ -12,7 +12,7 @@ Partial Public Class TOTJB11F
         End Select
     End Sub
 
-    Private Sub CmdFky_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmdFky_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFky0.Enter, CmdFky1.Enter, CmdFky2.Enter, CmdFky3.Enter, CmdFky4.Enter, CmdFky5.Enter, CmdFky6.Enter, CmdFky7.Enter, CmdFky8.Enter, CmdFky9.Enter, CmdFky10.Enter, CmdFky11.Enter
         ' Val of the name suffix; a name with no digits after the prefix also gives 0.
         Dim kIdx As Integer = Val(Replace(sender.name, "CmdFky", ""))
         If kIdx <> 0 Then
@@ -27,12 +27,12 @@ Partial Public Class TOTJB11F
         End If
     End Sub
 
-    Private Sub CmdFky_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmdFky_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFky0.Leave, CmdFky1.Leave, CmdFky2.Leave, CmdFky3.Leave, CmdFky4.Leave, CmdFky5.Leave, CmdFky6.Leave, CmdFky7.Leave, CmdFky8.Leave, CmdFky9.Leave, CmdFky10.Leave, CmdFky11.Leave
         TxtPre.Enabled = True
         TxtNxt.Enabled = True
     End Sub
 
-    Private Sub CmdFky_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmdFky_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFky0.Click, CmdFky1.Click, CmdFky2.Click, CmdFky3.Click, CmdFky4.Click, CmdFky5.Click, CmdFky6.Click, CmdFky7.Click, CmdFky8.Click, CmdFky9.Click, CmdFky10.Click, CmdFky11.Click, LblFky0.Click, LblFky1.Click, LblFky2.Click, LblFky3.Click, LblFky4.Click, LblFky5.Click, LblFky6.Click, LblFky7.Click, LblFky8.Click, LblFky9.Click, LblFky10.Click, LblFky11.Click
         Dim Idx As Integer
         If (TypeOf sender Is Button) Then
             Idx = Val(Replace(sender.name, "CmdFky", ""))
@@ -171,7 +171,7 @@ Partial Public Class TOTJB11F
         Next
     End Sub
 
-    Private Sub TxtPre_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtPre_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPre.Enter
         FcsNam = "Cmd"
         FcsInd = 0
         CSR_CTL = 1
@@ -182,7 +182,7 @@ Partial Public Class TOTJB11F
         TxtPre.Enabled = False
     End Sub
 
-    Private Sub TxtNxt_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtNxt_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNxt.Enter
         FcsNam = "Cmd"
         FcsInd = 0
         CSR_CTL = 2
@@ -191,7 +191,7 @@ Partial Public Class TOTJB11F
         TxtNxt.Enabled = False
     End Sub
 
-    Private Sub TxtKak_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtKak_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtKak.Enter
         FcsNam = "Kak"
         FcsInd = 0
         CSR_CTL = 2

@@ -4,7 +4,7 @@ Partial Public Class TOTKKAIF
     'μ
     '   L[_E
     'N
-    Private Sub Form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         'Hj
         If LblMsg(1).Text <> "" Then LblMsg(1).Text = ""
         'hsړ
