@@ -164,7 +164,7 @@ Partial Public Class BalanceDisplayForm
         End Select
     End Sub
 
-    Private Sub LblBa0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBa000.Click, LblBa001.Click, LblBa002.Click, LblBa003.Click, LblBa004.Click
+    Private Sub LblBa0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SectionA0Item0.Click, SectionA0Item1.Click, SectionA0Item2.Click, SectionA0Item3.Click, SectionA0Item4.Click
         Dim X As Integer
 
         ' The row comes from the label name suffix, e.g. "LblBa003" leaves "03" and Val gives 3.
@@ -179,7 +179,7 @@ Partial Public Class BalanceDisplayForm
             SET_CSR()
         End If
     End Sub
-    Private Sub LblBa1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBa100.Click, LblBa101.Click, LblBa102.Click, LblBa103.Click, LblBa104.Click
+    Private Sub LblBa1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BannerLabel100.Click, BannerLabel101.Click, BalanceLabel102.Click, BalanceLabel103.Click, BalanceLabel104.Click
         Dim X As Integer
 
         X = Val(Replace(sender.name, "LblBa1", ""))
@@ -192,7 +192,7 @@ Partial Public Class BalanceDisplayForm
             SET_CSR()
         End If
     End Sub
-    Private Sub LblBa2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBa200.Click, LblBa201.Click, LblBa202.Click, LblBa203.Click, LblBa204.Click
+    Private Sub LblBa2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SectionA2Item0.Click, SectionA2Item1.Click, SectionA2Item2.Click, SectionA2Item3.Click, SectionA2Item4.Click
         Dim X As Integer
 
         X = Val(Replace(sender.name, "LblBa2", ""))
@@ -205,7 +205,7 @@ Partial Public Class BalanceDisplayForm
             SET_CSR()
         End If
     End Sub
-    Private Sub LblBb0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBb000.Click, LblBb001.Click, LblBb002.Click, LblBb003.Click, LblBb004.Click
+    Private Sub LblBb0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SectionB0Item0.Click, SectionB0Item1.Click, SectionB0Item2.Click, SectionB0Item3.Click, SectionB0Item4.Click
         Dim X As Integer
 
         X = Val(Replace(sender.name, "LblBb0", ""))
@@ -218,7 +218,7 @@ Partial Public Class BalanceDisplayForm
             SET_CSR()
         End If
     End Sub
-    Private Sub LblBb1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBb100.Click, LblBb101.Click, LblBb102.Click, LblBb103.Click, LblBb104.Click
+    Private Sub LblBb1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SectionB1Item0.Click, SectionB1Item1.Click, SectionB1Item2.Click, SectionB1Item3.Click, SectionB1Item4.Click
         Dim X As Integer
 
         X = Val(Replace(sender.name, "LblBb1", ""))
@@ -231,7 +231,7 @@ Partial Public Class BalanceDisplayForm
             SET_CSR()
         End If
     End Sub
-    Private Sub LblBb2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBb200.Click, LblBb201.Click, LblBb202.Click, LblBb203.Click, LblBb204.Click
+    Private Sub LblBb2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SectionB2Item0.Click, SectionB2Item1.Click, SectionB2Item2.Click, SectionB2Item3.Click, SectionB2Item4.Click
         Dim X As Integer
 
         X = Val(Replace(sender.name, "LblBb2", ""))
@@ -244,7 +244,7 @@ Partial Public Class BalanceDisplayForm
             SET_CSR()
         End If
     End Sub
-    Private Sub LblBc0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBc000.Click, LblBc001.Click, LblBc002.Click, LblBc003.Click, LblBc004.Click
+    Private Sub LblBc0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SectionC0Item0.Click, SectionC0Item1.Click, SectionC0Item2.Click, SectionC0Item3.Click, SectionC0Item4.Click
         Dim X As Integer
 
         X = Val(Replace(sender.name, "LblBc0", ""))
@@ -257,7 +257,7 @@ Partial Public Class BalanceDisplayForm
             SET_CSR()
         End If
     End Sub
-    Private Sub LblBc1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBc100.Click, LblBc101.Click, LblBc102.Click, LblBc103.Click, LblBc104.Click
+    Private Sub LblBc1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SectionC1Item0.Click, SectionC1Item1.Click, SectionC1Item2.Click, SectionC1Item3.Click, SectionC1Item4.Click
         Dim X As Integer
 
         X = Val(Replace(sender.name, "LblBc1", ""))
@@ -270,7 +270,7 @@ Partial Public Class BalanceDisplayForm
             SET_CSR()
         End If
     End Sub
-    Private Sub LblBc2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBc200.Click, LblBc201.Click, LblBc202.Click, LblBc203.Click, LblBc204.Click
+    Private Sub LblBc2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SectionC2Item0.Click, SectionC2Item1.Click, SectionC2Item2.Click, SectionC2Item3.Click, SectionC2Item4.Click
         Dim X As Integer
 
         X = Val(Replace(sender.name, "LblBc2", ""))
@@ -282,7 +282,7 @@ Partial Public Class BalanceDisplayForm
             SET_CSR()
         End If
     End Sub
-    Private Sub CmdFky_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdFky0.Enter, CmdFky1.Enter, CmdFky2.Enter, CmdFky3.Enter, CmdFky4.Enter, CmdFky5.Enter, CmdFky6.Enter, CmdFky7.Enter, CmdFky8.Enter, CmdFky9.Enter, CmdFky10.Enter, CmdFky11.Enter
+    Private Sub CmdFky_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FunctionKeyButton0.Enter, FunctionKeyButton1.Enter, FunctionKeyButton2.Enter, FunctionKeyButton3.Enter, FunctionKeyButton4.Enter, FunctionKeyButton5.Enter, FunctionKeyButton6.Enter, FunctionKeyButton7.Enter, FunctionKeyButton8.Enter, FunctionKeyButton9.Enter, FunctionKeyButton10.Enter, FunctionKeyButton11.Enter
         Dim FKyInd As Integer
 
         FKyInd = Val(Replace(sender.name, "CmdFky", ""))
@@ -298,14 +298,14 @@ Partial Public Class BalanceDisplayForm
             Call FNC_SET()
         End If
     End Sub
-    Private Sub CmdFky_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdFky0.Leave, CmdFky1.Leave, CmdFky2.Leave, CmdFky3.Leave, CmdFky4.Leave, CmdFky5.Leave, CmdFky6.Leave, CmdFky7.Leave, CmdFky8.Leave, CmdFky9.Leave, CmdFky10.Leave, CmdFky11.Leave
+    Private Sub CmdFky_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FunctionKeyButton0.Leave, FunctionKeyButton1.Leave, FunctionKeyButton2.Leave, FunctionKeyButton3.Leave, FunctionKeyButton4.Leave, FunctionKeyButton5.Leave, FunctionKeyButton6.Leave, FunctionKeyButton7.Leave, FunctionKeyButton8.Leave, FunctionKeyButton9.Leave, FunctionKeyButton10.Leave, FunctionKeyButton11.Leave
 
         ' Both boxes are enabled again whenever any function key loses focus.
         TxtPre.Enabled = True
         NextTextBox.Enabled = True
 
     End Sub
-    Private Sub CmdFky_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblFky0.Click, LblFky1.Click, LblFky2.Click, LblFky3.Click, LblFky4.Click, LblFky5.Click, LblFky6.Click, LblFky7.Click, LblFky8.Click, LblFky9.Click, LblFky10.Click, LblFky11.Click, CmdFky2.Click, CmdFky1.Click, CmdFky0.Click, CmdFky11.Click, CmdFky10.Click, CmdFky9.Click, CmdFky8.Click, CmdFky7.Click, CmdFky6.Click, CmdFky5.Click, CmdFky4.Click, CmdFky3.Click
+    Private Sub CmdFky_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FunctionKeyLabel0.Click, FunctionKeyLabel1.Click, FunctionKeyLabel2.Click, FunctionKeyLabel3.Click, FunctionKeyLabel4.Click, FunctionKeyLabel5.Click, FunctionKeyLabel6.Click, FunctionKeyLabel7.Click, FunctionKeyLabel8.Click, FunctionKeyLabel9.Click, FunctionKeyLabel10.Click, FunctionKeyLabel11.Click, FunctionKeyButton2.Click, FunctionKeyButton1.Click, FunctionKeyButton0.Click, FunctionKeyButton11.Click, FunctionKeyButton10.Click, FunctionKeyButton9.Click, FunctionKeyButton8.Click, FunctionKeyButton7.Click, FunctionKeyButton6.Click, FunctionKeyButton5.Click, FunctionKeyButton4.Click, FunctionKeyButton3.Click
 
         Dim FKyInd As Integer
 

@@ -238,7 +238,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel11.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel11.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel11.Location = New System.Drawing.Point(921, 54)
-        Me.FunctionKeyLabel11.Name = "FunctionKeyLabel11"
+        Me.FunctionKeyLabel11.Name = "LblFky11"
         Me.FunctionKeyLabel11.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel11.TabIndex = 1119
         Me.FunctionKeyLabel11.Text = "F12"
@@ -251,7 +251,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel10.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel10.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel10.Location = New System.Drawing.Point(841, 54)
-        Me.FunctionKeyLabel10.Name = "FunctionKeyLabel10"
+        Me.FunctionKeyLabel10.Name = "LblFky10"
         Me.FunctionKeyLabel10.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel10.TabIndex = 1118
         Me.FunctionKeyLabel10.Text = "F11"
@@ -264,7 +264,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel9.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel9.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel9.Location = New System.Drawing.Point(761, 54)
-        Me.FunctionKeyLabel9.Name = "FunctionKeyLabel9"
+        Me.FunctionKeyLabel9.Name = "LblFky9"
         Me.FunctionKeyLabel9.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel9.TabIndex = 1117
         Me.FunctionKeyLabel9.Text = "F10"
@@ -277,7 +277,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel8.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel8.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel8.Location = New System.Drawing.Point(681, 54)
-        Me.FunctionKeyLabel8.Name = "FunctionKeyLabel8"
+        Me.FunctionKeyLabel8.Name = "LblFky8"
         Me.FunctionKeyLabel8.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel8.TabIndex = 1116
         Me.FunctionKeyLabel8.Text = "F9"
@@ -290,7 +290,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel7.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel7.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel7.Location = New System.Drawing.Point(588, 54)
-        Me.FunctionKeyLabel7.Name = "FunctionKeyLabel7"
+        Me.FunctionKeyLabel7.Name = "LblFky7"
         Me.FunctionKeyLabel7.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel7.TabIndex = 1115
         Me.FunctionKeyLabel7.Text = "F8"
@@ -303,7 +303,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel6.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel6.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel6.Location = New System.Drawing.Point(508, 54)
-        Me.FunctionKeyLabel6.Name = "FunctionKeyLabel6"
+        Me.FunctionKeyLabel6.Name = "LblFky6"
         Me.FunctionKeyLabel6.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel6.TabIndex = 1114
         Me.FunctionKeyLabel6.Text = "F7"
@@ -316,7 +316,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel5.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel5.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel5.Location = New System.Drawing.Point(428, 54)
-        Me.FunctionKeyLabel5.Name = "FunctionKeyLabel5"
+        Me.FunctionKeyLabel5.Name = "LblFky5"
         Me.FunctionKeyLabel5.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel5.TabIndex = 1113
         Me.FunctionKeyLabel5.Text = "F6"
@@ -329,7 +329,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel4.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel4.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel4.Location = New System.Drawing.Point(348, 54)
-        Me.FunctionKeyLabel4.Name = "FunctionKeyLabel4"
+        Me.FunctionKeyLabel4.Name = "LblFky4"
         Me.FunctionKeyLabel4.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel4.TabIndex = 1112
         Me.FunctionKeyLabel4.Text = "F5"
@@ -342,7 +342,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel3.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel3.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel3.Location = New System.Drawing.Point(255, 54)
-        Me.FunctionKeyLabel3.Name = "FunctionKeyLabel3"
+        Me.FunctionKeyLabel3.Name = "LblFky3"
         Me.FunctionKeyLabel3.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel3.TabIndex = 1111
         Me.FunctionKeyLabel3.Text = "F4"
@@ -355,7 +355,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel2.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel2.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel2.Location = New System.Drawing.Point(175, 54)
-        Me.FunctionKeyLabel2.Name = "FunctionKeyLabel2"
+        Me.FunctionKeyLabel2.Name = "LblFky2"
         Me.FunctionKeyLabel2.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel2.TabIndex = 1110
         Me.FunctionKeyLabel2.Text = "F3"
@@ -368,7 +368,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel1.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel1.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel1.Location = New System.Drawing.Point(95, 54)
-        Me.FunctionKeyLabel1.Name = "FunctionKeyLabel1"
+        Me.FunctionKeyLabel1.Name = "LblFky1"
         Me.FunctionKeyLabel1.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel1.TabIndex = 1109
         Me.FunctionKeyLabel1.Text = "F2"
@@ -382,7 +382,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel0.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel0.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.FunctionKeyLabel0.Location = New System.Drawing.Point(_maxButtonCount, 54)
-        Me.FunctionKeyLabel0.Name = "FunctionKeyLabel0"
+        Me.FunctionKeyLabel0.Name = "LblFky0"
         Me.FunctionKeyLabel0.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel0.TabIndex = 1108
         Me.FunctionKeyLabel0.Text = "F1"
@@ -398,7 +398,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton0.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.FunctionKeyButton0.ImageKey = "(なし)"
         Me.FunctionKeyButton0.Location = New System.Drawing.Point(10, 50)
-        Me.FunctionKeyButton0.Name = "FunctionKeyButton0"
+        Me.FunctionKeyButton0.Name = "CmdFky0"
         Me.FunctionKeyButton0.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton0.TabIndex = 1096
         Me.FunctionKeyButton0.TabStop = False
@@ -413,7 +413,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton1.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyButton1.Location = New System.Drawing.Point(90, 50)
         Me.FunctionKeyButton1.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton1.Name = "FunctionKeyButton1"
+        Me.FunctionKeyButton1.Name = "CmdFky1"
         Me.FunctionKeyButton1.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton1.TabIndex = 1097
         Me.FunctionKeyButton1.TabStop = False
@@ -428,7 +428,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton2.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyButton2.Location = New System.Drawing.Point(170, 50)
         Me.FunctionKeyButton2.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton2.Name = "FunctionKeyButton2"
+        Me.FunctionKeyButton2.Name = "CmdFky2"
         Me.FunctionKeyButton2.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton2.TabIndex = 1098
         Me.FunctionKeyButton2.TabStop = False
@@ -456,7 +456,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton11.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyButton11.Location = New System.Drawing.Point(916, 50)
         Me.FunctionKeyButton11.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton11.Name = "FunctionKeyButton11"
+        Me.FunctionKeyButton11.Name = "CmdFky11"
         Me.FunctionKeyButton11.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton11.TabIndex = 1107
         Me.FunctionKeyButton11.TabStop = False
@@ -491,7 +491,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton3.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyButton3.Location = New System.Drawing.Point(250, 50)
         Me.FunctionKeyButton3.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton3.Name = "FunctionKeyButton3"
+        Me.FunctionKeyButton3.Name = "CmdFky3"
         Me.FunctionKeyButton3.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton3.TabIndex = 1099
         Me.FunctionKeyButton3.TabStop = False
@@ -500,7 +500,7 @@ Partial Class BalanceDisplayForm
         'NextTextBox
         '
         Me.NextTextBox.Location = New System.Drawing.Point(3, 120)
-        Me.NextTextBox.Name = "NextTextBox"
+        Me.NextTextBox.Name = "TxtNxt"
         Me.NextTextBox.Size = New System.Drawing.Size(MaxRows, 23)
         Me.NextTextBox.TabIndex = 1081
         '
@@ -513,7 +513,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton10.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyButton10.Location = New System.Drawing.Point(836, 50)
         Me.FunctionKeyButton10.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton10.Name = "FunctionKeyButton10"
+        Me.FunctionKeyButton10.Name = "CmdFky10"
         Me.FunctionKeyButton10.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton10.TabIndex = 1106
         Me.FunctionKeyButton10.TabStop = False
@@ -528,7 +528,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton4.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyButton4.Location = New System.Drawing.Point(343, 50)
         Me.FunctionKeyButton4.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton4.Name = "FunctionKeyButton4"
+        Me.FunctionKeyButton4.Name = "CmdFky4"
         Me.FunctionKeyButton4.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton4.TabIndex = 1100
         Me.FunctionKeyButton4.TabStop = False
@@ -543,7 +543,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton9.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyButton9.Location = New System.Drawing.Point(756, 50)
         Me.FunctionKeyButton9.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton9.Name = "FunctionKeyButton9"
+        Me.FunctionKeyButton9.Name = "CmdFky9"
         Me.FunctionKeyButton9.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton9.TabIndex = 1105
         Me.FunctionKeyButton9.TabStop = False
@@ -558,7 +558,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton5.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyButton5.Location = New System.Drawing.Point(423, 50)
         Me.FunctionKeyButton5.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton5.Name = "FunctionKeyButton5"
+        Me.FunctionKeyButton5.Name = "CmdFky5"
         Me.FunctionKeyButton5.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton5.TabIndex = 1101
         Me.FunctionKeyButton5.TabStop = False
@@ -573,7 +573,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton8.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyButton8.Location = New System.Drawing.Point(676, 50)
         Me.FunctionKeyButton8.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton8.Name = "FunctionKeyButton8"
+        Me.FunctionKeyButton8.Name = "CmdFky8"
         Me.FunctionKeyButton8.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton8.TabIndex = 1104
         Me.FunctionKeyButton8.TabStop = False
@@ -588,7 +588,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton6.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyButton6.Location = New System.Drawing.Point(503, 50)
         Me.FunctionKeyButton6.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton6.Name = "FunctionKeyButton6"
+        Me.FunctionKeyButton6.Name = "CmdFky6"
         Me.FunctionKeyButton6.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton6.TabIndex = 1102
         Me.FunctionKeyButton6.TabStop = False
@@ -603,7 +603,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyButton7.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyButton7.Location = New System.Drawing.Point(583, 50)
         Me.FunctionKeyButton7.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton7.Name = "FunctionKeyButton7"
+        Me.FunctionKeyButton7.Name = "CmdFky7"
         Me.FunctionKeyButton7.Size = New System.Drawing.Size(80, 40)
         Me.FunctionKeyButton7.TabIndex = 1103
         Me.FunctionKeyButton7.TabStop = False
@@ -613,7 +613,7 @@ Partial Class BalanceDisplayForm
         '
         Me.CursorTextBox.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.CursorTextBox.Location = New System.Drawing.Point(3, 718)
-        Me.CursorTextBox.Name = "CursorTextBox"
+        Me.CursorTextBox.Name = "TxtCsr"
         Me.CursorTextBox.Size = New System.Drawing.Size(MaxRows, 23)
         Me.CursorTextBox.TabIndex = 1159
         Me.CursorTextBox.TabStop = False
@@ -621,7 +621,7 @@ Partial Class BalanceDisplayForm
         'ConfirmTextBox
         '
         Me.ConfirmTextBox.Location = New System.Drawing.Point(984, 718)
-        Me.ConfirmTextBox.Name = "ConfirmTextBox"
+        Me.ConfirmTextBox.Name = "TxtKak"
         Me.ConfirmTextBox.Size = New System.Drawing.Size(MaxRows, 23)
         Me.ConfirmTextBox.TabIndex = 1158
         '
@@ -798,7 +798,7 @@ Partial Class BalanceDisplayForm
         Me.DisplayLabelA00.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.DisplayLabelA00.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.DisplayLabelA00.Location = New System.Drawing.Point(3, 3)
-        Me.DisplayLabelA00.Name = "DisplayLabelA00"
+        Me.DisplayLabelA00.Name = "LblDpA00"
         Me.DisplayLabelA00.Size = New System.Drawing.Size(58, 26)
         Me.DisplayLabelA00.TabIndex = 3238
         Me.DisplayLabelA00.Text = "土地"
@@ -811,7 +811,7 @@ Partial Class BalanceDisplayForm
         Me.DisplayLabelA02.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.DisplayLabelA02.ForeColor = System.Drawing.Color.Green
         Me.DisplayLabelA02.Location = New System.Drawing.Point(543, 5)
-        Me.DisplayLabelA02.Name = "DisplayLabelA02"
+        Me.DisplayLabelA02.Name = "LblDpA02"
         Me.DisplayLabelA02.Size = New System.Drawing.Size(114, 23)
         Me.DisplayLabelA02.TabIndex = 3236
         Me.DisplayLabelA02.Text = "999,999"
@@ -836,7 +836,7 @@ Partial Class BalanceDisplayForm
         Me.DisplayLabelA01.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.DisplayLabelA01.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.DisplayLabelA01.Location = New System.Drawing.Point(178, 5)
-        Me.DisplayLabelA01.Name = "DisplayLabelA01"
+        Me.DisplayLabelA01.Name = "LblDpA01"
         Me.DisplayLabelA01.Size = New System.Drawing.Size(250, 23)
         Me.DisplayLabelA01.TabIndex = 3234
         Me.DisplayLabelA01.Text = "表　　示"
@@ -915,7 +915,7 @@ Partial Class BalanceDisplayForm
         Me.BalanceLabel104.BackColor = System.Drawing.Color.White
         Me.BalanceLabel104.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.BalanceLabel104.Location = New System.Drawing.Point(219, 149)
-        Me.BalanceLabel104.Name = "BalanceLabel104"
+        Me.BalanceLabel104.Name = "LblBa104"
         Me.BalanceLabel104.Size = New System.Drawing.Size(115, 23)
         Me.BalanceLabel104.TabIndex = 3191
         '
@@ -924,7 +924,7 @@ Partial Class BalanceDisplayForm
         Me.BalanceLabel103.BackColor = System.Drawing.Color.White
         Me.BalanceLabel103.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.BalanceLabel103.Location = New System.Drawing.Point(219, 127)
-        Me.BalanceLabel103.Name = "BalanceLabel103"
+        Me.BalanceLabel103.Name = "LblBa103"
         Me.BalanceLabel103.Size = New System.Drawing.Size(115, 23)
         Me.BalanceLabel103.TabIndex = 3190
         '
@@ -933,7 +933,7 @@ Partial Class BalanceDisplayForm
         Me.BalanceLabel102.BackColor = System.Drawing.Color.White
         Me.BalanceLabel102.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.BalanceLabel102.Location = New System.Drawing.Point(219, 105)
-        Me.BalanceLabel102.Name = "BalanceLabel102"
+        Me.BalanceLabel102.Name = "LblBa102"
         Me.BalanceLabel102.Size = New System.Drawing.Size(115, 23)
         Me.BalanceLabel102.TabIndex = 3189
         '
@@ -942,7 +942,7 @@ Partial Class BalanceDisplayForm
         Me.BannerLabel101.BackColor = System.Drawing.Color.White
         Me.BannerLabel101.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.BannerLabel101.Location = New System.Drawing.Point(219, 83)
-        Me.BannerLabel101.Name = "BannerLabel101"
+        Me.BannerLabel101.Name = "LblBa101"
         Me.BannerLabel101.Size = New System.Drawing.Size(115, 23)
         Me.BannerLabel101.TabIndex = 3188
         '
@@ -951,7 +951,7 @@ Partial Class BalanceDisplayForm
         Me.BannerLabel100.BackColor = System.Drawing.Color.White
         Me.BannerLabel100.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.BannerLabel100.Location = New System.Drawing.Point(219, 61)
-        Me.BannerLabel100.Name = "BannerLabel100"
+        Me.BannerLabel100.Name = "LblBa100"
         Me.BannerLabel100.Size = New System.Drawing.Size(115, 23)
         Me.BannerLabel100.TabIndex = 3187
         '
@@ -982,7 +982,7 @@ Partial Class BalanceDisplayForm
         Me.SectionCDateLabel04.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionCDateLabel04.ForeColor = System.Drawing.Color.Green
         Me.SectionCDateLabel04.Location = New System.Drawing.Point(447, 433)
-        Me.SectionCDateLabel04.Name = "SectionCDateLabel04"
+        Me.SectionCDateLabel04.Name = "LblDtC04"
         Me.SectionCDateLabel04.Size = New System.Drawing.Size(115, 23)
         Me.SectionCDateLabel04.TabIndex = 3179
         Me.SectionCDateLabel04.Text = "0"
@@ -995,7 +995,7 @@ Partial Class BalanceDisplayForm
         Me.SectionCDateLabel03.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionCDateLabel03.ForeColor = System.Drawing.Color.Green
         Me.SectionCDateLabel03.Location = New System.Drawing.Point(447, 411)
-        Me.SectionCDateLabel03.Name = "SectionCDateLabel03"
+        Me.SectionCDateLabel03.Name = "LblDtC03"
         Me.SectionCDateLabel03.Size = New System.Drawing.Size(115, 23)
         Me.SectionCDateLabel03.TabIndex = 3178
         Me.SectionCDateLabel03.Text = "0"
@@ -1008,7 +1008,7 @@ Partial Class BalanceDisplayForm
         Me.SectionCDateLabel02.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionCDateLabel02.ForeColor = System.Drawing.Color.Green
         Me.SectionCDateLabel02.Location = New System.Drawing.Point(447, 389)
-        Me.SectionCDateLabel02.Name = "SectionCDateLabel02"
+        Me.SectionCDateLabel02.Name = "LblDtC02"
         Me.SectionCDateLabel02.Size = New System.Drawing.Size(115, 23)
         Me.SectionCDateLabel02.TabIndex = 3177
         Me.SectionCDateLabel02.Text = "0"
@@ -1021,7 +1021,7 @@ Partial Class BalanceDisplayForm
         Me.SectionCDateLabel01.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionCDateLabel01.ForeColor = System.Drawing.Color.Green
         Me.SectionCDateLabel01.Location = New System.Drawing.Point(447, 367)
-        Me.SectionCDateLabel01.Name = "SectionCDateLabel01"
+        Me.SectionCDateLabel01.Name = "LblDtC01"
         Me.SectionCDateLabel01.Size = New System.Drawing.Size(115, 23)
         Me.SectionCDateLabel01.TabIndex = 3176
         Me.SectionCDateLabel01.Text = "0"
@@ -1034,7 +1034,7 @@ Partial Class BalanceDisplayForm
         Me.SectionCDateLabel00.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionCDateLabel00.ForeColor = System.Drawing.Color.Green
         Me.SectionCDateLabel00.Location = New System.Drawing.Point(447, 345)
-        Me.SectionCDateLabel00.Name = "SectionCDateLabel00"
+        Me.SectionCDateLabel00.Name = "LblDtC00"
         Me.SectionCDateLabel00.Size = New System.Drawing.Size(115, 23)
         Me.SectionCDateLabel00.TabIndex = 3175
         Me.SectionCDateLabel00.Text = "0"
@@ -1212,7 +1212,7 @@ Partial Class BalanceDisplayForm
         Me.SectionCTotalLabel03.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionCTotalLabel03.ForeColor = System.Drawing.Color.Blue
         Me.SectionCTotalLabel03.Location = New System.Drawing.Point(447, 323)
-        Me.SectionCTotalLabel03.Name = "SectionCTotalLabel03"
+        Me.SectionCTotalLabel03.Name = "LblTC03"
         Me.SectionCTotalLabel03.Size = New System.Drawing.Size(115, 23)
         Me.SectionCTotalLabel03.TabIndex = 3159
         Me.SectionCTotalLabel03.Text = "金　　額"
@@ -1225,7 +1225,7 @@ Partial Class BalanceDisplayForm
         Me.SectionCTotalLabel02.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionCTotalLabel02.ForeColor = System.Drawing.Color.Blue
         Me.SectionCTotalLabel02.Location = New System.Drawing.Point(333, 323)
-        Me.SectionCTotalLabel02.Name = "SectionCTotalLabel02"
+        Me.SectionCTotalLabel02.Name = "LblTC02"
         Me.SectionCTotalLabel02.Size = New System.Drawing.Size(115, 23)
         Me.SectionCTotalLabel02.TabIndex = 3158
         Me.SectionCTotalLabel02.Text = "単　　価"
@@ -1238,7 +1238,7 @@ Partial Class BalanceDisplayForm
         Me.SectionCTotalLabel01.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionCTotalLabel01.ForeColor = System.Drawing.Color.Blue
         Me.SectionCTotalLabel01.Location = New System.Drawing.Point(219, 323)
-        Me.SectionCTotalLabel01.Name = "SectionCTotalLabel01"
+        Me.SectionCTotalLabel01.Name = "LblTC01"
         Me.SectionCTotalLabel01.Size = New System.Drawing.Size(115, 23)
         Me.SectionCTotalLabel01.TabIndex = 3157
         Me.SectionCTotalLabel01.Text = "加 減 率"
@@ -1251,7 +1251,7 @@ Partial Class BalanceDisplayForm
         Me.SectionCTotalLabel00.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionCTotalLabel00.ForeColor = System.Drawing.Color.Blue
         Me.SectionCTotalLabel00.Location = New System.Drawing.Point(105, 323)
-        Me.SectionCTotalLabel00.Name = "SectionCTotalLabel00"
+        Me.SectionCTotalLabel00.Name = "LblTC00"
         Me.SectionCTotalLabel00.Size = New System.Drawing.Size(115, 23)
         Me.SectionCTotalLabel00.TabIndex = 3156
         Me.SectionCTotalLabel00.Text = "点　　数"
@@ -1284,7 +1284,7 @@ Partial Class BalanceDisplayForm
         Me.SectionBDateLabel04.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionBDateLabel04.ForeColor = System.Drawing.Color.Green
         Me.SectionBDateLabel04.Location = New System.Drawing.Point(447, 291)
-        Me.SectionBDateLabel04.Name = "SectionBDateLabel04"
+        Me.SectionBDateLabel04.Name = "LblDtB04"
         Me.SectionBDateLabel04.Size = New System.Drawing.Size(115, 23)
         Me.SectionBDateLabel04.TabIndex = 3153
         Me.SectionBDateLabel04.Text = "0"
@@ -1297,7 +1297,7 @@ Partial Class BalanceDisplayForm
         Me.SectionBDateLabel03.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionBDateLabel03.ForeColor = System.Drawing.Color.Green
         Me.SectionBDateLabel03.Location = New System.Drawing.Point(447, 269)
-        Me.SectionBDateLabel03.Name = "SectionBDateLabel03"
+        Me.SectionBDateLabel03.Name = "LblDtB03"
         Me.SectionBDateLabel03.Size = New System.Drawing.Size(115, 23)
         Me.SectionBDateLabel03.TabIndex = 3152
         Me.SectionBDateLabel03.Text = "0"
@@ -1310,7 +1310,7 @@ Partial Class BalanceDisplayForm
         Me.SectionBDateLabel02.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionBDateLabel02.ForeColor = System.Drawing.Color.Green
         Me.SectionBDateLabel02.Location = New System.Drawing.Point(447, 247)
-        Me.SectionBDateLabel02.Name = "SectionBDateLabel02"
+        Me.SectionBDateLabel02.Name = "LblDtB02"
         Me.SectionBDateLabel02.Size = New System.Drawing.Size(115, 23)
         Me.SectionBDateLabel02.TabIndex = 3151
         Me.SectionBDateLabel02.Text = "0"
@@ -1323,7 +1323,7 @@ Partial Class BalanceDisplayForm
         Me.SectionBDateLabel01.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionBDateLabel01.ForeColor = System.Drawing.Color.Green
         Me.SectionBDateLabel01.Location = New System.Drawing.Point(447, 225)
-        Me.SectionBDateLabel01.Name = "SectionBDateLabel01"
+        Me.SectionBDateLabel01.Name = "LblDtB01"
         Me.SectionBDateLabel01.Size = New System.Drawing.Size(115, 23)
         Me.SectionBDateLabel01.TabIndex = 3150
         Me.SectionBDateLabel01.Text = "0"
@@ -1336,7 +1336,7 @@ Partial Class BalanceDisplayForm
         Me.SectionBDateLabel00.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionBDateLabel00.ForeColor = System.Drawing.Color.Green
         Me.SectionBDateLabel00.Location = New System.Drawing.Point(447, 203)
-        Me.SectionBDateLabel00.Name = "SectionBDateLabel00"
+        Me.SectionBDateLabel00.Name = "LblDtB00"
         Me.SectionBDateLabel00.Size = New System.Drawing.Size(115, 23)
         Me.SectionBDateLabel00.TabIndex = 3149
         Me.SectionBDateLabel00.Text = "0"
@@ -1514,7 +1514,7 @@ Partial Class BalanceDisplayForm
         Me.SectionBTotalLabel03.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionBTotalLabel03.ForeColor = System.Drawing.Color.Blue
         Me.SectionBTotalLabel03.Location = New System.Drawing.Point(447, 181)
-        Me.SectionBTotalLabel03.Name = "SectionBTotalLabel03"
+        Me.SectionBTotalLabel03.Name = "LblTB03"
         Me.SectionBTotalLabel03.Size = New System.Drawing.Size(115, 23)
         Me.SectionBTotalLabel03.TabIndex = 3133
         Me.SectionBTotalLabel03.Text = "金　　額"
@@ -1527,7 +1527,7 @@ Partial Class BalanceDisplayForm
         Me.SectionBTotalLabel02.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionBTotalLabel02.ForeColor = System.Drawing.Color.Blue
         Me.SectionBTotalLabel02.Location = New System.Drawing.Point(333, 181)
-        Me.SectionBTotalLabel02.Name = "SectionBTotalLabel02"
+        Me.SectionBTotalLabel02.Name = "LblTB02"
         Me.SectionBTotalLabel02.Size = New System.Drawing.Size(115, 23)
         Me.SectionBTotalLabel02.TabIndex = 3132
         Me.SectionBTotalLabel02.Text = "単　　価"
@@ -1540,7 +1540,7 @@ Partial Class BalanceDisplayForm
         Me.SectionBTotalLabel01.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionBTotalLabel01.ForeColor = System.Drawing.Color.Blue
         Me.SectionBTotalLabel01.Location = New System.Drawing.Point(219, 181)
-        Me.SectionBTotalLabel01.Name = "SectionBTotalLabel01"
+        Me.SectionBTotalLabel01.Name = "LblTB01"
         Me.SectionBTotalLabel01.Size = New System.Drawing.Size(115, 23)
         Me.SectionBTotalLabel01.TabIndex = 3131
         Me.SectionBTotalLabel01.Text = "加 減 率"
@@ -1553,7 +1553,7 @@ Partial Class BalanceDisplayForm
         Me.SectionBTotalLabel00.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionBTotalLabel00.ForeColor = System.Drawing.Color.Blue
         Me.SectionBTotalLabel00.Location = New System.Drawing.Point(105, 181)
-        Me.SectionBTotalLabel00.Name = "SectionBTotalLabel00"
+        Me.SectionBTotalLabel00.Name = "LblTB00"
         Me.SectionBTotalLabel00.Size = New System.Drawing.Size(115, 23)
         Me.SectionBTotalLabel00.TabIndex = 3130
         Me.SectionBTotalLabel00.Text = "点　　数"
@@ -1586,7 +1586,7 @@ Partial Class BalanceDisplayForm
         Me.SectionADateLabel04.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionADateLabel04.ForeColor = System.Drawing.Color.Green
         Me.SectionADateLabel04.Location = New System.Drawing.Point(447, 149)
-        Me.SectionADateLabel04.Name = "SectionADateLabel04"
+        Me.SectionADateLabel04.Name = "LblDtA04"
         Me.SectionADateLabel04.Size = New System.Drawing.Size(115, 23)
         Me.SectionADateLabel04.TabIndex = 3127
         Me.SectionADateLabel04.Text = "0"
@@ -1599,7 +1599,7 @@ Partial Class BalanceDisplayForm
         Me.SectionADateLabel03.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionADateLabel03.ForeColor = System.Drawing.Color.Green
         Me.SectionADateLabel03.Location = New System.Drawing.Point(447, 127)
-        Me.SectionADateLabel03.Name = "SectionADateLabel03"
+        Me.SectionADateLabel03.Name = "LblDtA03"
         Me.SectionADateLabel03.Size = New System.Drawing.Size(115, 23)
         Me.SectionADateLabel03.TabIndex = 3126
         Me.SectionADateLabel03.Text = "0"
@@ -1612,7 +1612,7 @@ Partial Class BalanceDisplayForm
         Me.SectionADateLabel02.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionADateLabel02.ForeColor = System.Drawing.Color.Green
         Me.SectionADateLabel02.Location = New System.Drawing.Point(447, 105)
-        Me.SectionADateLabel02.Name = "SectionADateLabel02"
+        Me.SectionADateLabel02.Name = "LblDtA02"
         Me.SectionADateLabel02.Size = New System.Drawing.Size(115, 23)
         Me.SectionADateLabel02.TabIndex = 3125
         Me.SectionADateLabel02.Text = "0"
@@ -1625,7 +1625,7 @@ Partial Class BalanceDisplayForm
         Me.SectionADateLabel01.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionADateLabel01.ForeColor = System.Drawing.Color.Green
         Me.SectionADateLabel01.Location = New System.Drawing.Point(447, 83)
-        Me.SectionADateLabel01.Name = "SectionADateLabel01"
+        Me.SectionADateLabel01.Name = "LblDtA01"
         Me.SectionADateLabel01.Size = New System.Drawing.Size(115, 23)
         Me.SectionADateLabel01.TabIndex = 3124
         Me.SectionADateLabel01.Text = "0"
@@ -1638,7 +1638,7 @@ Partial Class BalanceDisplayForm
         Me.SectionADateLabel00.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.SectionADateLabel00.ForeColor = System.Drawing.Color.Green
         Me.SectionADateLabel00.Location = New System.Drawing.Point(447, 61)
-        Me.SectionADateLabel00.Name = "SectionADateLabel00"
+        Me.SectionADateLabel00.Name = "LblDtA00"
         Me.SectionADateLabel00.Size = New System.Drawing.Size(115, 23)
         Me.SectionADateLabel00.TabIndex = 3123
         Me.SectionADateLabel00.Text = "0"
@@ -1771,7 +1771,7 @@ Partial Class BalanceDisplayForm
         Me.HeaderLabel3.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.HeaderLabel3.ForeColor = System.Drawing.Color.Blue
         Me.HeaderLabel3.Location = New System.Drawing.Point(447, 39)
-        Me.HeaderLabel3.Name = "HeaderLabel3"
+        Me.HeaderLabel3.Name = "LblTA03"
         Me.HeaderLabel3.Size = New System.Drawing.Size(115, 23)
         Me.HeaderLabel3.TabIndex = 3106
         Me.HeaderLabel3.Text = "金　　額"
@@ -1784,7 +1784,7 @@ Partial Class BalanceDisplayForm
         Me.HeaderLabel22.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.HeaderLabel22.ForeColor = System.Drawing.Color.Blue
         Me.HeaderLabel22.Location = New System.Drawing.Point(333, 39)
-        Me.HeaderLabel22.Name = "HeaderLabel22"
+        Me.HeaderLabel22.Name = "LblTA02"
         Me.HeaderLabel22.Size = New System.Drawing.Size(115, 23)
         Me.HeaderLabel22.TabIndex = 3105
         Me.HeaderLabel22.Text = "単　　価"
@@ -1797,7 +1797,7 @@ Partial Class BalanceDisplayForm
         Me.HeaderLabel12.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.HeaderLabel12.ForeColor = System.Drawing.Color.Blue
         Me.HeaderLabel12.Location = New System.Drawing.Point(219, 39)
-        Me.HeaderLabel12.Name = "HeaderLabel12"
+        Me.HeaderLabel12.Name = "LblTA01"
         Me.HeaderLabel12.Size = New System.Drawing.Size(115, 23)
         Me.HeaderLabel12.TabIndex = 3104
         Me.HeaderLabel12.Text = "加 減 率"
@@ -1810,7 +1810,7 @@ Partial Class BalanceDisplayForm
         Me.HeaderLabel02.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.HeaderLabel02.ForeColor = System.Drawing.Color.Blue
         Me.HeaderLabel02.Location = New System.Drawing.Point(105, 39)
-        Me.HeaderLabel02.Name = "HeaderLabel02"
+        Me.HeaderLabel02.Name = "LblTA00"
         Me.HeaderLabel02.Size = New System.Drawing.Size(115, 23)
         Me.HeaderLabel02.TabIndex = 3103
         Me.HeaderLabel02.Text = "点　　数"
@@ -1821,7 +1821,7 @@ Partial Class BalanceDisplayForm
         Me.SectionA0Item4.BackColor = System.Drawing.Color.White
         Me.SectionA0Item4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionA0Item4.Location = New System.Drawing.Point(105, 149)
-        Me.SectionA0Item4.Name = "SectionA0Item4"
+        Me.SectionA0Item4.Name = "LblBa004"
         Me.SectionA0Item4.Size = New System.Drawing.Size(115, 23)
         Me.SectionA0Item4.TabIndex = 3186
         '
@@ -1830,7 +1830,7 @@ Partial Class BalanceDisplayForm
         Me.SectionA0Item3.BackColor = System.Drawing.Color.White
         Me.SectionA0Item3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionA0Item3.Location = New System.Drawing.Point(105, 127)
-        Me.SectionA0Item3.Name = "SectionA0Item3"
+        Me.SectionA0Item3.Name = "LblBa003"
         Me.SectionA0Item3.Size = New System.Drawing.Size(115, 23)
         Me.SectionA0Item3.TabIndex = 3185
         '
@@ -1839,7 +1839,7 @@ Partial Class BalanceDisplayForm
         Me.SectionA0Item2.BackColor = System.Drawing.Color.White
         Me.SectionA0Item2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionA0Item2.Location = New System.Drawing.Point(105, 105)
-        Me.SectionA0Item2.Name = "SectionA0Item2"
+        Me.SectionA0Item2.Name = "LblBa002"
         Me.SectionA0Item2.Size = New System.Drawing.Size(115, 23)
         Me.SectionA0Item2.TabIndex = 3184
         '
@@ -1848,7 +1848,7 @@ Partial Class BalanceDisplayForm
         Me.SectionA0Item1.BackColor = System.Drawing.Color.White
         Me.SectionA0Item1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionA0Item1.Location = New System.Drawing.Point(105, 83)
-        Me.SectionA0Item1.Name = "SectionA0Item1"
+        Me.SectionA0Item1.Name = "LblBa001"
         Me.SectionA0Item1.Size = New System.Drawing.Size(115, 23)
         Me.SectionA0Item1.TabIndex = 3183
         '
@@ -1857,7 +1857,7 @@ Partial Class BalanceDisplayForm
         Me.SectionA0Item0.BackColor = System.Drawing.Color.White
         Me.SectionA0Item0.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionA0Item0.Location = New System.Drawing.Point(105, 61)
-        Me.SectionA0Item0.Name = "SectionA0Item0"
+        Me.SectionA0Item0.Name = "LblBa000"
         Me.SectionA0Item0.Size = New System.Drawing.Size(115, 23)
         Me.SectionA0Item0.TabIndex = 3182
         '
@@ -1866,7 +1866,7 @@ Partial Class BalanceDisplayForm
         Me.SectionA2Item4.BackColor = System.Drawing.Color.White
         Me.SectionA2Item4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionA2Item4.Location = New System.Drawing.Point(333, 149)
-        Me.SectionA2Item4.Name = "SectionA2Item4"
+        Me.SectionA2Item4.Name = "LblBa204"
         Me.SectionA2Item4.Size = New System.Drawing.Size(115, 23)
         Me.SectionA2Item4.TabIndex = 3196
         '
@@ -1875,7 +1875,7 @@ Partial Class BalanceDisplayForm
         Me.SectionA2Item3.BackColor = System.Drawing.Color.White
         Me.SectionA2Item3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionA2Item3.Location = New System.Drawing.Point(333, 127)
-        Me.SectionA2Item3.Name = "SectionA2Item3"
+        Me.SectionA2Item3.Name = "LblBa203"
         Me.SectionA2Item3.Size = New System.Drawing.Size(115, 23)
         Me.SectionA2Item3.TabIndex = 3195
         '
@@ -1884,7 +1884,7 @@ Partial Class BalanceDisplayForm
         Me.SectionA2Item2.BackColor = System.Drawing.Color.White
         Me.SectionA2Item2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionA2Item2.Location = New System.Drawing.Point(333, 105)
-        Me.SectionA2Item2.Name = "SectionA2Item2"
+        Me.SectionA2Item2.Name = "LblBa202"
         Me.SectionA2Item2.Size = New System.Drawing.Size(115, 23)
         Me.SectionA2Item2.TabIndex = 3194
         '
@@ -1893,7 +1893,7 @@ Partial Class BalanceDisplayForm
         Me.SectionA2Item1.BackColor = System.Drawing.Color.White
         Me.SectionA2Item1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionA2Item1.Location = New System.Drawing.Point(333, 83)
-        Me.SectionA2Item1.Name = "SectionA2Item1"
+        Me.SectionA2Item1.Name = "LblBa201"
         Me.SectionA2Item1.Size = New System.Drawing.Size(115, 23)
         Me.SectionA2Item1.TabIndex = 3193
         '
@@ -1902,7 +1902,7 @@ Partial Class BalanceDisplayForm
         Me.SectionA2Item0.BackColor = System.Drawing.Color.White
         Me.SectionA2Item0.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionA2Item0.Location = New System.Drawing.Point(333, 61)
-        Me.SectionA2Item0.Name = "SectionA2Item0"
+        Me.SectionA2Item0.Name = "LblBa200"
         Me.SectionA2Item0.Size = New System.Drawing.Size(115, 23)
         Me.SectionA2Item0.TabIndex = 3192
         '
@@ -1911,7 +1911,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB0Item4.BackColor = System.Drawing.Color.White
         Me.SectionB0Item4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB0Item4.Location = New System.Drawing.Point(105, 291)
-        Me.SectionB0Item4.Name = "SectionB0Item4"
+        Me.SectionB0Item4.Name = "LblBb004"
         Me.SectionB0Item4.Size = New System.Drawing.Size(115, 23)
         Me.SectionB0Item4.TabIndex = 3201
         '
@@ -1920,7 +1920,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB0Item3.BackColor = System.Drawing.Color.White
         Me.SectionB0Item3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB0Item3.Location = New System.Drawing.Point(105, 269)
-        Me.SectionB0Item3.Name = "SectionB0Item3"
+        Me.SectionB0Item3.Name = "LblBb003"
         Me.SectionB0Item3.Size = New System.Drawing.Size(115, 23)
         Me.SectionB0Item3.TabIndex = 3200
         '
@@ -1929,7 +1929,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB0Item2.BackColor = System.Drawing.Color.White
         Me.SectionB0Item2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB0Item2.Location = New System.Drawing.Point(105, 247)
-        Me.SectionB0Item2.Name = "SectionB0Item2"
+        Me.SectionB0Item2.Name = "LblBb002"
         Me.SectionB0Item2.Size = New System.Drawing.Size(115, 23)
         Me.SectionB0Item2.TabIndex = 3199
         '
@@ -1938,7 +1938,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB0Item1.BackColor = System.Drawing.Color.White
         Me.SectionB0Item1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB0Item1.Location = New System.Drawing.Point(105, 225)
-        Me.SectionB0Item1.Name = "SectionB0Item1"
+        Me.SectionB0Item1.Name = "LblBb001"
         Me.SectionB0Item1.Size = New System.Drawing.Size(115, 23)
         Me.SectionB0Item1.TabIndex = 3198
         '
@@ -1947,7 +1947,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB0Item0.BackColor = System.Drawing.Color.White
         Me.SectionB0Item0.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB0Item0.Location = New System.Drawing.Point(105, 203)
-        Me.SectionB0Item0.Name = "SectionB0Item0"
+        Me.SectionB0Item0.Name = "LblBb000"
         Me.SectionB0Item0.Size = New System.Drawing.Size(115, 23)
         Me.SectionB0Item0.TabIndex = 3197
         '
@@ -1956,7 +1956,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB1Item4.BackColor = System.Drawing.Color.White
         Me.SectionB1Item4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB1Item4.Location = New System.Drawing.Point(219, 291)
-        Me.SectionB1Item4.Name = "SectionB1Item4"
+        Me.SectionB1Item4.Name = "LblBb104"
         Me.SectionB1Item4.Size = New System.Drawing.Size(115, 23)
         Me.SectionB1Item4.TabIndex = 3206
         '
@@ -1965,7 +1965,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB1Item3.BackColor = System.Drawing.Color.White
         Me.SectionB1Item3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB1Item3.Location = New System.Drawing.Point(219, 269)
-        Me.SectionB1Item3.Name = "SectionB1Item3"
+        Me.SectionB1Item3.Name = "LblBb103"
         Me.SectionB1Item3.Size = New System.Drawing.Size(115, 23)
         Me.SectionB1Item3.TabIndex = 3205
         '
@@ -1974,7 +1974,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB1Item2.BackColor = System.Drawing.Color.White
         Me.SectionB1Item2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB1Item2.Location = New System.Drawing.Point(219, 247)
-        Me.SectionB1Item2.Name = "SectionB1Item2"
+        Me.SectionB1Item2.Name = "LblBb102"
         Me.SectionB1Item2.Size = New System.Drawing.Size(115, 23)
         Me.SectionB1Item2.TabIndex = 3204
         '
@@ -1983,7 +1983,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB1Item1.BackColor = System.Drawing.Color.White
         Me.SectionB1Item1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB1Item1.Location = New System.Drawing.Point(219, 225)
-        Me.SectionB1Item1.Name = "SectionB1Item1"
+        Me.SectionB1Item1.Name = "LblBb101"
         Me.SectionB1Item1.Size = New System.Drawing.Size(115, 23)
         Me.SectionB1Item1.TabIndex = 3203
         '
@@ -1992,7 +1992,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB1Item0.BackColor = System.Drawing.Color.White
         Me.SectionB1Item0.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB1Item0.Location = New System.Drawing.Point(219, 203)
-        Me.SectionB1Item0.Name = "SectionB1Item0"
+        Me.SectionB1Item0.Name = "LblBb100"
         Me.SectionB1Item0.Size = New System.Drawing.Size(115, 23)
         Me.SectionB1Item0.TabIndex = 3202
         '
@@ -2001,7 +2001,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB2Item4.BackColor = System.Drawing.Color.White
         Me.SectionB2Item4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB2Item4.Location = New System.Drawing.Point(333, 291)
-        Me.SectionB2Item4.Name = "SectionB2Item4"
+        Me.SectionB2Item4.Name = "LblBb204"
         Me.SectionB2Item4.Size = New System.Drawing.Size(115, 23)
         Me.SectionB2Item4.TabIndex = 3211
         '
@@ -2010,7 +2010,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB2Item3.BackColor = System.Drawing.Color.White
         Me.SectionB2Item3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB2Item3.Location = New System.Drawing.Point(333, 269)
-        Me.SectionB2Item3.Name = "SectionB2Item3"
+        Me.SectionB2Item3.Name = "LblBb203"
         Me.SectionB2Item3.Size = New System.Drawing.Size(115, 23)
         Me.SectionB2Item3.TabIndex = 3210
         '
@@ -2019,7 +2019,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB2Item2.BackColor = System.Drawing.Color.White
         Me.SectionB2Item2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB2Item2.Location = New System.Drawing.Point(333, 247)
-        Me.SectionB2Item2.Name = "SectionB2Item2"
+        Me.SectionB2Item2.Name = "LblBb202"
         Me.SectionB2Item2.Size = New System.Drawing.Size(115, 23)
         Me.SectionB2Item2.TabIndex = 3209
         '
@@ -2028,7 +2028,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB2Item1.BackColor = System.Drawing.Color.White
         Me.SectionB2Item1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB2Item1.Location = New System.Drawing.Point(333, 225)
-        Me.SectionB2Item1.Name = "SectionB2Item1"
+        Me.SectionB2Item1.Name = "LblBb201"
         Me.SectionB2Item1.Size = New System.Drawing.Size(115, 23)
         Me.SectionB2Item1.TabIndex = 3208
         '
@@ -2037,7 +2037,7 @@ Partial Class BalanceDisplayForm
         Me.SectionB2Item0.BackColor = System.Drawing.Color.White
         Me.SectionB2Item0.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionB2Item0.Location = New System.Drawing.Point(333, 203)
-        Me.SectionB2Item0.Name = "SectionB2Item0"
+        Me.SectionB2Item0.Name = "LblBb200"
         Me.SectionB2Item0.Size = New System.Drawing.Size(115, 23)
         Me.SectionB2Item0.TabIndex = 3207
         '
@@ -2046,7 +2046,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC1Item4.BackColor = System.Drawing.Color.White
         Me.SectionC1Item4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC1Item4.Location = New System.Drawing.Point(219, 433)
-        Me.SectionC1Item4.Name = "SectionC1Item4"
+        Me.SectionC1Item4.Name = "LblBc104"
         Me.SectionC1Item4.Size = New System.Drawing.Size(115, 23)
         Me.SectionC1Item4.TabIndex = 3221
         '
@@ -2055,7 +2055,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC1Item3.BackColor = System.Drawing.Color.White
         Me.SectionC1Item3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC1Item3.Location = New System.Drawing.Point(219, 411)
-        Me.SectionC1Item3.Name = "SectionC1Item3"
+        Me.SectionC1Item3.Name = "LblBc103"
         Me.SectionC1Item3.Size = New System.Drawing.Size(115, 23)
         Me.SectionC1Item3.TabIndex = 3220
         '
@@ -2064,7 +2064,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC1Item2.BackColor = System.Drawing.Color.White
         Me.SectionC1Item2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC1Item2.Location = New System.Drawing.Point(219, 389)
-        Me.SectionC1Item2.Name = "SectionC1Item2"
+        Me.SectionC1Item2.Name = "LblBc102"
         Me.SectionC1Item2.Size = New System.Drawing.Size(115, 23)
         Me.SectionC1Item2.TabIndex = 3219
         '
@@ -2073,7 +2073,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC1Item1.BackColor = System.Drawing.Color.White
         Me.SectionC1Item1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC1Item1.Location = New System.Drawing.Point(219, 367)
-        Me.SectionC1Item1.Name = "SectionC1Item1"
+        Me.SectionC1Item1.Name = "LblBc101"
         Me.SectionC1Item1.Size = New System.Drawing.Size(115, 23)
         Me.SectionC1Item1.TabIndex = 3218
         '
@@ -2082,7 +2082,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC1Item0.BackColor = System.Drawing.Color.White
         Me.SectionC1Item0.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC1Item0.Location = New System.Drawing.Point(219, 345)
-        Me.SectionC1Item0.Name = "SectionC1Item0"
+        Me.SectionC1Item0.Name = "LblBc100"
         Me.SectionC1Item0.Size = New System.Drawing.Size(115, 23)
         Me.SectionC1Item0.TabIndex = 3217
         '
@@ -2091,7 +2091,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC0Item4.BackColor = System.Drawing.Color.White
         Me.SectionC0Item4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC0Item4.Location = New System.Drawing.Point(105, 433)
-        Me.SectionC0Item4.Name = "SectionC0Item4"
+        Me.SectionC0Item4.Name = "LblBc004"
         Me.SectionC0Item4.Size = New System.Drawing.Size(115, 23)
         Me.SectionC0Item4.TabIndex = 3216
         '
@@ -2100,7 +2100,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC0Item3.BackColor = System.Drawing.Color.White
         Me.SectionC0Item3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC0Item3.Location = New System.Drawing.Point(105, 411)
-        Me.SectionC0Item3.Name = "SectionC0Item3"
+        Me.SectionC0Item3.Name = "LblBc003"
         Me.SectionC0Item3.Size = New System.Drawing.Size(115, 23)
         Me.SectionC0Item3.TabIndex = 3215
         '
@@ -2109,7 +2109,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC0Item2.BackColor = System.Drawing.Color.White
         Me.SectionC0Item2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC0Item2.Location = New System.Drawing.Point(105, 389)
-        Me.SectionC0Item2.Name = "SectionC0Item2"
+        Me.SectionC0Item2.Name = "LblBc002"
         Me.SectionC0Item2.Size = New System.Drawing.Size(115, 23)
         Me.SectionC0Item2.TabIndex = 3214
         '
@@ -2118,7 +2118,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC0Item1.BackColor = System.Drawing.Color.White
         Me.SectionC0Item1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC0Item1.Location = New System.Drawing.Point(105, 367)
-        Me.SectionC0Item1.Name = "SectionC0Item1"
+        Me.SectionC0Item1.Name = "LblBc001"
         Me.SectionC0Item1.Size = New System.Drawing.Size(115, 23)
         Me.SectionC0Item1.TabIndex = 3213
         '
@@ -2127,7 +2127,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC0Item0.BackColor = System.Drawing.Color.White
         Me.SectionC0Item0.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC0Item0.Location = New System.Drawing.Point(105, 345)
-        Me.SectionC0Item0.Name = "SectionC0Item0"
+        Me.SectionC0Item0.Name = "LblBc000"
         Me.SectionC0Item0.Size = New System.Drawing.Size(115, 23)
         Me.SectionC0Item0.TabIndex = 3212
         '
@@ -2136,7 +2136,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC2Item4.BackColor = System.Drawing.Color.White
         Me.SectionC2Item4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC2Item4.Location = New System.Drawing.Point(333, 433)
-        Me.SectionC2Item4.Name = "SectionC2Item4"
+        Me.SectionC2Item4.Name = "LblBc204"
         Me.SectionC2Item4.Size = New System.Drawing.Size(115, 23)
         Me.SectionC2Item4.TabIndex = 3226
         '
@@ -2145,7 +2145,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC2Item3.BackColor = System.Drawing.Color.White
         Me.SectionC2Item3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC2Item3.Location = New System.Drawing.Point(333, 411)
-        Me.SectionC2Item3.Name = "SectionC2Item3"
+        Me.SectionC2Item3.Name = "LblBc203"
         Me.SectionC2Item3.Size = New System.Drawing.Size(115, 23)
         Me.SectionC2Item3.TabIndex = 3225
         '
@@ -2154,7 +2154,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC2Item2.BackColor = System.Drawing.Color.White
         Me.SectionC2Item2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC2Item2.Location = New System.Drawing.Point(333, 389)
-        Me.SectionC2Item2.Name = "SectionC2Item2"
+        Me.SectionC2Item2.Name = "LblBc202"
         Me.SectionC2Item2.Size = New System.Drawing.Size(115, 23)
         Me.SectionC2Item2.TabIndex = 3224
         '
@@ -2163,7 +2163,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC2Item1.BackColor = System.Drawing.Color.White
         Me.SectionC2Item1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC2Item1.Location = New System.Drawing.Point(333, 367)
-        Me.SectionC2Item1.Name = "SectionC2Item1"
+        Me.SectionC2Item1.Name = "LblBc201"
         Me.SectionC2Item1.Size = New System.Drawing.Size(115, 23)
         Me.SectionC2Item1.TabIndex = 3223
         '
@@ -2172,7 +2172,7 @@ Partial Class BalanceDisplayForm
         Me.SectionC2Item0.BackColor = System.Drawing.Color.White
         Me.SectionC2Item0.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SectionC2Item0.Location = New System.Drawing.Point(333, 345)
-        Me.SectionC2Item0.Name = "SectionC2Item0"
+        Me.SectionC2Item0.Name = "LblBc200"
         Me.SectionC2Item0.Size = New System.Drawing.Size(115, 23)
         Me.SectionC2Item0.TabIndex = 3222
         '
@@ -2191,7 +2191,7 @@ Partial Class BalanceDisplayForm
         Me.DisplayLabel2.BackColor = System.Drawing.Color.White
         Me.DisplayLabel2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.DisplayLabel2.Location = New System.Drawing.Point(759, 6)
-        Me.DisplayLabel2.Name = "DisplayLabel2"
+        Me.DisplayLabel2.Name = "LblDsp02"
         Me.DisplayLabel2.Size = New System.Drawing.Size(119, 23)
         Me.DisplayLabel2.TabIndex = 3119
         Me.DisplayLabel2.Text = "準市街地"
@@ -2202,7 +2202,7 @@ Partial Class BalanceDisplayForm
         Me.DisplayLabel0.BackColor = System.Drawing.Color.White
         Me.DisplayLabel0.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.DisplayLabel0.Location = New System.Drawing.Point(131, 6)
-        Me.DisplayLabel0.Name = "DisplayLabel0"
+        Me.DisplayLabel0.Name = "LblDsp00"
         Me.DisplayLabel0.Size = New System.Drawing.Size(95, 23)
         Me.DisplayLabel0.TabIndex = 3117
         Me.DisplayLabel0.Text = "2013-0012"
@@ -2239,7 +2239,7 @@ Partial Class BalanceDisplayForm
         Me.DisplayLabel1.BackColor = System.Drawing.Color.White
         Me.DisplayLabel1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.DisplayLabel1.Location = New System.Drawing.Point(356, 6)
-        Me.DisplayLabel1.Name = "DisplayLabel1"
+        Me.DisplayLabel1.Name = "LblDsp01"
         Me.DisplayLabel1.Size = New System.Drawing.Size(272, 23)
         Me.DisplayLabel1.TabIndex = 3115
         Me.DisplayLabel1.Text = "山田　花子"

@@ -377,10 +377,10 @@ Partial Public Class FeeEntryForm
             Case "Kak", "Cmd"
                 Select Case _cursorControl
                     Case 1
-                        ' Back from Kak or Cmd scans rows 3 down to 1 and lands on the second
+                        ' Back from Kak or Cmd scans table D's visible rows from MAXTBL2 down to 1 and lands on the second
                         ' column of the last row whose first column is nonzero. Row 0 is used when
                         ' none is. Exit Sub returns before the reset at the end of this method.
-                        For i = 3 To 1 Step -1
+                        For i = MAXTBL2 To 1 Step -1
                             If WorkTd0(i + VSBar4.Value) <> 0 Then
                                 BSCSHR.Focus_Set(TxtTd1(i))
                                 Exit Sub

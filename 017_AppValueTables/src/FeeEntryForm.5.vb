@@ -165,7 +165,7 @@ Partial Public Class FeeEntryForm
         End Select
     End Sub
 
-    Private Sub LblBa0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBa000.Click, LblBa001.Click, LblBa002.Click, LblBa003.Click
+    Private Sub LblBa0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BadgeLabel000.Click, BadgeLabel001.Click, BadgeLabel002.Click, BadgeLabel003.Click
         ' The row comes from the label name's suffix: "LblBa002" leaves "02", which gives row 2. A
         ' label name without a numeric suffix gives Val 0 and targets row 0.
         Dim TmpInd As Integer : TmpInd = Val(Replace(sender.name, "LblBa0", ""))
@@ -179,7 +179,7 @@ Partial Public Class FeeEntryForm
 
         End If
     End Sub
-    Private Sub LblBa1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBa101.Click, LblBa102.Click, LblBa103.Click, LblBa100.Click
+    Private Sub LblBa1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BalanceLabel101.Click, BalanceLabel102.Click, BalanceLabel103.Click, BalanceLabel100.Click
         Dim TmpInd As Integer : TmpInd = Val(Replace(sender.name, "LblBa1", ""))
         If TxtTa1(TmpInd).Enabled = False Then
 
@@ -189,7 +189,7 @@ Partial Public Class FeeEntryForm
 
         End If
     End Sub
-    Private Sub LblBa2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBa200.Click, LblBa201.Click, LblBa202.Click, LblBa203.Click
+    Private Sub LblBa2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BaItemLabel200.Click, BaItemLabel201.Click, BadgeLabel202.Click, BadgeLabel203.Click
         Dim TmpInd As Integer : TmpInd = Val(Replace(sender.name, "LblBa2", ""))
         If TxtTa2(TmpInd).Enabled = False Then
 
@@ -200,7 +200,7 @@ Partial Public Class FeeEntryForm
         End If
     End Sub
 
-    Private Sub LblBb0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBb000.Click, LblBb001.Click, LblBb002.Click, LblBb003.Click
+    Private Sub LblBb0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BbItemLabel000.Click, BbItemLabel001.Click, BbItemLabel002.Click, BbItemLabel003.Click
         Dim TmpInd As Integer : TmpInd = Val(Replace(sender.name, "LblBb0", ""))
         If TxtTb0(TmpInd).Enabled = False Then
 
@@ -210,7 +210,7 @@ Partial Public Class FeeEntryForm
 
         End If
     End Sub
-    Private Sub LblBb1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBb101.Click, LblBb102.Click, LblBb103.Click, LblBb100.Click
+    Private Sub LblBb1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BbItemLabel101.Click, BbItemLabel102.Click, BbItemLabel103.Click, BbItemLabel100.Click
         Dim TmpInd As Integer : TmpInd = Val(Replace(sender.name, "LblBb1", ""))
         If TxtTb1(TmpInd).Enabled = False Then
 
@@ -220,7 +220,7 @@ Partial Public Class FeeEntryForm
 
         End If
     End Sub
-    Private Sub LblBb2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBb200.Click, LblBb201.Click, LblBb202.Click, LblBb203.Click
+    Private Sub LblBb2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BbItemLabel200.Click, BbItemLabel201.Click, BbItemLabel202.Click, BbItemLabel203.Click
         Dim TmpInd As Integer : TmpInd = Val(Replace(sender.name, "LblBb2", ""))
         If TxtTb2(TmpInd).Enabled = False Then
 
@@ -231,7 +231,7 @@ Partial Public Class FeeEntryForm
         End If
     End Sub
 
-    Private Sub LblBc0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBc000.Click, LblBc001.Click, LblBc002.Click, LblBc003.Click
+    Private Sub LblBc0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BcItemLabel000.Click, BcItemLabel001.Click, BcItemLabel002.Click, BcItemLabel003.Click
         Dim TmpInd As Integer : TmpInd = Val(Replace(sender.name, "LblBc0", ""))
         If TxtTc0(TmpInd).Enabled = False Then
 
@@ -241,7 +241,7 @@ Partial Public Class FeeEntryForm
 
         End If
     End Sub
-    Private Sub LblBc1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblBc100.Click, LblBc101.Click, LblBc102.Click, LblBc103.Click
+    Private Sub LblBc1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BcItemLabel100.Click, BcItemLabel101.Click, BcItemLabel102.Click, BcItemLabel103.Click
         Dim TmpInd As Integer : TmpInd = Val(Replace(sender.name, "LblBc1", ""))
         If TxtTc1(TmpInd).Enabled = False Then
 

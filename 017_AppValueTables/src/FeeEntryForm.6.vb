@@ -2,7 +2,7 @@ Imports PELROTEC
 Partial Public Class FeeEntryForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub LblBc2_Click(sender As Object, e As System.EventArgs) Handles LblBc200.Click, LblBc201.Click, LblBc202.Click, LblBc203.Click
+    Private Sub LblBc2_Click(sender As Object, e As System.EventArgs) Handles BcItemLabel200.Click, BcItemLabel201.Click, BcItemLabel202.Click, BcItemLabel203.Click
         Dim Index As Integer
         ' The index comes from the label name's suffix, e.g. "LblBc203" gives "03" and then 3, so
         ' a label must keep the name of the field it points at.
@@ -16,7 +16,7 @@ Partial Public Class FeeEntryForm
         End If
     End Sub
 
-    Private Sub LblBd0_Click(sender As Object, e As System.EventArgs) Handles LblBd000.Click, LblBd001.Click
+    Private Sub LblBd0_Click(sender As Object, e As System.EventArgs) Handles HeaderLabel0.Click, HeaderLabel1.Click
         Dim Index As Integer
         Index = Val(Replace(sender.name, "LblBd0", ""))
         If TxtTd0(Index).Enabled = True Then
@@ -27,7 +27,7 @@ Partial Public Class FeeEntryForm
         End If
     End Sub
 
-    Private Sub LblBd1_Click(sender As Object, e As System.EventArgs) Handles LblBd100.Click, LblBd101.Click
+    Private Sub LblBd1_Click(sender As Object, e As System.EventArgs) Handles BdItemLabel100.Click, BdItemLabel101.Click
         Dim Index As Integer
 
         Index = Val(Replace(sender.name, "LblBd1", ""))
@@ -39,7 +39,7 @@ Partial Public Class FeeEntryForm
         End If
     End Sub
 
-    Private Sub LblBd2_Click(sender As Object, e As System.EventArgs) Handles LblBd200.Click, LblBd201.Click
+    Private Sub LblBd2_Click(sender As Object, e As System.EventArgs) Handles HeaderLabel2.Click, HeaderLabel3.Click
         Dim Index As Integer
 
         Index = Val(Replace(sender.name, "LblBd2", ""))
@@ -51,7 +51,7 @@ Partial Public Class FeeEntryForm
         End If
     End Sub
 
-    Private Sub CmdFky_Enter(sender As Object, e As System.EventArgs) Handles CmdFky0.Enter, CmdFky1.Enter, CmdFky10.Enter, CmdFky11.Enter, CmdFky2.Enter, CmdFky3.Enter, CmdFky4.Enter, CmdFky5.Enter, CmdFky6.Enter, CmdFky7.Enter, CmdFky8.Enter, CmdFky9.Enter
+    Private Sub CmdFky_Enter(sender As Object, e As System.EventArgs) Handles FunctionKeyButton0.Enter, FunctionKeyButton1.Enter, FunctionKeyButton10.Enter, FunctionKeyButton11.Enter, FunctionKeyButton2.Enter, FunctionKeyButton3.Enter, FunctionKeyButton4.Enter, FunctionKeyButton5.Enter, FunctionKeyButton6.Enter, FunctionKeyButton7.Enter, FunctionKeyButton8.Enter, FunctionKeyButton9.Enter
         Dim Index As Integer
         Index = Val(Replace(sender.name, "CmdFky", ""))
 
@@ -66,14 +66,14 @@ Partial Public Class FeeEntryForm
         End If
     End Sub
 
-    Private Sub CmdFky_Leave(sender As Object, e As System.EventArgs) Handles CmdFky0.Leave, CmdFky1.Leave, CmdFky10.Leave, CmdFky11.Leave, CmdFky2.Leave, CmdFky3.Leave, CmdFky4.Leave, CmdFky5.Leave, CmdFky6.Leave, CmdFky7.Leave, CmdFky8.Leave, CmdFky9.Leave
+    Private Sub CmdFky_Leave(sender As Object, e As System.EventArgs) Handles FunctionKeyButton0.Leave, FunctionKeyButton1.Leave, FunctionKeyButton10.Leave, FunctionKeyButton11.Leave, FunctionKeyButton2.Leave, FunctionKeyButton3.Leave, FunctionKeyButton4.Leave, FunctionKeyButton5.Leave, FunctionKeyButton6.Leave, FunctionKeyButton7.Leave, FunctionKeyButton8.Leave, FunctionKeyButton9.Leave
         ' These two entry boxes disable themselves when entered, so leaving any function key turns
         ' them back on.
         TxtPre.Enabled = True
         NextTextBox.Enabled = True
     End Sub
 
-    Private Sub CmdFky_Click(sender As Object, e As System.EventArgs) Handles CmdFky0.Click, CmdFky1.Click, CmdFky10.Click, CmdFky11.Click, CmdFky2.Click, CmdFky3.Click, CmdFky4.Click, CmdFky5.Click, CmdFky6.Click, CmdFky7.Click, CmdFky8.Click, CmdFky9.Click, LblFky0.Click, LblFky1.Click, LblFky10.Click, LblFky11.Click, LblFky2.Click, LblFky3.Click, LblFky4.Click, LblFky5.Click, LblFky6.Click, LblFky7.Click, LblFky8.Click, LblFky9.Click
+    Private Sub CmdFky_Click(sender As Object, e As System.EventArgs) Handles FunctionKeyButton0.Click, FunctionKeyButton1.Click, FunctionKeyButton10.Click, FunctionKeyButton11.Click, FunctionKeyButton2.Click, FunctionKeyButton3.Click, FunctionKeyButton4.Click, FunctionKeyButton5.Click, FunctionKeyButton6.Click, FunctionKeyButton7.Click, FunctionKeyButton8.Click, FunctionKeyButton9.Click, FunctionKeyLabel0.Click, FunctionKeyLabel1.Click, FunctionKeyLabel10.Click, FunctionKeyLabel11.Click, FunctionKeyLabel2.Click, FunctionKeyLabel3.Click, FunctionKeyLabel4.Click, FunctionKeyLabel5.Click, FunctionKeyLabel6.Click, FunctionKeyLabel7.Click, FunctionKeyLabel8.Click, FunctionKeyLabel9.Click
         Dim Index As Integer
 
         If TypeOf sender Is System.Windows.Forms.Button Then
