@@ -248,7 +248,8 @@ Public Class BSCPREF
         AxWfrControl1.Close()
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-        Me.Hide()
+        ' Close ends the modal preview as Hide did; under Mono, Hide left the calling forms disabled.
+        Me.Close()
 
         cZoom = Nothing
 

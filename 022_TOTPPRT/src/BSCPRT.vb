@@ -666,6 +666,7 @@ Public Class BSCPRT
             DlgMSG = "データベース例外" & vbCrLf & ex.ToString()
             DlgDEF = MsgBoxStyle.OkOnly + MsgBoxStyle.Critical
             MsgBox(DlgMSG, DlgDEF, DlgTTL)
+            FileClose(FNO)
         End Try
     End Sub
 
@@ -1660,6 +1661,7 @@ Public Class BSCPRT
             DlgMSG = "データベース例外" & vbCrLf & ex.ToString()
             DlgDEF = MsgBoxStyle.OkOnly + MsgBoxStyle.Critical
             MsgBox(DlgMSG, DlgDEF, DlgTTL)
+            FileClose(FNO)
         End Try
     End Sub
 

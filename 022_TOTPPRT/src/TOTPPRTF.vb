@@ -237,6 +237,7 @@ Public Class TOTPPRTF
 
         KFlg = 0    'テキストボックスイベント用フラグ
 
+        PrtKbn = MSTKAI.KAI039
         LblDsp(0).BackColor = Get_ShadedColor(MSTKAI.KAI039)    '網掛け初期値
 
         Call CLR_SUB()              'ワークの初期化
@@ -962,8 +963,9 @@ Public Class TOTPPRTF
 
                             If n_Value Then
                               ' Dates are eight-digit yyyymmdd text, so string order equals date
-                              ' order. For example, "20240105" < "20240110".
-                              If Trim(TxtDat(FcsInd - 1).Text) > Trim(TxtDat(FcsInd).Text) Then
+                              ' order. For example, "20240105" < "20240110". The start is read
+                              ' stored, as its field shows it with slashes.
+                              If Trim(WrkDat(FcsInd - 1)) > Trim(TxtDat(FcsInd).Text) Then
                                 RESET_FLG = -1
                                 MSG = "終了日付が開始日付より小さくなっています。データを確認して下さい。"
                               End If
@@ -1046,6 +1048,19 @@ Public Class TOTPPRTF
 
         End Select
 
+    End Sub
+
+    ''' <summary>
+    ''' SW 0: shows WrkDat as typed (for editing); SW 1: shows it formatted, then LblSetSub; SW 2:
+    ''' stores the typed text into WrkDat.
+    ''' </summary>
+    Private Sub TxtSetSub(ByVal FNam As String, ByVal FInd As Integer, ByVal SW As Integer)
+        If SW = 2 Then
+            WrkDat(FInd) = TxtObj.TxtBufSub(TxtDat(FInd).Text, SetDat(FInd).Set08)
+        Else
+            TxtDat(FInd).Text = TxtObj.TxtDspSub(WrkDat(FInd), SetDat(FInd).Set08, SW)
+            If SW = 1 Then LblSetSub(FNam, FInd)
+        End If
     End Sub
 
     '２０１５．１０．２２  コンボボックス制御追加

@@ -88,7 +88,13 @@ Namespace Wfr
                 Next
                 For Each r In rowsOnPage
                     For c As Integer = 0 To Math.Min(r.Length, 10) - 1
-                        g.DrawString(r(c), f, Brushes.Black, New RectangleF(area.Left + c * w, y, w - 2, f.GetHeight(g)))
+                        ' Cut to the column by hand: Mono's printer graphics draw nothing into a layout
+                        ' rectangle or a clip.
+                        Dim s As String = r(c)
+                        While s <> "" AndAlso g.MeasureString(s, f).Width > w - 2
+                            s = s.Substring(0, s.Length - 1)
+                        End While
+                        g.DrawString(s, f, Brushes.Black, area.Left + c * w, y)
                     Next
                     y += f.GetHeight(g) * 1.3F
                 Next
