@@ -204,7 +204,7 @@ Public Class ZalbefenToti
             Using cm As SQLiteCommand = cn.CreateCommand()
 
                 sql = ""
-                sql &= "SELECT "
+                sql &= "SELECT " & BSCSHR.FILITM(BSCSHR.MSTK, 1) & ", " & BSCSHR.FILITM(BSCSHR.MSTK, 3)
                 sql &= "  FROM " & BSCSHR.FILTBL(BSCSHR.MSTK)
                 sql &= "  WHERE " & BSCSHR.FILITM(BSCSHR.MSTK, 0) & " ='" & rHousyuKbn & "'"
                 sql &= "    AND ABS(" & BSCSHR.FILITM(BSCSHR.MSTK, 1) & ") >= 0.01"

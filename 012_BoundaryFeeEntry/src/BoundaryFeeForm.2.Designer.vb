@@ -8,34 +8,34 @@ Partial Class BoundaryFeeForm
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BoundaryFeeForm))
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.FunctionKeyLabel11 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel10 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel9 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel8 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel7 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel6 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel5 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel4 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel3 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel2 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel1 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel0 = New System.Windows.Forms.Label()
-        Me.FunctionKeyButton0 = New System.Windows.Forms.Button()
-        Me.FunctionKeyButton1 = New System.Windows.Forms.Button()
-        Me.FunctionKeyButton2 = New System.Windows.Forms.Button()
+        Me.LblFky11 = New System.Windows.Forms.Label()
+        Me.LblFky10 = New System.Windows.Forms.Label()
+        Me.LblFky9 = New System.Windows.Forms.Label()
+        Me.LblFky8 = New System.Windows.Forms.Label()
+        Me.LblFky7 = New System.Windows.Forms.Label()
+        Me.LblFky6 = New System.Windows.Forms.Label()
+        Me.LblFky5 = New System.Windows.Forms.Label()
+        Me.LblFky4 = New System.Windows.Forms.Label()
+        Me.LblFky3 = New System.Windows.Forms.Label()
+        Me.LblFky2 = New System.Windows.Forms.Label()
+        Me.LblFky1 = New System.Windows.Forms.Label()
+        Me.LblFky0 = New System.Windows.Forms.Label()
+        Me.CmdFky0 = New System.Windows.Forms.Button()
+        Me.CmdFky1 = New System.Windows.Forms.Button()
+        Me.CmdFky2 = New System.Windows.Forms.Button()
         Me.LblMsg0 = New System.Windows.Forms.Label()
-        Me.FunctionKeyButton11 = New System.Windows.Forms.Button()
+        Me.CmdFky11 = New System.Windows.Forms.Button()
         Me.LblMsg1 = New System.Windows.Forms.Label()
         Me.TxtPre = New System.Windows.Forms.TextBox()
-        Me.FunctionKeyButton3 = New System.Windows.Forms.Button()
+        Me.CmdFky3 = New System.Windows.Forms.Button()
         Me.NextInput = New System.Windows.Forms.TextBox()
-        Me.FunctionKeyButton10 = New System.Windows.Forms.Button()
-        Me.FunctionKeyButton4 = New System.Windows.Forms.Button()
-        Me.FunctionKeyButton9 = New System.Windows.Forms.Button()
-        Me.FunctionKeyButton5 = New System.Windows.Forms.Button()
-        Me.FunctionKeyButton8 = New System.Windows.Forms.Button()
-        Me.FunctionKeyButton6 = New System.Windows.Forms.Button()
-        Me.FunctionKeyButton7 = New System.Windows.Forms.Button()
+        Me.CmdFky10 = New System.Windows.Forms.Button()
+        Me.CmdFky4 = New System.Windows.Forms.Button()
+        Me.CmdFky9 = New System.Windows.Forms.Button()
+        Me.CmdFky5 = New System.Windows.Forms.Button()
+        Me.CmdFky8 = New System.Windows.Forms.Button()
+        Me.CmdFky6 = New System.Windows.Forms.Button()
+        Me.CmdFky7 = New System.Windows.Forms.Button()
         Me.ConfirmBox = New System.Windows.Forms.TextBox()
         Me.HeaderControl1 = New PELROTEC.HeaderControl()
         Me.Panel2 = New System.Windows.Forms.Panel()
@@ -161,34 +161,34 @@ Partial Class BoundaryFeeForm
         'Panel1
         '
         Me.Panel1.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel11)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel10)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel9)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel8)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel7)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel6)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel5)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel4)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel3)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel2)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel1)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel0)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton0)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton1)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton2)
+        Me.Panel1.Controls.Add(Me.LblFky11)
+        Me.Panel1.Controls.Add(Me.LblFky10)
+        Me.Panel1.Controls.Add(Me.LblFky9)
+        Me.Panel1.Controls.Add(Me.LblFky8)
+        Me.Panel1.Controls.Add(Me.LblFky7)
+        Me.Panel1.Controls.Add(Me.LblFky6)
+        Me.Panel1.Controls.Add(Me.LblFky5)
+        Me.Panel1.Controls.Add(Me.LblFky4)
+        Me.Panel1.Controls.Add(Me.LblFky3)
+        Me.Panel1.Controls.Add(Me.LblFky2)
+        Me.Panel1.Controls.Add(Me.LblFky1)
+        Me.Panel1.Controls.Add(Me.LblFky0)
+        Me.Panel1.Controls.Add(Me.CmdFky0)
+        Me.Panel1.Controls.Add(Me.CmdFky1)
+        Me.Panel1.Controls.Add(Me.CmdFky2)
         Me.Panel1.Controls.Add(Me.LblMsg0)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton11)
+        Me.Panel1.Controls.Add(Me.CmdFky11)
         Me.Panel1.Controls.Add(Me.LblMsg1)
         Me.Panel1.Controls.Add(Me.TxtPre)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton3)
+        Me.Panel1.Controls.Add(Me.CmdFky3)
         Me.Panel1.Controls.Add(Me.NextInput)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton10)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton4)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton9)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton5)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton8)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton6)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton7)
+        Me.Panel1.Controls.Add(Me.CmdFky10)
+        Me.Panel1.Controls.Add(Me.CmdFky4)
+        Me.Panel1.Controls.Add(Me.CmdFky9)
+        Me.Panel1.Controls.Add(Me.CmdFky5)
+        Me.Panel1.Controls.Add(Me.CmdFky8)
+        Me.Panel1.Controls.Add(Me.CmdFky6)
+        Me.Panel1.Controls.Add(Me.CmdFky7)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Panel1.Location = New System.Drawing.Point(0, 590)
         Me.Panel1.Margin = New System.Windows.Forms.Padding(0)
@@ -196,208 +196,208 @@ Partial Class BoundaryFeeForm
         Me.Panel1.Size = New System.Drawing.Size(1008, 99)
         Me.Panel1.TabIndex = 1135
         '
-        'FunctionKeyLabel11
+        'LblFky11
         '
-        Me.FunctionKeyLabel11.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel11.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel11.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel11.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel11.Location = New System.Drawing.Point(921, 54)
-        Me.FunctionKeyLabel11.Name = "FunctionKeyLabel11"
-        Me.FunctionKeyLabel11.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel11.TabIndex = 1119
-        Me.FunctionKeyLabel11.Text = "F12"
-        Me.FunctionKeyLabel11.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky11.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky11.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky11.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky11.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky11.Location = New System.Drawing.Point(921, 54)
+        Me.LblFky11.Name = "LblFky11"
+        Me.LblFky11.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky11.TabIndex = 1119
+        Me.LblFky11.Text = "F12"
+        Me.LblFky11.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel10
+        'LblFky10
         '
-        Me.FunctionKeyLabel10.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel10.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel10.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel10.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel10.Location = New System.Drawing.Point(841, 54)
-        Me.FunctionKeyLabel10.Name = "FunctionKeyLabel10"
-        Me.FunctionKeyLabel10.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel10.TabIndex = 1118
-        Me.FunctionKeyLabel10.Text = "F11"
-        Me.FunctionKeyLabel10.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky10.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky10.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky10.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky10.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky10.Location = New System.Drawing.Point(841, 54)
+        Me.LblFky10.Name = "LblFky10"
+        Me.LblFky10.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky10.TabIndex = 1118
+        Me.LblFky10.Text = "F11"
+        Me.LblFky10.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel9
+        'LblFky9
         '
-        Me.FunctionKeyLabel9.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel9.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel9.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel9.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel9.Location = New System.Drawing.Point(761, 54)
-        Me.FunctionKeyLabel9.Name = "FunctionKeyLabel9"
-        Me.FunctionKeyLabel9.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel9.TabIndex = 1117
-        Me.FunctionKeyLabel9.Text = "F10"
-        Me.FunctionKeyLabel9.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky9.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky9.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky9.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky9.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky9.Location = New System.Drawing.Point(761, 54)
+        Me.LblFky9.Name = "LblFky9"
+        Me.LblFky9.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky9.TabIndex = 1117
+        Me.LblFky9.Text = "F10"
+        Me.LblFky9.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel8
+        'LblFky8
         '
-        Me.FunctionKeyLabel8.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel8.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel8.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel8.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel8.Location = New System.Drawing.Point(681, 54)
-        Me.FunctionKeyLabel8.Name = "FunctionKeyLabel8"
-        Me.FunctionKeyLabel8.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel8.TabIndex = 1116
-        Me.FunctionKeyLabel8.Text = "F9"
-        Me.FunctionKeyLabel8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky8.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky8.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky8.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky8.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky8.Location = New System.Drawing.Point(681, 54)
+        Me.LblFky8.Name = "LblFky8"
+        Me.LblFky8.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky8.TabIndex = 1116
+        Me.LblFky8.Text = "F9"
+        Me.LblFky8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel7
+        'LblFky7
         '
-        Me.FunctionKeyLabel7.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel7.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel7.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel7.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel7.Location = New System.Drawing.Point(588, 54)
-        Me.FunctionKeyLabel7.Name = "FunctionKeyLabel7"
-        Me.FunctionKeyLabel7.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel7.TabIndex = 1115
-        Me.FunctionKeyLabel7.Text = "F8"
-        Me.FunctionKeyLabel7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky7.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky7.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky7.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky7.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky7.Location = New System.Drawing.Point(588, 54)
+        Me.LblFky7.Name = "LblFky7"
+        Me.LblFky7.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky7.TabIndex = 1115
+        Me.LblFky7.Text = "F8"
+        Me.LblFky7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel6
+        'LblFky6
         '
-        Me.FunctionKeyLabel6.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel6.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel6.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel6.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel6.Location = New System.Drawing.Point(508, 54)
-        Me.FunctionKeyLabel6.Name = "FunctionKeyLabel6"
-        Me.FunctionKeyLabel6.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel6.TabIndex = 1114
-        Me.FunctionKeyLabel6.Text = "F7"
-        Me.FunctionKeyLabel6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky6.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky6.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky6.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky6.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky6.Location = New System.Drawing.Point(508, 54)
+        Me.LblFky6.Name = "LblFky6"
+        Me.LblFky6.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky6.TabIndex = 1114
+        Me.LblFky6.Text = "F7"
+        Me.LblFky6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel5
+        'LblFky5
         '
-        Me.FunctionKeyLabel5.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel5.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel5.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel5.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel5.Location = New System.Drawing.Point(428, 54)
-        Me.FunctionKeyLabel5.Name = "FunctionKeyLabel5"
-        Me.FunctionKeyLabel5.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel5.TabIndex = 1113
-        Me.FunctionKeyLabel5.Text = "F6"
-        Me.FunctionKeyLabel5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky5.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky5.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky5.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky5.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky5.Location = New System.Drawing.Point(428, 54)
+        Me.LblFky5.Name = "LblFky5"
+        Me.LblFky5.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky5.TabIndex = 1113
+        Me.LblFky5.Text = "F6"
+        Me.LblFky5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel4
+        'LblFky4
         '
-        Me.FunctionKeyLabel4.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel4.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel4.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel4.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel4.Location = New System.Drawing.Point(348, 54)
-        Me.FunctionKeyLabel4.Name = "FunctionKeyLabel4"
-        Me.FunctionKeyLabel4.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel4.TabIndex = 1112
-        Me.FunctionKeyLabel4.Text = "F5"
-        Me.FunctionKeyLabel4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky4.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky4.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky4.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky4.Location = New System.Drawing.Point(348, 54)
+        Me.LblFky4.Name = "LblFky4"
+        Me.LblFky4.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky4.TabIndex = 1112
+        Me.LblFky4.Text = "F5"
+        Me.LblFky4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel3
+        'LblFky3
         '
-        Me.FunctionKeyLabel3.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel3.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel3.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel3.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel3.Location = New System.Drawing.Point(255, 54)
-        Me.FunctionKeyLabel3.Name = "FunctionKeyLabel3"
-        Me.FunctionKeyLabel3.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel3.TabIndex = 1111
-        Me.FunctionKeyLabel3.Text = "F4"
-        Me.FunctionKeyLabel3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky3.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky3.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky3.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky3.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky3.Location = New System.Drawing.Point(255, 54)
+        Me.LblFky3.Name = "LblFky3"
+        Me.LblFky3.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky3.TabIndex = 1111
+        Me.LblFky3.Text = "F4"
+        Me.LblFky3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel2
+        'LblFky2
         '
-        Me.FunctionKeyLabel2.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel2.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel2.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel2.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel2.Location = New System.Drawing.Point(175, 54)
-        Me.FunctionKeyLabel2.Name = "FunctionKeyLabel2"
-        Me.FunctionKeyLabel2.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel2.TabIndex = 1110
-        Me.FunctionKeyLabel2.Text = "F3"
-        Me.FunctionKeyLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky2.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky2.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky2.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky2.Location = New System.Drawing.Point(175, 54)
+        Me.LblFky2.Name = "LblFky2"
+        Me.LblFky2.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky2.TabIndex = 1110
+        Me.LblFky2.Text = "F3"
+        Me.LblFky2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel1
+        'LblFky1
         '
-        Me.FunctionKeyLabel1.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel1.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel1.Location = New System.Drawing.Point(95, 54)
-        Me.FunctionKeyLabel1.Name = "FunctionKeyLabel1"
-        Me.FunctionKeyLabel1.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel1.TabIndex = 1109
-        Me.FunctionKeyLabel1.Text = "F2"
-        Me.FunctionKeyLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky1.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky1.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky1.Location = New System.Drawing.Point(95, 54)
+        Me.LblFky1.Name = "LblFky1"
+        Me.LblFky1.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky1.TabIndex = 1109
+        Me.LblFky1.Text = "F2"
+        Me.LblFky1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel0
+        'LblFky0
         '
-        Me.FunctionKeyLabel0.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel0.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel0.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel0.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel0.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.FunctionKeyLabel0.Location = New System.Drawing.Point(15, 54)
-        Me.FunctionKeyLabel0.Name = "FunctionKeyLabel0"
-        Me.FunctionKeyLabel0.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel0.TabIndex = 1108
-        Me.FunctionKeyLabel0.Text = "F1"
-        Me.FunctionKeyLabel0.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky0.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky0.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky0.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky0.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky0.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.LblFky0.Location = New System.Drawing.Point(15, 54)
+        Me.LblFky0.Name = "LblFky0"
+        Me.LblFky0.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky0.TabIndex = 1108
+        Me.LblFky0.Text = "F1"
+        Me.LblFky0.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyButton0
+        'CmdFky0
         '
-        Me.FunctionKeyButton0.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton0.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton0.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton0.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton0.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton0.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.FunctionKeyButton0.ImageKey = "(なし)"
-        Me.FunctionKeyButton0.Location = New System.Drawing.Point(10, 50)
-        Me.FunctionKeyButton0.Name = "FunctionKeyButton0"
-        Me.FunctionKeyButton0.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton0.TabIndex = 1096
-        Me.FunctionKeyButton0.TabStop = False
-        Me.FunctionKeyButton0.UseVisualStyleBackColor = True
+        Me.CmdFky0.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky0.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky0.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky0.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky0.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky0.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.CmdFky0.ImageKey = "(なし)"
+        Me.CmdFky0.Location = New System.Drawing.Point(10, 50)
+        Me.CmdFky0.Name = "CmdFky0"
+        Me.CmdFky0.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky0.TabIndex = 1096
+        Me.CmdFky0.TabStop = False
+        Me.CmdFky0.UseVisualStyleBackColor = True
         '
-        'FunctionKeyButton1
+        'CmdFky1
         '
-        Me.FunctionKeyButton1.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton1.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton1.Location = New System.Drawing.Point(90, 50)
-        Me.FunctionKeyButton1.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton1.Name = "FunctionKeyButton1"
-        Me.FunctionKeyButton1.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton1.TabIndex = 1097
-        Me.FunctionKeyButton1.TabStop = False
-        Me.FunctionKeyButton1.UseVisualStyleBackColor = True
+        Me.CmdFky1.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky1.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky1.Location = New System.Drawing.Point(90, 50)
+        Me.CmdFky1.Margin = New System.Windows.Forms.Padding(5)
+        Me.CmdFky1.Name = "CmdFky1"
+        Me.CmdFky1.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky1.TabIndex = 1097
+        Me.CmdFky1.TabStop = False
+        Me.CmdFky1.UseVisualStyleBackColor = True
         '
-        'FunctionKeyButton2
+        'CmdFky2
         '
-        Me.FunctionKeyButton2.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton2.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton2.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton2.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton2.Location = New System.Drawing.Point(170, 50)
-        Me.FunctionKeyButton2.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton2.Name = "FunctionKeyButton2"
-        Me.FunctionKeyButton2.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton2.TabIndex = 1098
-        Me.FunctionKeyButton2.TabStop = False
-        Me.FunctionKeyButton2.UseVisualStyleBackColor = True
+        Me.CmdFky2.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky2.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky2.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky2.Location = New System.Drawing.Point(170, 50)
+        Me.CmdFky2.Margin = New System.Windows.Forms.Padding(5)
+        Me.CmdFky2.Name = "CmdFky2"
+        Me.CmdFky2.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky2.TabIndex = 1098
+        Me.CmdFky2.TabStop = False
+        Me.CmdFky2.UseVisualStyleBackColor = True
         '
         'LblMsg0
         '
@@ -412,20 +412,20 @@ Partial Class BoundaryFeeForm
         Me.LblMsg0.Text = "ＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮ"
         Me.LblMsg0.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'FunctionKeyButton11
+        'CmdFky11
         '
-        Me.FunctionKeyButton11.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton11.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton11.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton11.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton11.Location = New System.Drawing.Point(916, 50)
-        Me.FunctionKeyButton11.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton11.Name = "FunctionKeyButton11"
-        Me.FunctionKeyButton11.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton11.TabIndex = 1107
-        Me.FunctionKeyButton11.TabStop = False
-        Me.FunctionKeyButton11.UseVisualStyleBackColor = True
+        Me.CmdFky11.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky11.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky11.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky11.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky11.Location = New System.Drawing.Point(916, 50)
+        Me.CmdFky11.Margin = New System.Windows.Forms.Padding(5)
+        Me.CmdFky11.Name = "CmdFky11"
+        Me.CmdFky11.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky11.TabIndex = 1107
+        Me.CmdFky11.TabStop = False
+        Me.CmdFky11.UseVisualStyleBackColor = True
         '
         'LblMsg1
         '
@@ -447,137 +447,137 @@ Partial Class BoundaryFeeForm
         Me.TxtPre.Size = New System.Drawing.Size(20, 23)
         Me.TxtPre.TabIndex = 1082
         '
-        'FunctionKeyButton3
+        'CmdFky3
         '
-        Me.FunctionKeyButton3.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton3.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton3.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton3.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton3.Location = New System.Drawing.Point(250, 50)
-        Me.FunctionKeyButton3.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton3.Name = "FunctionKeyButton3"
-        Me.FunctionKeyButton3.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton3.TabIndex = 1099
-        Me.FunctionKeyButton3.TabStop = False
-        Me.FunctionKeyButton3.UseVisualStyleBackColor = True
+        Me.CmdFky3.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky3.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky3.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky3.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky3.Location = New System.Drawing.Point(250, 50)
+        Me.CmdFky3.Margin = New System.Windows.Forms.Padding(5)
+        Me.CmdFky3.Name = "CmdFky3"
+        Me.CmdFky3.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky3.TabIndex = 1099
+        Me.CmdFky3.TabStop = False
+        Me.CmdFky3.UseVisualStyleBackColor = True
         '
         'NextInput
         '
         Me.NextInput.Location = New System.Drawing.Point(3, 120)
-        Me.NextInput.Name = "NextInput"
+        Me.NextInput.Name = "TxtNxt"
         Me.NextInput.Size = New System.Drawing.Size(20, 23)
         Me.NextInput.TabIndex = 1081
         '
-        'FunctionKeyButton10
+        'CmdFky10
         '
-        Me.FunctionKeyButton10.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton10.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton10.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton10.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton10.Location = New System.Drawing.Point(836, 50)
-        Me.FunctionKeyButton10.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton10.Name = "FunctionKeyButton10"
-        Me.FunctionKeyButton10.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton10.TabIndex = 1106
-        Me.FunctionKeyButton10.TabStop = False
-        Me.FunctionKeyButton10.UseVisualStyleBackColor = True
+        Me.CmdFky10.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky10.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky10.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky10.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky10.Location = New System.Drawing.Point(836, 50)
+        Me.CmdFky10.Margin = New System.Windows.Forms.Padding(5)
+        Me.CmdFky10.Name = "CmdFky10"
+        Me.CmdFky10.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky10.TabIndex = 1106
+        Me.CmdFky10.TabStop = False
+        Me.CmdFky10.UseVisualStyleBackColor = True
         '
-        'FunctionKeyButton4
+        'CmdFky4
         '
-        Me.FunctionKeyButton4.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton4.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton4.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton4.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton4.Location = New System.Drawing.Point(343, 50)
-        Me.FunctionKeyButton4.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton4.Name = "FunctionKeyButton4"
-        Me.FunctionKeyButton4.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton4.TabIndex = 1100
-        Me.FunctionKeyButton4.TabStop = False
-        Me.FunctionKeyButton4.UseVisualStyleBackColor = True
+        Me.CmdFky4.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky4.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky4.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky4.Location = New System.Drawing.Point(343, 50)
+        Me.CmdFky4.Margin = New System.Windows.Forms.Padding(5)
+        Me.CmdFky4.Name = "CmdFky4"
+        Me.CmdFky4.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky4.TabIndex = 1100
+        Me.CmdFky4.TabStop = False
+        Me.CmdFky4.UseVisualStyleBackColor = True
         '
-        'FunctionKeyButton9
+        'CmdFky9
         '
-        Me.FunctionKeyButton9.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton9.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton9.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton9.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton9.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton9.Location = New System.Drawing.Point(756, 50)
-        Me.FunctionKeyButton9.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton9.Name = "FunctionKeyButton9"
-        Me.FunctionKeyButton9.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton9.TabIndex = 1105
-        Me.FunctionKeyButton9.TabStop = False
-        Me.FunctionKeyButton9.UseVisualStyleBackColor = True
+        Me.CmdFky9.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky9.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky9.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky9.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky9.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky9.Location = New System.Drawing.Point(756, 50)
+        Me.CmdFky9.Margin = New System.Windows.Forms.Padding(5)
+        Me.CmdFky9.Name = "CmdFky9"
+        Me.CmdFky9.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky9.TabIndex = 1105
+        Me.CmdFky9.TabStop = False
+        Me.CmdFky9.UseVisualStyleBackColor = True
         '
-        'FunctionKeyButton5
+        'CmdFky5
         '
-        Me.FunctionKeyButton5.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton5.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton5.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton5.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton5.Location = New System.Drawing.Point(423, 50)
-        Me.FunctionKeyButton5.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton5.Name = "FunctionKeyButton5"
-        Me.FunctionKeyButton5.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton5.TabIndex = 1101
-        Me.FunctionKeyButton5.TabStop = False
-        Me.FunctionKeyButton5.UseVisualStyleBackColor = True
+        Me.CmdFky5.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky5.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky5.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky5.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky5.Location = New System.Drawing.Point(423, 50)
+        Me.CmdFky5.Margin = New System.Windows.Forms.Padding(5)
+        Me.CmdFky5.Name = "CmdFky5"
+        Me.CmdFky5.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky5.TabIndex = 1101
+        Me.CmdFky5.TabStop = False
+        Me.CmdFky5.UseVisualStyleBackColor = True
         '
-        'FunctionKeyButton8
+        'CmdFky8
         '
-        Me.FunctionKeyButton8.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton8.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton8.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton8.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton8.Location = New System.Drawing.Point(676, 50)
-        Me.FunctionKeyButton8.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton8.Name = "FunctionKeyButton8"
-        Me.FunctionKeyButton8.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton8.TabIndex = 1104
-        Me.FunctionKeyButton8.TabStop = False
-        Me.FunctionKeyButton8.UseVisualStyleBackColor = True
+        Me.CmdFky8.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky8.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky8.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky8.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky8.Location = New System.Drawing.Point(676, 50)
+        Me.CmdFky8.Margin = New System.Windows.Forms.Padding(5)
+        Me.CmdFky8.Name = "CmdFky8"
+        Me.CmdFky8.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky8.TabIndex = 1104
+        Me.CmdFky8.TabStop = False
+        Me.CmdFky8.UseVisualStyleBackColor = True
         '
-        'FunctionKeyButton6
+        'CmdFky6
         '
-        Me.FunctionKeyButton6.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton6.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton6.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton6.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton6.Location = New System.Drawing.Point(503, 50)
-        Me.FunctionKeyButton6.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton6.Name = "FunctionKeyButton6"
-        Me.FunctionKeyButton6.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton6.TabIndex = 1102
-        Me.FunctionKeyButton6.TabStop = False
-        Me.FunctionKeyButton6.UseVisualStyleBackColor = True
+        Me.CmdFky6.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky6.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky6.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky6.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky6.Location = New System.Drawing.Point(503, 50)
+        Me.CmdFky6.Margin = New System.Windows.Forms.Padding(5)
+        Me.CmdFky6.Name = "CmdFky6"
+        Me.CmdFky6.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky6.TabIndex = 1102
+        Me.CmdFky6.TabStop = False
+        Me.CmdFky6.UseVisualStyleBackColor = True
         '
-        'FunctionKeyButton7
+        'CmdFky7
         '
-        Me.FunctionKeyButton7.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton7.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton7.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton7.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton7.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton7.Location = New System.Drawing.Point(583, 50)
-        Me.FunctionKeyButton7.Margin = New System.Windows.Forms.Padding(5)
-        Me.FunctionKeyButton7.Name = "FunctionKeyButton7"
-        Me.FunctionKeyButton7.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton7.TabIndex = 1103
-        Me.FunctionKeyButton7.TabStop = False
-        Me.FunctionKeyButton7.UseVisualStyleBackColor = True
+        Me.CmdFky7.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky7.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky7.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky7.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky7.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky7.Location = New System.Drawing.Point(583, 50)
+        Me.CmdFky7.Margin = New System.Windows.Forms.Padding(5)
+        Me.CmdFky7.Name = "CmdFky7"
+        Me.CmdFky7.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky7.TabIndex = 1103
+        Me.CmdFky7.TabStop = False
+        Me.CmdFky7.UseVisualStyleBackColor = True
         '
         'ConfirmBox
         '
         Me.ConfirmBox.Location = New System.Drawing.Point(984, 718)
-        Me.ConfirmBox.Name = "ConfirmBox"
+        Me.ConfirmBox.Name = "TxtKak"
         Me.ConfirmBox.Size = New System.Drawing.Size(20, 23)
         Me.ConfirmBox.TabIndex = 1158
         '
@@ -707,7 +707,7 @@ Partial Class BoundaryFeeForm
         Me.DisplayLabel0.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.DisplayLabel0.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.DisplayLabel0.Location = New System.Drawing.Point(3, 3)
-        Me.DisplayLabel0.Name = "DisplayLabel0"
+        Me.DisplayLabel0.Name = "LblDpA00"
         Me.DisplayLabel0.Size = New System.Drawing.Size(58, 26)
         Me.DisplayLabel0.TabIndex = 3238
         Me.DisplayLabel0.Text = "土地"
@@ -720,7 +720,7 @@ Partial Class BoundaryFeeForm
         Me.DisplayLabel2.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.DisplayLabel2.ForeColor = System.Drawing.Color.Green
         Me.DisplayLabel2.Location = New System.Drawing.Point(543, 5)
-        Me.DisplayLabel2.Name = "DisplayLabel2"
+        Me.DisplayLabel2.Name = "LblDpA02"
         Me.DisplayLabel2.Size = New System.Drawing.Size(114, 23)
         Me.DisplayLabel2.TabIndex = 3236
         Me.DisplayLabel2.Text = "999,999"
@@ -745,7 +745,7 @@ Partial Class BoundaryFeeForm
         Me.DisplayLabel1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.DisplayLabel1.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.DisplayLabel1.Location = New System.Drawing.Point(178, 5)
-        Me.DisplayLabel1.Name = "DisplayLabel1"
+        Me.DisplayLabel1.Name = "LblDpA01"
         Me.DisplayLabel1.Size = New System.Drawing.Size(250, 23)
         Me.DisplayLabel1.TabIndex = 3234
         Me.DisplayLabel1.Text = "表　　示"
@@ -1499,7 +1499,7 @@ Partial Class BoundaryFeeForm
         Me.SectionCUnitPriceBox.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.SectionCUnitPriceBox.Location = New System.Drawing.Point(324, 411)
         Me.SectionCUnitPriceBox.MaxLength = 8
-        Me.SectionCUnitPriceBox.Name = "SectionCUnitPriceBox"
+        Me.SectionCUnitPriceBox.Name = "TxtDtC02"
         Me.SectionCUnitPriceBox.Size = New System.Drawing.Size(88, 16)
         Me.SectionCUnitPriceBox.TabIndex = 3132
         '
@@ -1523,7 +1523,7 @@ Partial Class BoundaryFeeForm
         Me.SectionCAdjustBox.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.SectionCAdjustBox.Location = New System.Drawing.Point(210, 411)
         Me.SectionCAdjustBox.MaxLength = 3
-        Me.SectionCAdjustBox.Name = "SectionCAdjustBox"
+        Me.SectionCAdjustBox.Name = "TxtDtC01"
         Me.SectionCAdjustBox.Size = New System.Drawing.Size(88, 16)
         Me.SectionCAdjustBox.TabIndex = 3130
         '
@@ -1559,7 +1559,7 @@ Partial Class BoundaryFeeForm
         Me.SectionCQuantityBox.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.SectionCQuantityBox.Location = New System.Drawing.Point(96, 411)
         Me.SectionCQuantityBox.MaxLength = 3
-        Me.SectionCQuantityBox.Name = "SectionCQuantityBox"
+        Me.SectionCQuantityBox.Name = "TxtDtC00"
         Me.SectionCQuantityBox.Size = New System.Drawing.Size(88, 16)
         Me.SectionCQuantityBox.TabIndex = 3127
         '
@@ -1608,7 +1608,7 @@ Partial Class BoundaryFeeForm
         Me.SectionAUnitPriceBox.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.SectionAUnitPriceBox.Location = New System.Drawing.Point(324, 84)
         Me.SectionAUnitPriceBox.MaxLength = 8
-        Me.SectionAUnitPriceBox.Name = "SectionAUnitPriceBox"
+        Me.SectionAUnitPriceBox.Name = "TxtDtA02"
         Me.SectionAUnitPriceBox.Size = New System.Drawing.Size(88, 16)
         Me.SectionAUnitPriceBox.TabIndex = 3123
         '
@@ -1632,7 +1632,7 @@ Partial Class BoundaryFeeForm
         Me.SectionAAdjustBox.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.SectionAAdjustBox.Location = New System.Drawing.Point(210, 84)
         Me.SectionAAdjustBox.MaxLength = 3
-        Me.SectionAAdjustBox.Name = "SectionAAdjustBox"
+        Me.SectionAAdjustBox.Name = "TxtDtA01"
         Me.SectionAAdjustBox.Size = New System.Drawing.Size(88, 16)
         Me.SectionAAdjustBox.TabIndex = 3121
         '
@@ -1668,7 +1668,7 @@ Partial Class BoundaryFeeForm
         Me.SectionAQuantityBox.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.SectionAQuantityBox.Location = New System.Drawing.Point(96, 84)
         Me.SectionAQuantityBox.MaxLength = 3
-        Me.SectionAQuantityBox.Name = "SectionAQuantityBox"
+        Me.SectionAQuantityBox.Name = "TxtDtA00"
         Me.SectionAQuantityBox.Size = New System.Drawing.Size(88, 16)
         Me.SectionAQuantityBox.TabIndex = 3118
         '
@@ -1942,7 +1942,7 @@ Partial Class BoundaryFeeForm
         Me.MaximizeBox = False
         Me.MaximumSize = New System.Drawing.Size(1024, 728)
         Me.MinimumSize = New System.Drawing.Size(1024, 300)
-        Me.Name = "BoundaryFeeForm"
+        Me.Name = "TOTJB08F"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "土地家屋調査士報酬額計算｢福太郎NEO｣"
         Me.Panel1.ResumeLayout(False)

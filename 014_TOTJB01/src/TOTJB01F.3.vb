@@ -363,10 +363,10 @@ Partial Public Class TOTJB01F
                                 ' has really changed.
                                 Select Case FcsInd
                                     Case 11
-                                        ' Field 11 affects the rate only when field 15 holds a
-                                        ' non-zero date. If the date is unchanged, the existing
-                                        ' rate is just shown again.
-                                        If Val(WrkDat(15)) <> 0 Then
+                                        ' Field 11 sets the rate only while field 15 holds no
+                                        ' date (an invoice date decides the rate). If the date is
+                                        ' unchanged, the existing rate is just shown again.
+                                        If Val(WrkDat(15)) = 0 Then
                                             If WrkDat(FcsInd) <> wStr Then
                                                 WrkDat(18) = ZalbefenToti.GLBTAXGET(wStr)
                                             End If
@@ -414,7 +414,7 @@ Partial Public Class TOTJB01F
                             End If
                         Case 22
                             Dim iRow As Integer = 2
-                            Dim iValue() As String = Split(TxtDat(FcsInd).Text, vbCrLf, -1, CompareMethod.Text)
+                            Dim iValue() As String = TxtDat(FcsInd).Lines
 
                             '行数を取得‐入力された各行÷80文字まで
                             '80文字まで1行 81－160文字まで2行計る
@@ -423,11 +423,11 @@ Partial Public Class TOTJB01F
                             Dim bs As New BscPrg
                             For Each eVal In iValue
                                 iByteLen = bs.LenB(eVal)
-                                ' Each remark line counts as one row plus one more row per 80
-                                ' units beyond the first, as measured by LenB. For example, lines
-                                ' of 80 and 81 units give 2 + 0 + 1 = 3 rows, which is over the
-                                ' limit of 2 and is rejected.
-                                iRows += Ceiling(iByteLen / 80.0R) - 1.0R
+                                ' Each remark line counts as one row (an empty one too) plus one
+                                ' more row per 80 units beyond the first, as measured by LenB. For
+                                ' example, lines of 80 and 81 units give 2 + 0 + 1 = 3 rows, which
+                                ' is over the limit of 2 and is rejected.
+                                iRows += Max(Ceiling(iByteLen / 80.0R) - 1.0R, 0)
                             Next
 
                             If iRows > iRow Then
@@ -437,12 +437,12 @@ Partial Public Class TOTJB01F
 
                         Case 31
                             ' Field 31 may be 0 or blank, but if set it must not be lower than
-                            ' field 30. Field 33 has the same rule against field 29.
+                            ' field 30. Field 33 has the same rule against field 32.
                             If Val(TxtDat(FcsInd).Text) > 0 And Val(TxtDat(FcsInd).Text) < Val(TxtDat(30).Text) Then
                                 RTN = 1
                             End If
                         Case MAXDAT
-                            If Val(TxtDat(FcsInd).Text) > 0 And Val(TxtDat(FcsInd).Text) < Val(TxtDat(29).Text) Then
+                            If Val(TxtDat(FcsInd).Text) > 0 And Val(TxtDat(FcsInd).Text) < Val(TxtDat(32).Text) Then
                                 RTN = 1
                             End If
 
@@ -637,15 +637,33 @@ Partial Public Class TOTJB01F
 #Region "LblSetSub ( ラベルセット )"
     Private Sub LblSetSub(ByVal FNam, ByVal FInd)
 
+        ' Combo boxes and names follow the codes just shown.
         Select Case FNam
             Case "Key"
+                If FInd = 2 Then CmbDat(0).SelectedValue = WrkKey(2) & ""
             Case "Dat"
+                Select Case FInd
+                    Case 0
+                        If KOM_GET(1, WrkKey(2), WrkDat(0)) <> 0 Then LblDsp(0).Text = ""
+                    Case 1, 2
+                        CmbDat(FInd).SelectedValue = WrkDat(FInd) & ""
+                    Case 17
+                        CmbDat(3).SelectedValue = WrkDat(17) & ""
+                    Case 19
+                        CmbDat(4).SelectedValue = WrkDat(19) & ""
+                    Case 20
+                        TNT_GET(WrkDat(20))
+                    Case 21
+                        If Val(WrkDat(21)) = 0 Then LblDsp(3).Text = "" Else ITD_GET(WrkDat(21))
+                End Select
+            Case "DtA"
+                CmbDtA(FInd).SelectedValue = WrkDtA(FInd) & ""
         End Select
     End Sub
 #End Region
 
 #Region "COMBO Enter Leave イベント処理 CmbDat_Enter CmbDat_Leave"
-    Private Sub CmbDat_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDat02.Enter, CmbDat01.Enter, CmbDat04.Enter
+    Private Sub CmbDat_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDat02.Enter, CmbDat01.Enter, CmbDat04.Enter, CmbDat00.Enter, CmbDat03.Enter
         ' The previous focus is saved before FcsNam switches to "Cmb".
         OldNam = FcsNam
         OldInd = FcsInd
@@ -660,7 +678,7 @@ Partial Public Class TOTJB01F
 
     End Sub
 
-    Private Sub CmbDat_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDat02.Leave, CmbDat01.Leave, CmbDat04.Leave
+    Private Sub CmbDat_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDat02.Leave, CmbDat01.Leave, CmbDat04.Leave, CmbDat00.Leave, CmbDat03.Leave
 
         FcsNam = "Cmb"
         FcsInd = Val(Replace(sender.name, "CmbDat", ""))

@@ -3,7 +3,7 @@ Imports System.Data.SQLite
 Partial Public Class TOTJB01F
     Inherits System.Windows.Forms.Form
 
-    Private Sub CmbDat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbDat02.SelectedIndexChanged, CmbDat01.SelectedIndexChanged, CmbDat04.SelectedIndexChanged
+    Private Sub CmbDat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbDat02.SelectedIndexChanged, CmbDat01.SelectedIndexChanged, CmbDat04.SelectedIndexChanged, CmbDat00.SelectedIndexChanged, CmbDat03.SelectedIndexChanged
         ' Index comes from the digits after the prefix, e.g. "CmbDat04" gives 4; a name with no
         ' digits gives 0.
         Dim idx As Integer = Val(Replace(sender.name, "CmbDat", ""))
@@ -78,7 +78,7 @@ Partial Public Class TOTJB01F
                     WrkDtA(0) = CmbDtA(idx).SelectedValue
                     ' Values are compared after trimming, so padding alone does not count as a
                     ' position change.
-                    BeforeIraiInfo.IsIraiInfoChangedList(0) = (TxtDtA(0).Text.Trim() <> BeforeIraiInfo.UnderPosition.Trim())
+                    BeforeIraiInfo.IsIraiInfoChangedList(3) = (TxtDtA(0).Text.Trim() <> BeforeIraiInfo.UnderPosition.Trim())
                     FcsNam = "DtA" : FcsInd = 0 : CSR_CTL = 2
                     SET_CSR()
                 Case 1
@@ -91,7 +91,7 @@ Partial Public Class TOTJB01F
         End If
     End Sub
 
-    Private Sub CmdFky_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmdFky_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFky0.Enter, CmdFky1.Enter, CmdFky2.Enter, CmdFky3.Enter, CmdFky4.Enter, CmdFky5.Enter, CmdFky6.Enter, CmdFky7.Enter, CmdFky8.Enter, CmdFky9.Enter, CmdFky10.Enter, CmdFky11.Enter
         Dim idx As Integer = Val(Replace(sender.name, "CmdFky", ""))
         'ファンクションキー
         If idx <> 0 Then
@@ -106,7 +106,7 @@ Partial Public Class TOTJB01F
         End If
     End Sub
 
-    Private Sub CmdFky_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmdFky_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFky0.Leave, CmdFky1.Leave, CmdFky2.Leave, CmdFky3.Leave, CmdFky4.Leave, CmdFky5.Leave, CmdFky6.Leave, CmdFky7.Leave, CmdFky8.Leave, CmdFky9.Leave, CmdFky10.Leave, CmdFky11.Leave
         TxtPre.Enabled = True
         TxtNxt.Enabled = True
     End Sub

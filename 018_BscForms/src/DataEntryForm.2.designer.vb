@@ -13,7 +13,7 @@ Partial Class DataEntryForm
     Friend WithEvents LblFky3 As System.Windows.Forms.Label
     Friend WithEvents LblFky2 As System.Windows.Forms.Label
     Friend WithEvents LblFky1 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyButton0 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky0 As System.Windows.Forms.Button
     Friend WithEvents CmdFky1 As System.Windows.Forms.Button
     Friend WithEvents CmdFky2 As System.Windows.Forms.Button
     Friend WithEvents LblMsg0 As System.Windows.Forms.Label
@@ -30,7 +30,7 @@ Partial Class DataEntryForm
     Friend WithEvents CmdFky6 As System.Windows.Forms.Button
     Friend WithEvents CmdFky7 As System.Windows.Forms.Button
     Friend WithEvents KakTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents FunctionKeyLabel0 As System.Windows.Forms.Label
+    Friend WithEvents LblFky0 As System.Windows.Forms.Label
     Friend WithEvents HeaderControl1 As PELROTEC.HeaderControl
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents LblDpA02 As System.Windows.Forms.Label

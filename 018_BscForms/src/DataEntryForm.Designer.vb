@@ -20,8 +20,8 @@ Partial Class DataEntryForm
         Me.LblFky3 = New System.Windows.Forms.Label()
         Me.LblFky2 = New System.Windows.Forms.Label()
         Me.LblFky1 = New System.Windows.Forms.Label()
-        Me.FunctionKeyLabel0 = New System.Windows.Forms.Label()
-        Me.FunctionKeyButton0 = New System.Windows.Forms.Button()
+        Me.LblFky0 = New System.Windows.Forms.Label()
+        Me.CmdFky0 = New System.Windows.Forms.Button()
         Me.CmdFky1 = New System.Windows.Forms.Button()
         Me.CmdFky2 = New System.Windows.Forms.Button()
         Me.LblMsg0 = New System.Windows.Forms.Label()
@@ -204,8 +204,8 @@ Partial Class DataEntryForm
         Me.Panel1.Controls.Add(Me.LblFky3)
         Me.Panel1.Controls.Add(Me.LblFky2)
         Me.Panel1.Controls.Add(Me.LblFky1)
-        Me.Panel1.Controls.Add(Me.FunctionKeyLabel0)
-        Me.Panel1.Controls.Add(Me.FunctionKeyButton0)
+        Me.Panel1.Controls.Add(Me.LblFky0)
+        Me.Panel1.Controls.Add(Me.CmdFky0)
         Me.Panel1.Controls.Add(Me.CmdFky1)
         Me.Panel1.Controls.Add(Me.CmdFky2)
         Me.Panel1.Controls.Add(Me.LblMsg0)
@@ -371,35 +371,35 @@ Partial Class DataEntryForm
         Me.LblFky1.Text = "F2"
         Me.LblFky1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyLabel0
+        'LblFky0
         '
-        Me.FunctionKeyLabel0.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyLabel0.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyLabel0.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyLabel0.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyLabel0.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.FunctionKeyLabel0.Location = New System.Drawing.Point(TotalFieldIndex, 54)
-        Me.FunctionKeyLabel0.Name = "LblFky0"
-        Me.FunctionKeyLabel0.Size = New System.Drawing.Size(70, 13)
-        Me.FunctionKeyLabel0.TabIndex = 1108
-        Me.FunctionKeyLabel0.Text = "F1"
-        Me.FunctionKeyLabel0.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LblFky0.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.LblFky0.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LblFky0.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblFky0.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LblFky0.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.LblFky0.Location = New System.Drawing.Point(TotalFieldIndex, 54)
+        Me.LblFky0.Name = "LblFky0"
+        Me.LblFky0.Size = New System.Drawing.Size(70, 13)
+        Me.LblFky0.TabIndex = 1108
+        Me.LblFky0.Text = "F1"
+        Me.LblFky0.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FunctionKeyButton0
+        'CmdFky0
         '
-        Me.FunctionKeyButton0.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.FunctionKeyButton0.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.FunctionKeyButton0.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.FunctionKeyButton0.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.FunctionKeyButton0.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FunctionKeyButton0.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.FunctionKeyButton0.ImageKey = "(なし)"
-        Me.FunctionKeyButton0.Location = New System.Drawing.Point(10, 50)
-        Me.FunctionKeyButton0.Name = "CmdFky0"
-        Me.FunctionKeyButton0.Size = New System.Drawing.Size(80, 40)
-        Me.FunctionKeyButton0.TabIndex = 1096
-        Me.FunctionKeyButton0.TabStop = False
-        Me.FunctionKeyButton0.UseVisualStyleBackColor = True
+        Me.CmdFky0.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.CmdFky0.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CmdFky0.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CmdFky0.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdFky0.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdFky0.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.CmdFky0.ImageKey = "(なし)"
+        Me.CmdFky0.Location = New System.Drawing.Point(10, 50)
+        Me.CmdFky0.Name = "CmdFky0"
+        Me.CmdFky0.Size = New System.Drawing.Size(80, 40)
+        Me.CmdFky0.TabIndex = 1096
+        Me.CmdFky0.TabStop = False
+        Me.CmdFky0.UseVisualStyleBackColor = True
         '
         'CmdFky1
         '

@@ -2,35 +2,35 @@ Partial Class DataEntryForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents FunctionKeyLabel11 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyLabel10 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyLabel9 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyLabel8 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyLabel7 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyLabel6 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyLabel5 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyLabel4 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyLabel3 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyLabel2 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyLabel1 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyButton0 As System.Windows.Forms.Button
-    Friend WithEvents FunctionKeyButton1 As System.Windows.Forms.Button
-    Friend WithEvents FunctionKeyButton2 As System.Windows.Forms.Button
+    Friend WithEvents LblFky11 As System.Windows.Forms.Label
+    Friend WithEvents LblFky10 As System.Windows.Forms.Label
+    Friend WithEvents LblFky9 As System.Windows.Forms.Label
+    Friend WithEvents LblFky8 As System.Windows.Forms.Label
+    Friend WithEvents LblFky7 As System.Windows.Forms.Label
+    Friend WithEvents LblFky6 As System.Windows.Forms.Label
+    Friend WithEvents LblFky5 As System.Windows.Forms.Label
+    Friend WithEvents LblFky4 As System.Windows.Forms.Label
+    Friend WithEvents LblFky3 As System.Windows.Forms.Label
+    Friend WithEvents LblFky2 As System.Windows.Forms.Label
+    Friend WithEvents LblFky1 As System.Windows.Forms.Label
+    Friend WithEvents CmdFky0 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky1 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky2 As System.Windows.Forms.Button
     Friend WithEvents LblMsg0 As System.Windows.Forms.Label
-    Friend WithEvents FunctionKeyButton11 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky11 As System.Windows.Forms.Button
     Friend WithEvents LblMsg1 As System.Windows.Forms.Label
     Friend WithEvents TxtPre As System.Windows.Forms.TextBox
-    Friend WithEvents FunctionKeyButton3 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky3 As System.Windows.Forms.Button
     Friend WithEvents NextTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents FunctionKeyButton10 As System.Windows.Forms.Button
-    Friend WithEvents FunctionKeyButton4 As System.Windows.Forms.Button
-    Friend WithEvents FunctionKeyButton9 As System.Windows.Forms.Button
-    Friend WithEvents FunctionKeyButton5 As System.Windows.Forms.Button
-    Friend WithEvents FunctionKeyButton8 As System.Windows.Forms.Button
-    Friend WithEvents FunctionKeyButton6 As System.Windows.Forms.Button
-    Friend WithEvents FunctionKeyButton7 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky10 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky4 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky9 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky5 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky8 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky6 As System.Windows.Forms.Button
+    Friend WithEvents CmdFky7 As System.Windows.Forms.Button
     Friend WithEvents InputTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents FunctionKeyLabel0 As System.Windows.Forms.Label
+    Friend WithEvents LblFky0 As System.Windows.Forms.Label
     Friend WithEvents HeaderControl1 As PELROTEC.HeaderControl
     Friend WithEvents DisplayLabel2 As System.Windows.Forms.Label
     Friend WithEvents DisplayLabel0 As System.Windows.Forms.Label

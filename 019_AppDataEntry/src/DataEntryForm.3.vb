@@ -326,7 +326,7 @@ Partial Public Class DataEntryForm
         ' The screen is cleared before DAT_GET loads the case.
         CLR_SUB(0)
         DAT_GET(JikenKey2, JikenKey3)
-        Me.ActiveControl = TxtDat(0)
+        Me.ActiveControl = If(JikenKey2 = "1", TxtDtD(0), TxtDat(0))
     End Sub
     '----------------------------------------------------------------------------------------------*
 

@@ -335,7 +335,7 @@ Partial Public Class DataEntryForm
                             PELROTEC.BSCSHR.Focus_Set(InputTextBox)
                         Else
                             ' フォーカス移動 txt
-                            PELROTEC.BSCSHR.Focus_Set(TxtDtG(FocusIndex + 1))
+                            PELROTEC.BSCSHR.Focus_Set(TxtDtE(FocusIndex + 1))
                         End If
                     Case Else
                         ' フォーカス移動 txt

@@ -107,7 +107,7 @@ Partial Public Class DataEntryForm
     ''' </summary>
     Private Const MAXLBP As Integer = 2
     ''' <summary>
-    ''' Index 11 is the highest function-key button, FunctionKeyButton11. Any renumbering of the
+    ''' Index 11 is the highest function-key button, CmdFky11. Any renumbering of the
     ''' buttons must keep this value in step.
     ''' </summary>
     Private Const EscapeButtonIndex As Integer = 11

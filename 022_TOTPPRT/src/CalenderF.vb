@@ -41,8 +41,8 @@ Public Class CalenderF
 
     Private Sub SetBoldDate(ByVal sender As Object, ByVal e As EventArgs)
         RemoveHandler Application.Idle, AddressOf SetBoldDate
-        ' Gives yyyyMMdd only when the culture's short date pattern is yyyy/MM/dd.
-        _RtnDate = Replace(MonthCalendar1.SelectionRange.Start, "/", "")
+        ' yyyyMMdd, whatever the culture's short date pattern.
+        _RtnDate = Format(MonthCalendar1.SelectionRange.Start, "yyyyMMdd")
         MonthCalendar1.BoldedDates = New DateTime() {SelDate}
         MonthCalendar1.UpdateBoldedDates()
         PELROTEC.BSCSHR.Focus_Set(BtnDat06)
