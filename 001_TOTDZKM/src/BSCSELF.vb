@@ -33,7 +33,7 @@ Public Class BSCSELF
 
         Focus_Set(CmdEsc)
 
-        Select Case TOTDZKM.TOTDZKMF.PrintIndex
+        Select Case DirectCast(Owner, BillingSearchForm).PrintIndex
             Case 0
                 StrTtl = "報酬額計算書"
             Case 1
@@ -46,7 +46,7 @@ Public Class BSCSELF
                 StrTtl = "事件簿照会"
         End Select
 
-        If TOTDZKM.TOTDZKMF.PrintIndex <> 4 Then
+        If DirectCast(Owner, BillingSearchForm).PrintIndex <> 4 Then
             ' PrtMode must be 0 to 2 to index MODStr1.
             LblDsp(0).Text = StrTtl + MODStr1(PrtMode)
             ' For example, a 410-wide form and a 200-wide label give Left = 205 - 100 = 105.
@@ -55,12 +55,12 @@ Public Class BSCSELF
             ' Lets the new label text paint before the print call holds the UI thread.
             System.Windows.Forms.Application.DoEvents()
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-            Select Case TOTDZKM.TOTDZKMF.PrintIndex
+            Select Case DirectCast(Owner, BillingSearchForm).PrintIndex
                 Case 0  ' 報酬額計算書
-                    TOTPSEI.PrintEngine.GLBPRT1(0, LblDsp(2))
+                    TOTPSEI.BillingCsvExporter.ExportReportCsv(0, LblDsp(2))
 
                 Case Else   ' 請求書、領収証、見積書
-                    TOTPSEI.PrintEngine.GLBPRT2(0, LblDsp(2))
+                    TOTPSEI.BillingCsvExporter.ExportBillingCsv(0, LblDsp(2))
 
             End Select
 

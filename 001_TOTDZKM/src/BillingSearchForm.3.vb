@@ -529,7 +529,7 @@ Partial Public Class BillingSearchForm
 					Case 1                              '   前の項目へ
 						Select Case _focusIndex
 							Case 0
-								Focus_Set(GetDataComboBox(4))
+								Focus_Set(TxtDat(4))
 							Case MAXCMB
 								Focus_Set(TxtDat(MAXDAT))
 							Case Else
@@ -613,10 +613,10 @@ Partial Public Class BillingSearchForm
 									' order check.
 									TxtDat(_focusIndex).Text = CStr(_workData(_focusIndex - 1))
 								End If
-								' Dates are compared as trimmed text. This orders correctly only
-								' while both are the same fixed-width digit form, e.g. "20240105"
+								' The stored start (the start field shows it as yyyy/mm/dd once left)
+								' and the typed end are compared as digit text, e.g. "20240105"
 								' < "20240110".
-								If ChkRes = 0 AndAlso _focusIndex Mod 2 = 0 AndAlso Trim(TxtDat(_focusIndex - 1).Text) > Trim(TxtDat(_focusIndex).Text) Then
+								If ChkRes = 0 AndAlso _focusIndex Mod 2 = 0 AndAlso Trim(_workData(_focusIndex - 1)) > Trim(TxtDat(_focusIndex).Text) Then
 									ChkRes = -1
 									ErrMsg = "終了日付が開始日付より小さくなっています。データを確認して下さい。"
 								End If
@@ -648,9 +648,9 @@ Partial Public Class BillingSearchForm
 						Case 19
 							' The typed client type is checked by selecting it in the combo. A
 							' value with no matching item, e.g. "3", is treated as an input error
-							' when the combo text comes back empty.
+							' when the combo does not take it (Mono keeps an item selected then).
 							GetDataComboBox(1).SelectedValue = TxtDat(_focusIndex).Text
-							If GetDataComboBox(1).Text = "" Then
+							If CStr(GetDataComboBox(1).SelectedValue) <> TxtDat(_focusIndex).Text Then
 								ChkRes = 1
 							End If
 					End Select
@@ -687,6 +687,18 @@ Partial Public Class BillingSearchForm
 		_focusIndex = SavInd
 		Return Rtn
 	End Function
+	''' <summary>
+	''' SW 0 shows _workData in the field for editing, SW 1 shows it formatted and then runs
+	''' LblSetSub, SW 2 stores the typed text into _workData.
+	''' </summary>
+	Private Sub TxtSetSub(ByVal FNam As String, ByVal FInd As Integer, ByVal SW As Integer)
+		If SW = 2 Then
+			_workData(FInd) = TxtObj.TxtBufSub(TxtDat(FInd).Text, SetDat(FInd).Set08)
+		Else
+			TxtDat(FInd).Text = TxtObj.TxtDspSub(_workData(FInd), SetDat(FInd).Set08, SW)
+			If SW = 1 Then LblSetSub(FNam, FInd)
+		End If
+	End Sub
 	Private Sub LblSetSub(FNam As Object, FInd As Object)
 
 		If FNam = "Dat" Then

@@ -252,10 +252,10 @@ Partial Public Class BillingSearchForm
                                                 _workData(1) = Mid(f.SelCD, 6, 5)
                                                 TxtSetSub("Dat", 0, 1)
                                                 TxtSetSub("Dat", 1, 1)
-                                                ' When the end number's second part is 9999, the end
+                                                ' When the end number's second part is 99999, the end
                                                 ' is set to the chosen number as well, so the range
                                                 ' covers that single number.
-                                                If Integer.Parse(_workData(3)) = 9999 Then
+                                                If Integer.Parse(_workData(3)) = 99999 Then
                                                     _workData(2) = _workData(0)
                                                     _workData(3) = _workData(1)
                                                     TxtSetSub("Dat", 2, 1)

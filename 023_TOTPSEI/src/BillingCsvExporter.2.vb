@@ -1,12 +1,11 @@
-Imports BSCSHR
+Imports PELROTEC.BSCSHR
 
 Partial Public Class BillingCsvExporter
 
     ''' <summary>
-    ''' Must already be sized at least (0 To 1, 0 To 5) before KNAM_GET runs, because this sub
-    ''' only fills it. Row 0 holds group '0' and row 1 holds group '1'.
+    ''' Sized (0 To 1, 0 To 5); KNAM_GET only fills it. Row 0 holds group '0' and row 1 holds group '1'.
     ''' </summary>
-    Shared KNAM(,) As String
+    Shared KNAM(1, 5) As String
 
     Private Shared Sub KNAM_GET(ByVal cd As String)
 

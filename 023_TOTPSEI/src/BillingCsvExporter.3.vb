@@ -980,6 +980,7 @@ Partial Public Class BillingCsvExporter
                             ZALBEFENStart.DlgMSG = "データベース例外" & vbCrLf & ex.ToString
                             ZALBEFENStart.DlgDEF = vbOKOnly + vbCritical
                             MsgBox(ZALBEFENStart.DlgMSG, ZALBEFENStart.DlgDEF, ZALBEFENStart.DlgTTL)
+                            FileClose(FileNum)
                             Exit Sub
                         End Try
                     Next

@@ -1028,8 +1028,8 @@ Partial Public Class BillingCsvExporter
                             fncls.Read()
 
                             mstrPrint = ""
-                            mstrPrint = mstrPrint & """" & Mid(tblCd, 1, 6) & ""","
-                            mstrPrint = mstrPrint & """" & Mid(tblCd, 7, 6) & ""","
+                            mstrPrint = mstrPrint & """" & Mid(tblCd, 1, 4) & ""","
+                            mstrPrint = mstrPrint & """" & Mid(tblCd, 5, 5) & ""","
 
                             With fncls.JikenGoukei
                                 mstrPrint = mstrPrint & .JB02 & ","

@@ -256,6 +256,7 @@ Partial Public Class TOTPSEIF
                         ' A nonzero result from DAT_GET counts as a found record. Anything else
                         ' falls through to the not-registered message with code -1.
                         If (DAT_GET(TxtDat(FocusIndex).Text) <> 0) Then
+                            TxtSetSub(FocusName, FocusIndex, 2)
                             HsuDat_Get(TxtDat(FocusIndex).Text)
                             Exit Function
                         End If
@@ -387,7 +388,7 @@ Partial Public Class TOTPSEIF
         End Select
     End Sub
 
-    Private Sub CmbDat_Enter(sender As Object, e As EventArgs) Handles CmbDat00.Enter
+    Private Sub CmbDat_Enter(sender As Object, e As EventArgs) Handles PrintTypeComboBox.Enter
         'フォーカスが設定された時
 
 
@@ -400,7 +401,7 @@ Partial Public Class TOTPSEIF
         FNC_SET()
     End Sub
 
-    Private Sub CmbDat_Leave(sender As Object, e As EventArgs) Handles CmbDat00.Leave
+    Private Sub CmbDat_Leave(sender As Object, e As EventArgs) Handles PrintTypeComboBox.Leave
 
         FocusName = "Cmb"
         FocusIndex = Val(Replace(sender.name, "CmbDat", ""))
@@ -410,7 +411,7 @@ Partial Public Class TOTPSEIF
         TxtPre.Enabled = False
     End Sub
 
-    Private Sub CmbDat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbDat00.SelectedIndexChanged
+    Private Sub CmbDat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles PrintTypeComboBox.SelectedIndexChanged
 
 
         Dim Tok As Object = Mid(sender.name, 4, 3)
