@@ -5,26 +5,22 @@ Imports PELROTEC
 Imports Xunit
 
 ''' <summary>
-''' The fee screens TOTJB02 and TOTJB03 on a copy of the database. The test host hands no argument
-''' block, so each screen starts the way its code allows in debug mode: on its fixed case keys.
+''' A screen of the suite on a copy of the database. The test host hands no argument block, so the
+''' screen starts the way its code allows in debug mode.
 ''' </summary>
-Public MustInherit Class FeeScreenTestBase
+Public MustInherit Class ScreenTestBase
     Implements IDisposable
 
     Protected ReadOnly db As New TestDatabase
     Private ReadOnly debugMode As FieldInfo = GetType(BscSettings).GetField("_DebugMode", BindingFlags.NonPublic Or BindingFlags.Static)
     Protected form As Form
-    Protected ReadOnly Keys4() As String
 
-    ''' <summary>Copies the database and puts the case (one JB01 row under the keys) into it.</summary>
-    Protected Sub New(ParamArray keys() As String)
-        Keys4 = keys
+    Protected Sub New()
         debugMode.SetValue(Nothing, True)
-        Insert(BSCSHR.JB01, keys)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        form.Dispose()
+        If form IsNot Nothing Then form.Dispose()
         debugMode.SetValue(Nothing, False)
         ZALBEFENStart.MSTKAI = New ZalbefenKaisya.GETKAI
         db.Dispose()
@@ -36,6 +32,34 @@ Public MustInherit Class FeeScreenTestBase
         form = make()
         form.Show()
         Application.DoEvents()
+    End Sub
+
+    Protected Function Ctl(name As String) As Control
+        Return form.Controls.Find(name, True)(0)
+    End Function
+
+    ''' <summary>Focuses a field, types into it and presses a key, as a user does.</summary>
+    Protected Sub Press(key As Keys, Optional field As String = Nothing, Optional text As String = Nothing)
+        If field IsNot Nothing Then
+            Ctl(field).Focus()
+            Application.DoEvents()
+        End If
+        If text IsNot Nothing Then form.ActiveControl.Text = text
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {New KeyEventArgs(key)})
+        Application.DoEvents()
+    End Sub
+
+End Class
+
+''' <summary>The fee screens on a case: its keys (one JB01 row) go into the copy first.</summary>
+Public MustInherit Class FeeScreenTestBase
+    Inherits ScreenTestBase
+
+    Protected ReadOnly Keys4() As String
+
+    Protected Sub New(ParamArray keys() As String)
+        Keys4 = keys
+        Insert(BSCSHR.JB01, keys)
     End Sub
 
     Protected Sub Insert(table As Integer, ParamArray values() As Object)
@@ -67,21 +91,6 @@ Public MustInherit Class FeeScreenTestBase
             End Using
         End Using
     End Function
-
-    Protected Function Ctl(name As String) As Control
-        Return form.Controls.Find(name, True)(0)
-    End Function
-
-    ''' <summary>Focuses a field, types into it and presses a key, as a user does.</summary>
-    Protected Sub Press(key As Keys, Optional field As String = Nothing, Optional text As String = Nothing)
-        If field IsNot Nothing Then
-            Ctl(field).Focus()
-            Application.DoEvents()
-        End If
-        If text IsNot Nothing Then form.ActiveControl.Text = text
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {New KeyEventArgs(key)})
-        Application.DoEvents()
-    End Sub
 
     ''' <summary>The amounts the fee panel holds for the case.</summary>
     Protected Function Panel() As clsJiken.msKingaku

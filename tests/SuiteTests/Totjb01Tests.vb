@@ -6,41 +6,12 @@ Imports Xunit
 ''' <summary>TOTJB01 事件簿入力（基本事項）: the case register, driven by its own keys on a copy of the database.</summary>
 <Collection("PELROTEC shared state")>
 Public Class Totjb01Tests
-    Implements IDisposable
+    Inherits ScreenTestBase
 
-    Private ReadOnly db As New TestDatabase
-    ' The test host hands no argument block, so the screen starts the way its code allows in debug mode.
-    Private ReadOnly debugMode As FieldInfo = GetType(BscSettings).GetField("_DebugMode", BindingFlags.NonPublic Or BindingFlags.Static)
-    Private ReadOnly form As TOTJB01.TOTJB01F
     Private ReadOnly year As String = ZALBEFENStart.MSTKAI.SyrNendo
 
     Public Sub New()
-        debugMode.SetValue(Nothing, True)
-        form = New TOTJB01.TOTJB01F
-        form.Show()
-        Application.DoEvents()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form.Dispose()
-        debugMode.SetValue(Nothing, False)
-        ZALBEFENStart.MSTKAI = New ZalbefenKaisya.GETKAI
-        db.Dispose()
-    End Sub
-
-    Private Function Ctl(name As String) As Control
-        Return form.Controls.Find(name, True)(0)
-    End Function
-
-    ''' <summary>Focuses a field, types into it and presses a key, as a user does.</summary>
-    Private Sub Press(key As Keys, Optional field As String = Nothing, Optional text As String = Nothing)
-        If field IsNot Nothing Then
-            Ctl(field).Focus()
-            Application.DoEvents()
-        End If
-        If text IsNot Nothing Then form.ActiveControl.Text = text
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {New KeyEventArgs(key)})
-        Application.DoEvents()
+        Open(Function() New TOTJB01.TOTJB01F)
     End Sub
 
     ''' <summary>Enter on each field in turn, with the text given (Nothing keeps what is there).</summary>

@@ -7,40 +7,10 @@ Imports Xunit
 ''' <summary>TOTMTAN 各種単価設定: the unit-price screen, driven by its own keys on a copy of the database.</summary>
 <Collection("PELROTEC shared state")>
 Public Class TotmtanTests
-    Implements IDisposable
-
-    Private ReadOnly db As New TestDatabase
-    ' The test host hands no argument block, so the screen starts the way its code allows in debug mode.
-    Private ReadOnly debugMode As FieldInfo = GetType(BscSettings).GetField("_DebugMode", BindingFlags.NonPublic Or BindingFlags.Static)
-    Private ReadOnly form As TOTMTAN.TOTMTANF
+    Inherits ScreenTestBase
 
     Public Sub New()
-        debugMode.SetValue(Nothing, True)
-        form = New TOTMTAN.TOTMTANF
-        form.Show()
-        Application.DoEvents()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form.Dispose()
-        debugMode.SetValue(Nothing, False)
-        ZALBEFENStart.MSTKAI = New ZalbefenKaisya.GETKAI
-        db.Dispose()
-    End Sub
-
-    Private Function Ctl(name As String) As Control
-        Return form.Controls.Find(name, True)(0)
-    End Function
-
-    ''' <summary>Focuses a field, types into it and presses a key, as a user does.</summary>
-    Private Sub Press(key As Keys, Optional field As String = Nothing, Optional text As String = Nothing)
-        If field IsNot Nothing Then
-            Ctl(field).Focus()
-            Application.DoEvents()
-        End If
-        If text IsNot Nothing Then form.ActiveControl.Text = text
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {New KeyEventArgs(key)})
-        Application.DoEvents()
+        Open(Function() New TOTMTAN.TOTMTANF)
     End Sub
 
     ''' <summary>F1, with the message box it opens answered; gives that box's title and text.</summary>
