@@ -12,7 +12,7 @@ Public MustInherit Class ScreenTestBase
     Implements IDisposable
 
     Protected ReadOnly db As New TestDatabase
-    Private ReadOnly debugMode As FieldInfo = GetType(BscSettings).GetField("_DebugMode", BindingFlags.NonPublic Or BindingFlags.Static)
+    Protected ReadOnly debugMode As FieldInfo = GetType(BscSettings).GetField("_DebugMode", BindingFlags.NonPublic Or BindingFlags.Static)
     Protected form As Form
 
     Protected Sub New()
