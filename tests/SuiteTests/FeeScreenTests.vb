@@ -63,33 +63,16 @@ Public MustInherit Class FeeScreenTestBase
     End Sub
 
     Protected Sub Insert(table As Integer, ParamArray values() As Object)
-        Using con As New SQLiteConnection(ZALBEFENStart.GetConnectionString())
-            con.Open()
-            Using cmd As SQLiteCommand = con.CreateCommand()
-                Dim cols = Enumerable.Range(0, values.Length).Select(Function(i) BSCSHR.FILITM(table, i))
-                cmd.CommandText = "INSERT OR REPLACE INTO " & BSCSHR.FILTBL(table) & " (" & String.Join(",", cols) & ") VALUES (" &
-                                  String.Join(",", Enumerable.Range(0, values.Length).Select(Function(i) "@P" & i)) & ")"
-                For i As Integer = 0 To values.Length - 1
-                    cmd.Parameters.AddWithValue("@P" & i, values(i))
-                Next
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        Dim cols = Enumerable.Range(0, values.Length).Select(Function(i) BSCSHR.FILITM(table, i))
+        db.Sql("INSERT OR REPLACE INTO " & BSCSHR.FILTBL(table) & " (" & String.Join(",", cols) & ") VALUES (" &
+               String.Join(",", Enumerable.Range(0, values.Length).Select(Function(i) "@p" & i)) & ")", values)
     End Sub
 
     ''' <summary>One column of the row stored under the case keys.</summary>
     Protected Function Stored(table As Integer, col As Integer) As Object
-        Using con As New SQLiteConnection(ZALBEFENStart.GetConnectionString())
-            con.Open()
-            Using cmd As SQLiteCommand = con.CreateCommand()
-                cmd.CommandText = "SELECT " & BSCSHR.FILITM(table, col) & " FROM " & BSCSHR.FILTBL(table) &
-                                  String.Concat(Enumerable.Range(0, 4).Select(Function(i) If(i = 0, " WHERE ", " AND ") & BSCSHR.FILITM(table, i) & " = @K" & i))
-                For i As Integer = 0 To 3
-                    cmd.Parameters.AddWithValue("@K" & i, Keys4(i))
-                Next
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
+        Return db.Sql("SELECT " & BSCSHR.FILITM(table, col) & " FROM " & BSCSHR.FILTBL(table) &
+                      String.Concat(Enumerable.Range(0, 4).Select(Function(i) If(i = 0, " WHERE ", " AND ") & BSCSHR.FILITM(table, i) & " = @p" & i)),
+                      Keys4).Select(Function(r) r(0)).FirstOrDefault()
     End Function
 
     ''' <summary>The amounts the fee panel holds for the case.</summary>

@@ -16,18 +16,9 @@ Public MustInherit Class FeeTableTestBase
 
     ''' <summary>The stored lines of the case as "table,row,count,rate,price,amount".</summary>
     Protected Function Lines(table As Integer) As List(Of String)
-        Dim result As New List(Of String)
-        Using con As New SQLiteConnection(ZALBEFENStart.GetConnectionString()), cmd As SQLiteCommand = con.CreateCommand()
-            con.Open()
-            cmd.CommandText = "SELECT " & String.Join(",", Enumerable.Range(4, 6).Select(Function(i) BSCSHR.FILITM(table, i))) &
-                              " FROM " & BSCSHR.FILTBL(table) & " WHERE " & BSCSHR.FILITM(table, 0) & " = '2019' ORDER BY 1, 2"
-            Using dr = cmd.ExecuteReader()
-                While dr.Read()
-                    result.Add(String.Join(",", Enumerable.Range(0, 6).Select(Function(i) dr(i).ToString())))
-                End While
-            End Using
-        End Using
-        Return result
+        Return db.Sql("SELECT " & String.Join(",", Enumerable.Range(4, 6).Select(Function(i) BSCSHR.FILITM(table, i))) &
+                      " FROM " & BSCSHR.FILTBL(table) & " WHERE " & BSCSHR.FILITM(table, 0) & " = '2019' ORDER BY 1, 2").
+            Select(Function(r) String.Join(",", r.Select(Function(v) v.ToString()))).ToList()
     End Function
 
     Protected Sub ClickLabel(name As String)
@@ -122,16 +113,11 @@ Public Class Totjb04Tests
     Public Sub BuildingPageTotalGoesToItsOwnColumn()
         Press(Keys.Enter, "TxtTa000", "3")
         GetType(DatedEntryPanels.BalanceDisplayForm).GetMethod("DAT_PUT", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {0, "1", "08"})
-        Using con As New SQLiteConnection(ZALBEFENStart.GetConnectionString()), cmd As SQLiteCommand = con.CreateCommand()
-            con.Open()
-            cmd.CommandText = "SELECT " & BSCSHR.FILITM(BSCSHR.JB01, 12) & "," & BSCSHR.FILITM(BSCSHR.JB01, 13) & " FROM " & BSCSHR.FILTBL(BSCSHR.JB01) &
-                              " WHERE " & BSCSHR.FILITM(BSCSHR.JB01, 2) & " = '1'"
-            Using dr = cmd.ExecuteReader()
-                Assert.True(dr.Read())
-                Assert.Equal(15000L, CLng(dr(0)))
-                Assert.Equal(0L, CLng(dr(1)))
-            End Using
-        End Using
+        Dim rows = db.Sql("SELECT " & BSCSHR.FILITM(BSCSHR.JB01, 12) & "," & BSCSHR.FILITM(BSCSHR.JB01, 13) & " FROM " & BSCSHR.FILTBL(BSCSHR.JB01) &
+                          " WHERE " & BSCSHR.FILITM(BSCSHR.JB01, 2) & " = '1'")
+        Assert.NotEmpty(rows)
+        Assert.Equal(15000L, CLng(rows(0)(0)))
+        Assert.Equal(0L, CLng(rows(0)(1)))
     End Sub
 End Class
 

@@ -11,18 +11,14 @@ Imports Xunit
 ''' </summary>
 <Collection("PELROTEC shared state")>
 Public Class Totjb10Totjb11Tests
-    Implements IDisposable
+    Inherits ScreenTestBase
 
-    Private ReadOnly db As New TestDatabase
-    Private ReadOnly debugMode As FieldInfo = GetType(BscSettings).GetField("_DebugMode", BindingFlags.Static Or BindingFlags.NonPublic)
-    Private f As Form
     ' What the message boxes and dialogs answered by Answer said.
     Private ReadOnly said As New List(Of String)
 
     Public Sub New()
         ' The next program is looked for in an empty folder, so its launch fails with the code's message naming it.
         GetType(BscSettings).GetField("_BinPath", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, db.Folder)
-        debugMode.SetValue(Nothing, True)
         ' The two sample cases: 外税 10 %, 個人, one 登記 each; TOTJB10's has a second 登記 0/03.
         For Each c In {({"00122", "0", "02"}), ({"00122", "0", "03"}), ({"00055", "1", "04"})}
             Exec("INSERT OR IGNORE INTO JIKENBO00 (JB00_000,JB00_001,JB00_002,JB00_006,JB00_007,JB00_008,JB00_015,JB00_016,JB00_030) VALUES ('2023',@p0,'依頼　太郎',0,0,0,1,10,0)", c(0))
@@ -30,64 +26,25 @@ Public Class Totjb10Totjb11Tests
         Next
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If f IsNot Nothing Then f.Dispose()
-        debugMode.SetValue(Nothing, False)
-        ZALBEFENStart.MSTKAI = New ZalbefenKaisya.GETKAI
-        db.Dispose()
-    End Sub
-
     Private Function Exec(sql As String, ParamArray values() As Object) As Object
-        Using cn As New SQLiteConnection(ZALBEFENStart.GetConnectionString()), cm As SQLiteCommand = cn.CreateCommand()
-            cn.Open()
-            cm.CommandText = sql
-            For i As Integer = 0 To values.Length - 1
-                cm.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            Return cm.ExecuteScalar()
-        End Using
+        Return db.Sql(sql, values).Select(Function(r) r(0)).FirstOrDefault()
     End Function
 
     Private Function Rows(sql As String) As String()
-        Using cn As New SQLiteConnection(ZALBEFENStart.GetConnectionString()), cm As SQLiteCommand = cn.CreateCommand()
-            cn.Open()
-            cm.CommandText = sql
-            Dim r As New List(Of String)
-            Using dr = cm.ExecuteReader()
-                While dr.Read()
-                    r.Add(String.Join("|", Enumerable.Range(0, dr.FieldCount).Select(Function(i) dr(i).ToString)))
-                End While
-            End Using
-            Return r.ToArray()
-        End Using
-    End Function
-
-    Private Sub Open(form As Form)
-        f = form
-        f.Show()
-        Application.DoEvents()
-    End Sub
-
-    Private Function Box(name As String) As Control
-        Return f.Controls.Find(name, True)(0)
+        Return db.Sql(sql).Select(Function(r) String.Join("|", r.Select(Function(v) v.ToString))).ToArray()
     End Function
 
     ' What a field shows, without the padding the number formats put before it.
     Private Function Shown(name As String) As String
-        Return Box(name).Text.Trim
+        Return Ctl(name).Text.Trim
     End Function
-
-    Private Sub Key(k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {New KeyEventArgs(k)})
-        Application.DoEvents()
-    End Sub
 
     ' Puts the cursor in a field, as a click does, types the text and presses Enter.
     Private Sub Type(name As String, text As String)
-        BSCSHR.Focus_Set(Box(name))
+        BSCSHR.Focus_Set(Ctl(name))
         Application.DoEvents()
-        Box(name).Text = text
-        Key(Keys.Enter)
+        Ctl(name).Text = text
+        Press(Keys.Enter)
     End Sub
 
     ' The next window that opens over the screen is handed to act (a dialog) or, by default, closed
@@ -95,7 +52,7 @@ Public Class Totjb10Totjb11Tests
     Private Sub Answer(Optional act As Action(Of Form) = Nothing)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x IsNot f AndAlso x.Visible)
+                               Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x IsNot form AndAlso x.Visible)
                                If w Is Nothing Then Exit Sub
                                t.Stop()
                                If act IsNot Nothing Then act(w) : Exit Sub
@@ -120,22 +77,22 @@ Public Class Totjb10Totjb11Tests
 
     <Fact>
     Public Sub Jb10WorkLineIsUnitTimesQuantityAndF3SavesItWithTheSubtotalWhileTheScreenStays()
-        Open(New CaseBilling.CaseBillingForm)
+        Open(Function() New CaseBilling.CaseBillingForm)
         Assert.Equal("登記申請書作成", Shown("TxtDat00"))
         Type("TxtDtB00", "3")
         Assert.Equal("30,000", Shown("LblDtA00"))
         Assert.Equal("30,000", Shown("LblDpA02"))
-        Assert.Equal("TxtDtB01", f.ActiveControl.Name)
-        Key(Keys.F3)
+        Assert.Equal("TxtDtB01", form.ActiveControl.Name)
+        Press(Keys.F3)
         Assert.Equal({"02|00|登記申請書作成|10000|3|30000", "02|01|地積測量図作成|20000|0|0", "02|02|土地所在図作成|10000|0|0"}, Jb10("0", "00122"))
         Assert.Equal("30000", Exec("SELECT JB01_019 FROM JIKENBO01 WHERE JB01_001 = '00122' AND JB01_003 = '02'").ToString)
-        Assert.False(f.IsDisposed)
-        Assert.Equal("TxtDtB00", f.ActiveControl.Name)
+        Assert.False(form.IsDisposed)
+        Assert.Equal("TxtDtB00", form.ActiveControl.Name)
     End Sub
 
     <Fact>
     Public Sub Jb10TravelIsChargedOnlyBeyondTheCompanyDistanceAndF1SavesSupplementsAndTravelThenGoesToTheRegister()
-        Open(New CaseBilling.CaseBillingForm)
+        Open(Function() New CaseBilling.CaseBillingForm)
         ' KAI022 = 10 km, 旅費 unit price (TANKA 2/9) = 500.
         Type("TxtDtD00", "10")
         Type("TxtDtD01", "2")
@@ -149,32 +106,32 @@ Public Class Totjb10Totjb11Tests
         Assert.Equal("17,000", Shown("LblDpA03"))
 
         Answer()
-        Key(Keys.F1)
+        Press(Keys.F1)
         Assert.Equal({"TOTJB01.EXEを起動できませんでした。"}, said)
-        Assert.True(f.IsDisposed)
+        Assert.True(form.IsDisposed)
         Assert.Equal({"02|00|その他|2000|1|2000", "02|01||0|0|0"}, Jb10("2", "00122"))
         Assert.Equal({"25|2|15000|17000"}, Rows("SELECT JB11_004,JB11_005,JB11_006,JB01_020 FROM JIKENBO11 JOIN JIKENBO01 ON JB01_001 = JB11_001 AND JB01_003 = JB11_003 WHERE JB11_001 = '00122'"))
     End Sub
 
     <Fact>
     Public Sub Jb10F4PutsThePickedWorkItemAndItsUnitOnTheLine()
-        Open(New CaseBilling.CaseBillingForm)
-        BSCSHR.Focus_Set(Box("TxtDat03"))
+        Open(Function() New CaseBilling.CaseBillingForm)
+        BSCSHR.Focus_Set(Ctl("TxtDat03"))
         Application.DoEvents()
         Answer(Sub(dlg) Pick("02", dlg))
-        Key(Keys.F4)
+        Press(Keys.F4)
         Assert.Equal("地積測量図作成", Shown("TxtDat03"))
         Assert.Equal("20,000", Shown("TxtDtA03"))
     End Sub
 
     <Fact>
     Public Sub Jb10F9ReloadsTheSavedLinesAndDropsEdits()
-        Open(New CaseBilling.CaseBillingForm)
+        Open(Function() New CaseBilling.CaseBillingForm)
         Type("TxtDtB00", "3")
-        Key(Keys.F3)
+        Press(Keys.F3)
         Type("TxtDtB00", "5")
         Assert.Equal("50,000", Shown("LblDpA02"))
-        Key(Keys.F9)
+        Press(Keys.F9)
         Assert.Equal("3", Shown("TxtDtB00"))
         Assert.Equal("30,000", Shown("LblDpA02"))
     End Sub
@@ -183,42 +140,42 @@ Public Class Totjb10Totjb11Tests
     <InlineData(Keys.F7, "TOTJB09.EXE")>
     <InlineData(Keys.F8, "TOTJB11.EXE")>
     Public Sub Jb10F7AndF8SaveAndStartTheirNeighbour(k As Keys, program As String)
-        Open(New CaseBilling.CaseBillingForm)
+        Open(Function() New CaseBilling.CaseBillingForm)
         Type("TxtDtB00", "1")
         Answer()
-        Key(k)
+        Press(k)
         Assert.Equal({program & "を起動できませんでした。"}, said)
         Assert.Equal("10000", Exec("SELECT JB01_019 FROM JIKENBO01 WHERE JB01_001 = '00122' AND JB01_003 = '02'").ToString)
     End Sub
 
     <Fact>
     Public Sub Jb10PanelRowSavesAndStartsItsScreenWhileF12OnlyCloses()
-        Open(New CaseBilling.CaseBillingForm)
+        Open(Function() New CaseBilling.CaseBillingForm)
         Type("TxtDtB00", "2")
         Answer()
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Box("LblBtA12"), {EventArgs.Empty})
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Ctl("LblBtA12"), {EventArgs.Empty})
         Application.DoEvents()
         Assert.Equal({"TOTJB11.EXEを起動できませんでした。"}, said)
         Assert.Equal("20000", Exec("SELECT JB01_019 FROM JIKENBO01 WHERE JB01_001 = '00122' AND JB01_003 = '02'").ToString)
 
         ' F12 in debug mode closes without saving or starting anything.
-        Open(New CaseBilling.CaseBillingForm)
+        Open(Function() New CaseBilling.CaseBillingForm)
         Type("TxtDtB00", "7")
-        Key(Keys.F12)
-        Assert.True(f.IsDisposed)
+        Press(Keys.F12)
+        Assert.True(form.IsDisposed)
         Assert.Single(said)
         Assert.Equal("20000", Exec("SELECT JB01_019 FROM JIKENBO01 WHERE JB01_001 = '00122' AND JB01_003 = '02'").ToString)
     End Sub
 
     <Fact>
     Public Sub Jb10OutOfRangeEntriesKeepTheCursorWithTheCodesMessage()
-        Open(New CaseBilling.CaseBillingForm)
+        Open(Function() New CaseBilling.CaseBillingForm)
         Type("TxtDtD01", "-1")
         Assert.Equal("入力内容に誤りがあります。データを確認して下さい。", Shown("LblMsg1"))
-        Assert.Equal("TxtDtD01", f.ActiveControl.Name)
+        Assert.Equal("TxtDtD01", form.ActiveControl.Name)
         Type("TxtDtB00", "1000")
         Assert.Equal("入力値が上限を越えています。データを確認して下さい。", Shown("LblMsg1"))
-        Assert.Equal("TxtDtB00", f.ActiveControl.Name)
+        Assert.Equal("TxtDtB00", form.ActiveControl.Name)
     End Sub
 
     ' ---- TOTJB11 立替金等・値引 ----
@@ -227,79 +184,79 @@ Public Class Totjb10Totjb11Tests
     Public Sub Jb11DefaultQuantitiesComeFromTheSurveyCountsAndTheFirstDocumentLineUnlessTheCompanySaysNo()
         Exec("INSERT INTO JIKENBO02 (JB02_000,JB02_001,JB02_002,JB02_003,JB02_005,JB02_008,JB02_020) VALUES ('2023','00055','1','04',2,1,1)")
         Exec("INSERT INTO JIKENBO10 (JB10_000,JB10_001,JB10_002,JB10_003,JB10_004,JB10_005,JB10_006,JB10_007,JB10_008,JB10_009) VALUES ('2023','00055','1','04','0','00','登記申請書作成',10000,4,40000)")
-        Open(New TOTJB11.TOTJB11F)
+        Open(Function() New TOTJB11.TOTJB11F)
         Assert.Equal({"登記事項証明書等手数料", "郵送料"}, {Shown("TxtDat00"), Shown("TxtDat01")})
         Assert.Equal({"4", "4"}, {Shown("TxtDtB00"), Shown("TxtDtB01")})
         Assert.Equal("6,400", Shown("LblDpA02"))
-        f.Dispose()
+        form.Dispose()
 
         ' KAI040 "10": no default for the first line; "01": none for the second.
         For Each flags In {({"10", "0", "4"}), ({"01", "4", "0"})}
             Exec("UPDATE KAISYA SET KAI040 = @p0", flags(0))
-            Open(New TOTJB11.TOTJB11F)
+            Open(Function() New TOTJB11.TOTJB11F)
             Assert.Equal({flags(1), flags(2)}, {Shown("TxtDtB00"), Shown("TxtDtB01")})
-            f.Dispose()
+            form.Dispose()
         Next
     End Sub
 
     <Fact>
     Public Sub Jb11F3SavesTheAdvancesAndTheDiscount()
-        Open(New TOTJB11.TOTJB11F)
+        Open(Function() New TOTJB11.TOTJB11F)
         Type("TxtDtB00", "2")
         Type("TxtDtC00", "1000")
         Assert.Equal("1,200", Shown("LblDtA00"))
-        Key(Keys.F3)
+        Press(Keys.F3)
         Assert.Equal({"04|00|登記事項証明書等手数料|600|2|1200", "04|01|郵送料|1000|0|0"}, Jb10("1", "00055"))
         Assert.Equal({"1000|1000|1200"}, Rows("SELECT JB11_007,JB01_021,JB01_022 FROM JIKENBO11 JOIN JIKENBO01 ON JB01_001 = JB11_001 AND JB01_003 = JB11_003 WHERE JB11_001 = '00055'"))
-        Assert.Equal("TxtDtB00", f.ActiveControl.Name)
+        Assert.Equal("TxtDtB00", form.ActiveControl.Name)
     End Sub
 
     <Fact>
     Public Sub Jb11F4PutsThePickedAdvanceAndItsUnitOnTheLine()
-        Open(New TOTJB11.TOTJB11F)
-        BSCSHR.Focus_Set(Box("TxtDat02"))
+        Open(Function() New TOTJB11.TOTJB11F)
+        BSCSHR.Focus_Set(Ctl("TxtDat02"))
         Application.DoEvents()
         Answer(Sub(dlg) Pick("02", dlg))
-        Key(Keys.F4)
+        Press(Keys.F4)
         Assert.Equal("郵送料", Shown("TxtDat02"))
         Assert.Equal("1,000", Shown("TxtDtA02"))
     End Sub
 
     <Fact>
     Public Sub Jb11F9AfterScrollingReloadsFromTheTopWithoutDuplicatingLines()
-        Open(New TOTJB11.TOTJB11F)
+        Open(Function() New TOTJB11.TOTJB11F)
         Type("TxtDtB00", "2")
-        Key(Keys.F3)
-        Dim vsBar As VScrollBar = DirectCast(Box("VSBar1"), VScrollBar)
+        Press(Keys.F3)
+        Dim vsBar As VScrollBar = DirectCast(Ctl("VSBar1"), VScrollBar)
         For i As Integer = 1 To 3
-            GetType(Control).GetMethod("OnMouseWheel", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120)})
+            GetType(Control).GetMethod("OnMouseWheel", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120)})
         Next
         Application.DoEvents()
         Assert.Equal(3, vsBar.Value)
-        Key(Keys.F9)
+        Press(Keys.F9)
         Assert.Equal(0, vsBar.Value)
         Assert.Equal({"登記事項証明書等手数料", "2", ""}, {Shown("TxtDat00"), Shown("TxtDtB00"), Shown("TxtDat03")})
-        Key(Keys.F3)
+        Press(Keys.F3)
         Assert.Equal(2, Jb10("1", "00055").Length)
     End Sub
 
     <Fact>
     Public Sub Jb11ClickingTheDiscountLabelPutsTheCursorInTheDiscount()
-        Open(New TOTJB11.TOTJB11F)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Box("LblBkC00"), {EventArgs.Empty})
+        Open(Function() New TOTJB11.TOTJB11F)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Ctl("LblBkC00"), {EventArgs.Empty})
         Application.DoEvents()
-        Assert.Equal("TxtDtC00", f.ActiveControl.Name)
+        Assert.Equal("TxtDtC00", form.ActiveControl.Name)
     End Sub
 
     <Fact>
     Public Sub Jb11F7SavesAndStartsTheDocumentScreenAndAnOutOfRangeQuantityIsRefused()
-        Open(New TOTJB11.TOTJB11F)
+        Open(Function() New TOTJB11.TOTJB11F)
         Type("TxtDtB00", "1000")
         Assert.Equal("入力値が上限を越えています。データを確認して下さい。", Shown("LblMsg1"))
-        Assert.Equal("TxtDtB00", f.ActiveControl.Name)
+        Assert.Equal("TxtDtB00", form.ActiveControl.Name)
         Type("TxtDtB00", "1")
         Answer()
-        Key(Keys.F7)
+        Press(Keys.F7)
         Assert.Equal({"TOTJB10.EXEを起動できませんでした。"}, said)
         Assert.Equal("600", Exec("SELECT JB01_022 FROM JIKENBO01 WHERE JB01_001 = '00055'").ToString)
     End Sub
@@ -310,7 +267,7 @@ Public Class Totjb10Totjb11Tests
     Public Sub F10SolvesTheDiscountSoTheGrandTotalHitsTheTarget()
         ' 書類作成等 120,000, 外税 10 %, 個人: mode 2 with target 110,000 needs a pre-tax fee of 100,000.
         Exec("UPDATE JIKENBO01 SET JB01_019 = 120000 WHERE JB01_001 = '00055'")
-        Open(New TOTJB11.TOTJB11F)
+        Open(Function() New TOTJB11.TOTJB11F)
         Answer(Sub(dlg)
                    Dim target As Control = dlg.Controls.Find("TxtDat01", True)(0)
                    BSCSHR.Focus_Set(target)
@@ -321,7 +278,7 @@ Public Class Totjb10Totjb11Tests
                        Application.DoEvents()
                    Next
                End Sub)
-        Key(Keys.F10)
+        Press(Keys.F10)
         Assert.Equal({"20000|20000"}, Rows("SELECT JB11_007,JB01_021 FROM JIKENBO11 JOIN JIKENBO01 ON JB01_001 = JB11_001 AND JB01_003 = JB11_003 WHERE JB11_001 = '00055'"))
         Assert.Equal("20,000", Shown("TxtDtC00"))
     End Sub
@@ -329,15 +286,14 @@ Public Class Totjb10Totjb11Tests
     <Fact>
     Public Sub SeiCalFRefusesAnUnknownModeAndATargetOverItsLimit()
         Exec("UPDATE JIKENBO01 SET JB01_019 = 120000 WHERE JB01_001 = '00055'")
-        f = New TOTJB11.SeiCalF("2023", "00055")
-        Open(f)
+        Open(Function() New TOTJB11.SeiCalF("2023", "00055"))
         Type("TxtDat00", "3")
         Assert.Equal("入力値が上限を越えています。データを確認して下さい。", Shown("LblMsg1"))
         For Each c In {({"0", "120000", "報酬額を超えた金額は不可です。"}), ({"2", "999999", "総合計を超えた金額は不可です。"})}
             Type("TxtDat00", c(0))
             Type("TxtDat01", c(1))
             Assert.Equal(c(2), Shown("LblMsg1"))
-            Assert.Equal("TxtDat01", f.ActiveControl.Name)
+            Assert.Equal("TxtDat01", form.ActiveControl.Name)
         Next
     End Sub
 

@@ -34,16 +34,8 @@ Public Class TotmtanTests
 
     ''' <summary>Name=price of one item, read the way the fee screens read their unit prices.</summary>
     Private Function Price(kind As String, tnkKbn As Integer, tnkCd As String) As String
-        Using con As New SQLiteConnection(ZALBEFENStart.GetConnectionString()), cmd As SQLiteCommand = con.CreateCommand()
-            con.Open()
-            cmd.CommandText = ZalbefenToti.CreateSQL_TnkGet(kind, tnkKbn)
-            Using r As SQLiteDataReader = cmd.ExecuteReader()
-                While r.Read()
-                    If r(2).ToString = tnkCd Then Return r(3) & "=" & r(4)
-                End While
-            End Using
-        End Using
-        Return Nothing
+        Return db.Sql(ZalbefenToti.CreateSQL_TnkGet(kind, tnkKbn)).Where(Function(r) r(2).ToString = tnkCd).
+            Select(Function(r) r(3) & "=" & r(4)).FirstOrDefault()
     End Function
 
     <Fact>
