@@ -20,7 +20,7 @@ Partial Public Class BillingSearchForm
         sql &= CreateSQL_Date(BSCSHR.FILITM(BSCSHR.JB00, 10), "申請日")
         sql &= CreateSQL_Date(BSCSHR.FILITM(BSCSHR.JB00, 11), "受領日")
         sql &= CreateSQL_Date(BSCSHR.FILITM(BSCSHR.JB00, 13), "請求日")
-        sql &= vbCrLf & String.Format("       ,IFNULL({0}, 0) AS '{1}'", BSCSHR.FILITM(BSCSHR.JB00, 7), BSCSHR.DEFITM(BSCSHR.JB00, 7, 3))
+        sql &= vbCrLf & String.Format("       ,IFNULL({0}, 0) AS '法人区分'", BSCSHR.FILITM(BSCSHR.JB00, 7))
         ' The display name is placed inside single quotes as the alias, so it must not contain
         ' one.
         sql &= vbCrLf & String.Format("       ,IFNULL({0}, 0) AS '{1}'", BSCSHR.FILITM(BSCSHR.JB00, 15), BSCSHR.DEFITM(BSCSHR.JB00, 15, 3))

@@ -180,9 +180,8 @@ Partial Public Class CaseBillingForm
             End Using
         End Using
 
-        ' This runs for both SW values, so it replaces any name already held in DtCWorkValues(0).
-        DtCWorkValues(0) = "その他"
         If SW = 0 Then
+            DtCWorkValues(0) = "その他"
             For C1 = 0 To 9 Step 1
                 TxtSetSub("Dat", C1, 1)
                 TxtDtB(C1).Enabled = True

@@ -491,7 +491,7 @@ Partial Public Class BoundaryFeeForm
                             Case Else
                                 ' A zero count ends the table: the cursor leaves the grid for
                                 ' TxtDtC(0) instead of going to this row's rate.
-                                If Val(WorkTableCol0(_focusIndex)) = 0 Then '0ならスキップ
+                                If Val(WorkTableCol0(_focusIndex + VSBar1.Value)) = 0 Then '0ならスキップ
                                     PELROTEC.BSCSHR.Focus_Set(TxtDtC(0))
                                 Else
                                     PELROTEC.BSCSHR.Focus_Set(TxtTb1(_focusIndex))

@@ -2357,7 +2357,7 @@ Partial Class BalanceDisplayForm
         Me.MaximizeBox = False
         Me.MaximumSize = New System.Drawing.Size(1024, 728)
         Me.MinimumSize = New System.Drawing.Size(1024, 300)
-        Me.Name = "BalanceDisplayForm"
+        Me.Name = "TOTJB04F"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "土地家屋調査士報酬額計算｢福太郎NEO｣"
         Me.Panel1.ResumeLayout(False)

@@ -972,7 +972,7 @@ Public Class TOTPPRTF
 
                             End If
                         Case 15, 17, 19
-                            If WrkDat(FcsInd - 1) > n_Value Then
+                            If WrkDat(FcsInd - 1) > Val(TxtDat(FcsInd).Text) Then
                               RESET_FLG = -1
                               MSG = "終了コードが開始コードより小さくなっています。データを確認して下さい。"
                             End If

@@ -819,12 +819,10 @@ Partial Public Class BillingCsvExporter
                                 lbl.Refresh()
 
                                 cm.CommandText = SQL
-                                If ii <> 1 AndAlso ii <> 2 Then
-                                    ' Clearing first keeps a single @KEY parameter, bound to the
-                                    ' current code.
-                                    cm.Parameters.Clear()
-                                    cm.Parameters.AddWithValue("@KEY", tblCd)
-                                End If
+                                ' Clearing first keeps a single @KEY parameter, bound to the
+                                ' current code.
+                                cm.Parameters.Clear()
+                                cm.Parameters.AddWithValue("@KEY", tblCd)
 
                                 ' Using closes the reader before the command text is replaced for
                                 ' the next code.

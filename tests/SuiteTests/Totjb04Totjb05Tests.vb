@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Reflection
 Imports System.Data.SQLite
 Imports PELROTEC
@@ -107,6 +108,27 @@ Public Class Totjb04Tests
         ClickLabel("LblBa200")
         Press(Keys.Enter, Nothing, "6000")
         Assert.Equal("12,000", Ctl("LblDtA00").Text)
+    End Sub
+
+    <Fact>
+    Public Sub HelpFromTheRegisterOpensTheManualAtTheLandPage()
+        ' A viewer on the path that notes the page it is asked for.
+        Dim noted As String = db.Folder & "page.txt", keep As String = Environment.GetEnvironmentVariable("PATH")
+        File.WriteAllText(db.Folder & "Acrobat.exe", "#!/bin/sh" & vbLf & "echo ""$2"" > '" & noted & "'" & vbLf)
+        Process.Start("chmod", "+x " & db.Folder & "Acrobat.exe").WaitForExit()
+        ZALBEFENStart.ExeArgument.PgName = "TOTJB01"
+        ZALBEFENStart.ExeArgument.SendCode1 = "201901112008"
+        Try
+            Environment.SetEnvironmentVariable("PATH", db.Folder & Path.PathSeparator & keep)
+            ClickLabel("HelpBtn")
+            For i As Integer = 1 To 50
+                If File.Exists(noted) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+        Finally
+            Environment.SetEnvironmentVariable("PATH", keep)
+        End Try
+        Assert.Equal("page=25", File.ReadAllText(noted).Trim)
     End Sub
 
     <Fact>

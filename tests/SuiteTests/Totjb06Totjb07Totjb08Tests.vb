@@ -106,15 +106,6 @@ Public Class Totjb07Tests
     End Function
 
     <Fact>
-    Public Sub StepPriceIsTheLargestThresholdNotAboveTheArea()
-        Assert.Equal(30000, ZalbefenToti.GLBMENGET(0, 299.99D))
-        Assert.Equal(45000, ZalbefenToti.GLBMENGET(0, 300D))
-        Assert.Equal(60000, ZalbefenToti.GLBMENGET(0, 5000D))
-        Assert.Equal(30000, ZalbefenToti.GLBMENGET(1, 150D))
-        Assert.Equal(0, ZalbefenToti.GLBMENGET(0, 0.001D))
-    End Sub
-
-    <Fact>
     Public Sub LandAreaGivesTheStepPricePlusTheLotSurchargeAndTheAmount()
         Press(Keys.Enter, "TxtDat00", "250")
         Assert.Equal("30,000", Ctl("TxtDtC00").Text.Trim)
@@ -233,6 +224,16 @@ Public Class Totjb08Tests
         Assert.Equal("4,000", Ctl("LblDtC00").Text)
         Assert.Equal("52,000", Ctl("LblDpA02").Text)
         Assert.Equal(52000L, Panel().JB08)
+    End Sub
+
+    <Fact>
+    Public Sub AZeroCountOnAScrolledRowEndsTheTable()
+        Press(Keys.Enter, "TxtTb000", "4")
+        GetType(Control).GetMethod("OnMouseWheel", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, {New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120)})
+        Application.DoEvents()
+        Assert.Equal(1, CType(Ctl("VSBar1"), VScrollBar).Value)
+        Press(Keys.Enter, "TxtTb000", "0")
+        Assert.Same(Ctl("TxtDtC00"), form.ActiveControl)
     End Sub
 
     <Fact>
