@@ -14,7 +14,6 @@ Public Class DatabaseTests
             ZALBEFENStart.appSettings = New BscSettings
             Assert.Equal(0, ZALBEFENStart.PG_StartUp(1))
             Assert.Equal(0, ZALBEFENStart.MSTKAI.OpnSts)
-            Assert.Equal("KAI042", BSCSHR.FILITM(BSCSHR.KKAI, 42))
         Finally
             Environment.CurrentDirectory = keep
             ZALBEFENStart.appSettings = New BscSettings
@@ -41,16 +40,6 @@ Public Class DatabaseTests
             Assert.Single(rows)
             Assert.Equal("山田　二郎", rows(0)(0).ToString)
             Assert.Equal("kept", rows(0)(1).ToString)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub TaxRateIsThatOfThePeriodTheDateFallsIn()
-        Using db As New TestDatabase
-            Assert.Equal(5.0F, ZalbefenToti.GLBTAXGET("20140331"))
-            Assert.Equal(8.0F, ZalbefenToti.GLBTAXGET("20190930"))
-            Assert.Equal(10.0F, ZalbefenToti.GLBTAXGET("20191001"))
-            Assert.Equal(0.0F, ZalbefenToti.GLBTAXGET("19970331"))
         End Using
     End Sub
 

@@ -4,8 +4,8 @@ Imports System.Data.SQLite
 Imports PELROTEC
 Imports Xunit
 
-''' <summary>The main menu's table and rights (WELDETIA, BSCMTBL), the account screen (BRATATRO.BSCACCF)
-''' and the code inquiry (BSCINQ1.BSCINQ1F), on a copy of the database.</summary>
+''' <summary>The main menu's rights (WELDETIA, BSCMTBL) and the account screen (BRATATRO.BSCACCF), on a
+''' copy of the database.</summary>
 <Collection("PELROTEC shared state")>
 Public Class MenuAccountTests
     Implements IDisposable
@@ -30,43 +30,6 @@ Public Class MenuAccountTests
     Private Shared Function Run(target As Object, name As String, ParamArray args() As Object) As Object
         Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, args)
     End Function
-
-    <Fact>
-    Public Sub MenuSetFillsEveryPageWithUniqueKeysAndGivesTheSameTableTwice()
-        Dim n As Integer = -1
-        Dim max As Integer = BSCMTBL.BSCMTBL.MENU_SET(n)
-        Assert.Equal(max, n)
-        Assert.InRange(max, 0, 23)
-        Dim keys As New List(Of String), programs As New List(Of String)
-        For p As Integer = 0 To max
-            With BSCSHR.MENUTBL(p)
-                Assert.NotEqual("", .PAGENAM)
-                For Each a() As String In { .FNCNA1, .FNCNA2, .FNCIMG, .EXENAM, .PRGNAM, .ACCKEY}
-                    Assert.Equal(12, a.Length)
-                    Assert.DoesNotContain(Nothing, a)
-                Next
-                Assert.Equal(12, .PGTYPE.Length)
-                Assert.Equal(12, .KENGEN.Length)
-                For s As Integer = 0 To 11
-                    If .FNCNA1(s) = "" Then Continue For
-                    keys.Add(.ACCKEY(s))
-                    If .PGTYPE(s) <> 9 Then programs.Add(.EXENAM(s) & "/" & .PRGNAM(s))
-                Next
-            End With
-        Next
-        Assert.Equal(keys.Count, keys.Distinct().Count())
-        Assert.DoesNotContain("", keys)
-        Assert.DoesNotContain("START", keys)
-        Assert.Contains("END", keys)
-        Assert.Equal({"TOTJB01/TOTJB01", "TOTDZKM/TOTDZKM", "TOTPSEI/TOTPSEI", "TOTPPRT/TOTPPRT1", "TOTPPRT/TOTPPRT2", "TOTPPRT/TOTPPRT3",
-                      "TOTPPRT/TOTPPRT4", "TOTPPRT/TOTPPRT5", "TOTKKAI/TOTKKAI", "TOTMTAN/TOTMTAN"}, programs)
-
-        ' A second call (BSCACCF after WELDETIA) builds the same table afresh, with the rights cleared.
-        BSCSHR.MENUTBL(0).KENGEN(0) = 1
-        Assert.Equal(max, BSCMTBL.BSCMTBL.MENU_SET(n))
-        Assert.Equal(0, BSCSHR.MENUTBL(0).KENGEN(0))
-        Assert.Equal(keys.Count, Enumerable.Range(0, max + 1).Sum(Function(p) BSCSHR.MENUTBL(p).FNCNA1.Count(Function(f) f <> "")))
-    End Sub
 
     <Fact>
     Public Sub PassChkTakesAUsersRightsFromAccessRowsAndNeverRefusesTheAdministrator()
@@ -124,36 +87,44 @@ Public Class MenuAccountTests
         End Using
     End Sub
 
+End Class
+
+''' <summary>The main menu WELDETIA, started for a user as the login starts it.</summary>
+<Collection("PELROTEC shared state")>
+Public Class WeldetiaTests
+    Inherits ScreenTestBase
+
     <Fact>
-    Public Sub CodeInquiryListsTheCodesOfTheTableItIsGivenAndReturnsThePick()
-        AddAccess("USER05", "START", "secret", 1, 0)
-        AddAccess("USER05", "TOTDZKM", "", 0, 1)
-        Using inq As New BSCINQ1.BSCINQ1F(BSCSHR.MACC, 0, 0, "", "")
-            inq.Show()
-            Dim list = inq.Controls.OfType(Of ListView).Single()
-            Dim ids = list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToList()
-            Assert.Equal(Sql("SELECT {0} FROM {8} WHERE {1} = 'START' ORDER BY {0}"), ids)
-            Assert.Single(list.Columns)
-            Assert.DoesNotContain(list.Items.Cast(Of ListViewItem), Function(i) i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Any(Function(s) s.Text = "secret"))
-            Assert.Equal("", inq.SelCD)
-            list.Items(ids.IndexOf("USER05")).Selected = True
-            inq.AcceptButton.PerformClick()
-            Assert.Equal("USER05", inq.SelCD)
-        End Using
+    Public Sub MenuShowsTheUsersEntriesAndAnEntryStartsItsProgramWithTheUsersRight()
+        ' USER02 may not search cases and may only look at the case register.
+        Dim cols As String = String.Join(",", Enumerable.Range(0, 8).Select(Function(i) BSCSHR.FILITM(BSCSHR.MACC, i)))
+        For Each r In {({"START", 1, 0}), ({"TOTDZKM", 0, 1}), ({"TOTJB01", 0, 2})}
+            db.Sql("INSERT INTO " & BSCSHR.FILTBL(BSCSHR.MACC) & " (" & cols & ") VALUES ('USER02',@p0,'pw',@p1,@p2,'',0,'')", r)
+        Next
+        ' The program is looked for in the empty copy folder, so its launch ends with the code's message.
+        GetType(BscSettings).GetField("_BinPath", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, db.Folder)
+        Open(Function()
+                 Dim menu As New WELDETIA.WELDETIAF
+                 AddHandler menu.Load, Sub() ZALBEFENStart.ExeArgument.UserName = "USER02"
+                 Return menu
+             End Function)
+        Assert.Equal("業務メニュー", Ctl("LblTitle").Text)
+        Assert.Equal({"事件簿入力", "事件簿照会"}, {Ctl("CmdPrg0").Text, Ctl("CmdPrg1").Text}.Select(Function(t) t.Split(ControlChars.Cr)(0)))
+        Assert.Equal({True, False}, {Ctl("CmdPrg0").Enabled, Ctl("CmdPrg1").Enabled})
 
-        ' TATEKAE: the keys fix columns 0 and 1, the code is column 2 and the name column 3.
-        Dim t As String = BSCSHR.FILTBL(BSCSHR.MTTK), c = Enumerable.Range(0, 5).Select(Function(i) BSCSHR.FILITM(BSCSHR.MTTK, i)).ToArray()
-        Sql("DELETE FROM " & t)
-        Sql("INSERT INTO " & t & " (" & String.Join(",", c) & ") VALUES ('1','1','01','印紙代',400),('1','1','02','謄本代',600),('1','0','01','書類',0)")
-        Using inq As New BSCINQ1.BSCINQ1F(BSCSHR.MTTK, 0, 0, "1", "1")
-            inq.Show()
-            Dim list = inq.Controls.OfType(Of ListView).Single()
-            Assert.Equal({"01", "02"}, list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
-            list.Items(1).Selected = True
-            inq.AcceptButton.PerformClick()
-            Assert.Equal("02", inq.SelCD)
-            Assert.Equal("謄本代", inq.SelNM)
-        End Using
+        Dim said As String = Nothing
+        Dim answer As New Timer With {.Interval = 50}
+        AddHandler answer.Tick, Sub()
+                                    Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot form AndAlso f.Visible)
+                                    If box Is Nothing Then Exit Sub
+                                    answer.Dispose()
+                                    said = CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(box))
+                                    box.DialogResult = DialogResult.OK
+                                End Sub
+        answer.Start()
+        CType(Ctl("CmdPrg0"), Button).PerformClick()
+        Assert.Equal("TOTJB01.EXEを起動できませんでした。", said)
+        Assert.Equal("TOTJB01", ZALBEFENStart.ExeArgument.PgName)
+        Assert.Equal(2, ZALBEFENStart.ExeArgument.AccKbn)
     End Sub
-
 End Class

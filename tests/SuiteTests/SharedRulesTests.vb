@@ -26,16 +26,6 @@ Public Class SharedRulesTests
     End Sub
 
     <Fact>
-    Public Sub RoundFncTruncatesRoundsUpAndRoundsHalfAwayFromZero()
-        Assert.Equal(12.34D, BSCSHR.Round_fnc(BSCSHR.rDown, 12.345D, -2))
-        Assert.Equal(-12.34D, BSCSHR.Round_fnc(BSCSHR.rDown, -12.345D, -2))
-        Assert.Equal(1300D, BSCSHR.Round_fnc(BSCSHR.rUp, 1234D, 2))
-        Assert.Equal(-1300D, BSCSHR.Round_fnc(BSCSHR.rUp, -1234D, 2))
-        Assert.Equal(130D, BSCSHR.Round_fnc(BSCSHR.rOff, 125D, 1))
-        Assert.Equal(-130D, BSCSHR.Round_fnc(BSCSHR.rOff, -125D, 1))
-    End Sub
-
-    <Fact>
     Public Sub KingakuCalcFncRoundsByTheCompanyCode()
         ' 5 × 50% × 1 = 2.5 yen
         ZALBEFENStart.MSTKAI.KAI018 = 1

@@ -36,43 +36,6 @@ Public Class StartTests
         End Try
     End Sub
 
-    ''' <summary>Runs the password field's check as Enter does; a refusal's message box is closed and its text kept.</summary>
-    Private Shared Function LoginCheck(ByVal id As String, ByVal pass As String, ByRef shown As String) As Integer
-        Dim t As Type = GetType(START.BSCPASF)
-        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Using frm As New START.BSCPASF
-            frm.Show()
-            frm.Controls("TxtDat0").Text = id
-            frm.Controls("TxtDat1").Text = pass
-            t.GetField("FcsNam", flags).SetValue(frm, "Dat")
-            t.GetField("FcsInd", flags).SetValue(frm, 1)
-            t.GetField("CSR_CTL", flags).SetValue(frm, 2)
-            ZALBEFENStart.DlgMSG = ""
-            Dim closer As New Timer With {.Interval = 300}
-            AddHandler closer.Tick, Sub()
-                                        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                            If f IsNot frm Then f.Close()
-                                        Next
-                                    End Sub
-            closer.Start()
-            Dim rc As Integer = CInt(t.GetMethod("DatSetFnc", flags).Invoke(frm, Nothing))
-            closer.Dispose()
-            shown = ZALBEFENStart.DlgMSG
-            Return rc
-        End Using
-    End Function
-
-    <Fact>
-    Public Sub LoginAcceptsAStoredUserAndRefusesAWrongPassword()
-        Using db As New TestDatabase
-            Dim shown As String = ""
-            Assert.Equal(0, LoginCheck("ADMIN", "admin", shown))
-            Assert.Equal(1, LoginCheck("ADMIN", "wrong", shown))
-            Assert.Equal("利用者ＩＤ又はパスワードが正しくありません。", shown)
-            Assert.Equal(1, LoginCheck("NOBODY", "admin", shown))
-        End Using
-    End Sub
-
     <Fact>
     Public Sub LicenceCheckRefusesAMissingOrGarbageFile()
         Dim strf As New START.BSCSTRF
@@ -81,5 +44,41 @@ Public Class StartTests
         Assert.False(strf.LicenseGetSub(lic, ZalbefenToti.GetMacAddressString()))
         File.WriteAllText(lic, "not a licence")
         Assert.False(strf.LicenseGetSub(lic, ZalbefenToti.GetMacAddressString()))
+    End Sub
+End Class
+
+''' <summary>START's login BSCPASF, driven by its keys: a refusal shows the code's message, a stored user starts the menu.</summary>
+<Collection("PELROTEC shared state")>
+Public Class LoginTests
+    Inherits ScreenTestBase
+
+    <Fact>
+    Public Sub LoginRefusesAWrongUserOrPasswordAndStartsTheMenuForAStoredUser()
+        ' The menu is a program in the copy folder that notes the argument block it was started with.
+        File.WriteAllText(db.Folder & "WELDETIA.exe", "#!/bin/sh" & vbLf & "echo ""$1"" > '" & db.Folder & "started'" & vbLf)
+        Process.Start("chmod", "+x " & db.Folder & "WELDETIA.exe").WaitForExit()
+        GetType(BscSettings).GetField("_BinPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, db.Folder)
+        Dim said As New List(Of String)
+        Dim answer As New Timer With {.Interval = 50}
+        AddHandler answer.Tick, Sub()
+                                    Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot form AndAlso f.Visible)
+                                    If box Is Nothing Then Exit Sub
+                                    said.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.GetValue(box)))
+                                    box.DialogResult = DialogResult.OK
+                                End Sub
+        answer.Start()
+        Open(Function() New START.BSCPASF)
+        For Each login In {({"ADMIN", "wrong"}), ({"NOBODY", "admin"})}
+            Press(Keys.Enter, "TxtDat0", login(0))
+            Press(Keys.Enter, "TxtDat1", login(1))
+            Assert.Same(Ctl("TxtDat1"), form.ActiveControl)
+        Next
+        Assert.Equal({"利用者ＩＤ又はパスワードが正しくありません。", "利用者ＩＤ又はパスワードが正しくありません。"}, said)
+
+        Press(Keys.Enter, "TxtDat0", "admin")
+        Press(Keys.Enter, "TxtDat1", "admin")
+        answer.Dispose()
+        Assert.True(form.IsDisposed)
+        Assert.StartsWith(",ADMIN,START,", File.ReadAllText(db.Folder & "started"))
     End Sub
 End Class

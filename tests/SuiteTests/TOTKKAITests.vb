@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Data.SQLite
 Imports PELROTEC
 Imports Xunit
@@ -122,10 +121,9 @@ Public Class TOTKKAITests
 
     <Fact>
     Public Sub WithReadOnlyRightsF1AndF2AreOffAndNothingIsSaved()
+        ' The test host hands no argument block, so the right is set once the screen is up and F9 reloads it.
         ZALBEFENStart.ExeArgument.AccKbn = 2
-        For Each routine In {"IntSetSub", "DAT_GET"}
-            form.GetType().GetMethod(routine, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, Nothing)
-        Next
+        Press(Keys.F9)
         Assert.Equal("参照", Ctl("LblSyr").Text)
         Dim before() As String = Row()
         Type("TxtDat00", "変更")

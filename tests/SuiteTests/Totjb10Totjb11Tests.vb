@@ -30,8 +30,8 @@ Public Class Totjb10Totjb11Tests
         Return db.Sql(sql, values).Select(Function(r) r(0)).FirstOrDefault()
     End Function
 
-    Private Function Rows(sql As String) As String()
-        Return db.Sql(sql).Select(Function(r) String.Join("|", r.Select(Function(v) v.ToString))).ToArray()
+    Private Function Rows(sql As String, ParamArray values() As Object) As String()
+        Return db.Sql(sql, values).Select(Function(r) String.Join("|", r.Select(Function(v) v.ToString))).ToArray()
     End Function
 
     ' What a field shows, without the padding the number formats put before it.
@@ -70,7 +70,7 @@ Public Class Totjb10Totjb11Tests
     End Sub
 
     Private Function Jb10(kind As String, key1 As String) As String()
-        Return Rows("SELECT JB10_003,JB10_005,JB10_006,JB10_007,JB10_008,JB10_009 FROM JIKENBO10 WHERE JB10_001 = '" & key1 & "' AND JB10_004 = '" & kind & "' ORDER BY JB10_003,JB10_005")
+        Return Rows("SELECT JB10_003,JB10_005,JB10_006,JB10_007,JB10_008,JB10_009 FROM JIKENBO10 WHERE JB10_001 = @p0 AND JB10_004 = @p1 ORDER BY JB10_003,JB10_005", key1, kind)
     End Function
 
     ' ---- TOTJB10 書類作成等 ----
@@ -114,14 +114,17 @@ Public Class Totjb10Totjb11Tests
     End Sub
 
     <Fact>
-    Public Sub Jb10F4PutsThePickedWorkItemAndItsUnitOnTheLine()
+    Public Sub Jb10F4PutsThePickedWorkItemAndItsUnitOnTheLineAndLeavesTheSupplementName()
         Open(Function() New CaseBilling.CaseBillingForm)
+        Type("TxtDtC00", "Kotsu")
         BSCSHR.Focus_Set(Ctl("TxtDat03"))
         Application.DoEvents()
         Answer(Sub(dlg) Pick("02", dlg))
         Press(Keys.F4)
         Assert.Equal("地積測量図作成", Shown("TxtDat03"))
         Assert.Equal("20,000", Shown("TxtDtA03"))
+        Press(Keys.F3)
+        Assert.StartsWith("02|00|Kotsu|", Jb10("2", "00122")(0))
     End Sub
 
     <Fact>

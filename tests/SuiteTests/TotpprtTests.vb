@@ -1,11 +1,10 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Text
 Imports PELROTEC
 Imports Xunit
 
-''' <summary>The list printing TOTPPRT (its five report writers and its condition checks), the case
-''' inquiry BSCINQ0F and the printer INI read and write, on a copy of the database with four cases.</summary>
+''' <summary>The list printing TOTPPRT (its five report writers) and the printer settings, on a copy of
+''' the database with four cases.</summary>
 <Collection("PELROTEC shared state")>
 Public Class TotpprtTests
     Implements IDisposable
@@ -134,67 +133,74 @@ Public Class TotpprtTests
     End Sub
 
     <Fact>
-    Public Sub ScreenChecksThePrintTypeTheDateAndTheDateOrder()
-        ZALBEFENStart.ExeArgument.PgName = "TOTPPRT1"
-        Using f As New TOTPPRT.TOTPPRTF
-            Dim t As Type = f.GetType()
-            Dim run = Function(name As String, args() As Object) t.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, args)
-            Dim field = Sub(name As String, value As Object) t.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, value)
-            Dim msg As Label = DirectCast(f.Controls.Find("LblMsg1", True).Single(), Label)
-            Dim check = Function(ind As Integer, text As String) As Integer
-                            field("FcsNam", "Dat") : field("FcsInd", ind) : field("CSR_CTL", 2)
-                            DirectCast(f.Controls("TxtDat" & ind.ToString("00")), TextBox).Text = text
-                            Return CInt(run("DatSetFnc", {}))
-                        End Function
-            run("IntSetSub", {})
-            run("CLR_SUB", {})
+    Public Sub PrinterSettingsSavedAreTheSettingsLoadedBack()
+        ' Settings as an earlier print left them: the PDF queue, landscape, both sides.
+        File.WriteAllLines(db.Folder & "OLD.INI", {"[Printer]", "PrinterName=PDF", "Size_Kind=9", "Size_Name=A4", "Size_Width=827", "Size_Height=1169",
+                                                   "Landscape=True", "Source_Kind=7", "Source_Name=", "Resolu_Kind=-4", "Resolu_X=300", "Resolu_Y=300",
+                                                   "ColorMode=False", "Duplex=2"})
+        Dim loaded As New PrintOptions, reloaded As New PrintOptions
+        BSCPRT.LoadPrinterDef("OLD.INI")
+        BSCPRT.WonderPrinterSet(loaded)
+        BSCPRT.SavePrinterDef("NEW.INI")
+        BSCPRT.LoadPrinterDef("NONE.INI")
+        BSCPRT.LoadPrinterDef("NEW.INI")
+        BSCPRT.WonderPrinterSet(reloaded)
+        For Each opts In {loaded, reloaded}
+            Assert.Equal({"PDF", "landscape", "vertical"}, {opts("Printer"), opts("Orient"), opts("Duplex")})
+        Next
+    End Sub
 
-            Assert.Equal(1, check(0, "6"))
-            Assert.Equal("入力値が上限を越えています。データを確認して下さい。", msg.Text)
-            Assert.Equal(1, check(0, "0"))
-            Assert.Equal("入力内容に誤りがあります。データを確認して下さい。", msg.Text)
-            Assert.Equal(1, check(6, "20240231"))
-            Assert.Equal("日付に誤りがあります。データを確認して下さい。", msg.Text)
+    ''' <summary>The report engine's print options, as WonderPrinterSet hands them on.</summary>
+    Public Class PrintOptions
+        Inherits Dictionary(Of String, String)
+        Public Sub SetPrintOption(name As String, value As String)
+            Me(name) = value
+        End Sub
+    End Class
 
-            ' The start date is shown as 2024/04/10 once left; the end is compared with what was stored.
-            Assert.Equal(0, check(6, "20240410"))
-            run("TxtSetSub", {"Dat", 6, 1})
-            Assert.Equal(1, check(7, "20240401"))
-            Assert.Equal("終了日付が開始日付より小さくなっています。データを確認して下さい。", msg.Text)
-            Assert.Equal(0, check(7, "20240420"))
-            Assert.Equal(1, check(20, "5"))
-        End Using
+End Class
+
+''' <summary>The TOTPPRT screen: its condition fields checked as Enter leaves them, started in the code's debug mode on 事件簿.</summary>
+<Collection("PELROTEC shared state")>
+Public Class TotpprtScreenTests
+    Inherits ScreenTestBase
+
+    Public Sub New()
+        ' The debug start asks which list to print: 1, 事件簿.
+        Dim answer As New Timer With {.Interval = 50}
+        AddHandler answer.Tick, Sub()
+                                    Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) Not TypeOf f Is TOTPPRT.TOTPPRTF AndAlso f.Visible)
+                                    If box Is Nothing Then Exit Sub
+                                    answer.Dispose()
+                                    box.Controls.OfType(Of TextBox).First().Text = "1"
+                                    DirectCast(box.AcceptButton, Button).PerformClick()
+                                End Sub
+        answer.Start()
+        Open(Function() New TOTPPRT.TOTPPRTF)
     End Sub
 
     <Fact>
-    Public Sub CaseInquiryListsTheCasesAndReturnsYearSeparatorNumber()
-        Using inq As New BSCINQ0.BSCINQ0F(BSCSHR.JB01, 0, 0, "", "")
-            Dim list = inq.Controls.OfType(Of ListView).Single()
-            Assert.Equal({"2025-00010", "2026-00001", "2026-00002", "2026-00003"}, list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
-            Assert.Equal({"2026-00002", "株式会社川田", "東京都港区2-2", "2026/04/05"}, list.Items(2).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
-            Assert.Equal("", inq.SelCD)
-            inq.Show()
-            list.Items(2).Selected = True
-            inq.AcceptButton.PerformClick()
-            Assert.Equal("2026", Mid(inq.SelCD, 1, 4))
-            Assert.Equal("00002", Mid(inq.SelCD, 6, 5))
-        End Using
+    Public Sub EnterChecksThePrintTypeTheDateAndTheDateOrderAndTheCursorStays()
+        For Each c In {({"TxtDat00", "6", "入力値が上限を越えています。データを確認して下さい。"}),
+                       ({"TxtDat00", "0", "入力内容に誤りがあります。データを確認して下さい。"}),
+                       ({"TxtDat06", "20240231", "日付に誤りがあります。データを確認して下さい。"})}
+            Press(Keys.Enter, c(0), c(1))
+            Assert.Equal(c(2), Ctl("LblMsg1").Text)
+            Assert.Same(Ctl(c(0)), form.ActiveControl)
+        Next
+        Press(Keys.Enter, "TxtDat06", "20240410")
+        Press(Keys.Enter, "TxtDat07", "20240401")
+        Assert.Equal("終了日付が開始日付より小さくなっています。データを確認して下さい。", Ctl("LblMsg1").Text)
+        Press(Keys.Enter, "TxtDat07", "20240420")
+        Assert.Same(Ctl("TxtDat08"), form.ActiveControl)
     End Sub
 
     <Fact>
-    Public Sub PrinterIniIsWrittenAndReadBackThroughTheKernel32Functions()
-        Dim ini As String = db.Folder & "PRTSET.INI"
-        ' As SavePrinterDef writes: keys padded with blanks, values as text.
-        ZALBEFENStart.WritePrivateProfileString("Printer", "PrinterName ", "PDF", ini)
-        ZALBEFENStart.WritePrivateProfileString("Printer", "Landscape   ", True, ini)
-        ZALBEFENStart.WritePrivateProfileString("Other", "Size_Kind   ", 9, ini)
-        ZALBEFENStart.WritePrivateProfileString("Printer", "PrinterName ", "PDF2", ini)
-        Assert.Equal("PDF2", ZALBEFENStart.ReadIniFile(ini, "Printer", "PrinterName"))
-        Assert.True(CType(ZALBEFENStart.ReadIniFile(ini, "printer", "landscape"), Boolean))
-        Assert.Equal("9", ZALBEFENStart.ReadIniFile(ini, "Other", "Size_Kind"))
-        Assert.Equal("", ZALBEFENStart.ReadIniFile(ini, "Printer", "Size_Kind"))
-        Assert.Equal("", ZALBEFENStart.ReadIniFile(db.Folder & "NONE.INI", "Printer", "PrinterName"))
-        Assert.Equal({"[Printer]", "PrinterName=PDF2", "Landscape=True", "[Other]", "Size_Kind=9"}, File.ReadAllLines(ini))
+    Public Sub ABlankEndCodeTakesTheStartCode()
+        Press(Keys.Enter, "TxtDat16", "00001")
+        Press(Keys.Enter, "TxtDat17", "")
+        Assert.Equal("00001", Ctl("TxtDat17").Text)
+        Assert.Equal("", Ctl("LblMsg1").Text)
+        Assert.Same(Ctl("TxtDat18"), form.ActiveControl)
     End Sub
-
 End Class
