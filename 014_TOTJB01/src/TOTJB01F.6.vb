@@ -8,76 +8,413 @@ Partial Public Class TOTJB01F
         Dim i As Integer
         ' Set01 kind (0 text, 1 number), Set02 bytes, Set04 upper bound, Set05 1 = required,
         ' Set07 8 = zero-filled to Set02 digits by the check, Set08 display format.
-        Dim Def = Function(s01 As Integer, s02 As Integer, s04 As Decimal, s05 As Integer, s07 As Integer, s08 As String) _
-            New PELROTEC.BSCSHR.SetDef With {.Set01 = s01, .Set02 = s02, .Set03 = 0, .Set04 = s04, .Set05 = s05, .Set06 = If(s08 = "9021 .", 0, 1), .Set07 = s07, .Set08 = s08}
-        SetKey = {Def(1, 4, 9999, 1, 8, "004 0"), Def(1, 5, 99999, 0, 8, "005 0"), Def(1, 1, 9, 0, 6, "X01"), Def(1, 2, 99, 0, 8, "002 0"), Def(0, 30, 0, 0, 6, "X30")}
+
+        '入力条件（キー）
+        ReDim SetKey(MAXKEY)
+        For i = 0 To MAXKEY
+            With SetKey(i)
+                Select Case i
+                    Case 0                                  '年度
+                        .Set01 = 1
+                        .Set02 = 4
+                        .Set03 = 0
+                        .Set04 = 9999
+                        .Set05 = 1
+                        .Set06 = 1
+                        .Set07 = 8
+                        .Set08 = "004 0"
+                    Case 1                                  '受付番号
+                        .Set01 = 1
+                        .Set02 = 5
+                        .Set03 = 0
+                        .Set04 = 99999
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 8
+                        .Set08 = "005 0"
+                    Case 2                                  '報酬区分
+                        .Set01 = 1
+                        .Set02 = 1
+                        .Set03 = 0
+                        .Set04 = 9
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "X01"
+                    Case 3                                  '登記区分
+                        .Set01 = 1
+                        .Set02 = 2
+                        .Set03 = 0
+                        .Set04 = 99
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 8
+                        .Set08 = "002 0"
+                    Case 4                                  '登記名
+                        .Set01 = 0
+                        .Set02 = 30
+                        .Set03 = 0
+                        .Set04 = 0
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "X30"
+                End Select
+            End With
+        Next
+
+        '入力条件（明細）
         ReDim SetDat(MAXDAT)
         For i = 0 To MAXDAT
-            Select Case i
-                Case 0, 20 : SetDat(i) = Def(1, 2, 99, 0, 8, "002 0")        '集計コード・差出人
-                Case 1, 2, 17, 19 : SetDat(i) = Def(1, 1, 9, 0, 6, "X01")     '区分
-                Case 3, 5 : SetDat(i) = Def(0, 44, 0, 0, 6, "X44")            '依頼者名
-                Case 4, 6 : SetDat(i) = Def(0, 4, 0, 0, 6, "X04")             '敬称
-                Case 7 : SetDat(i) = Def(0, 18, 0, 0, 6, "X18")               'フリガナ
-                Case 9 : SetDat(i) = Def(0, 20, 0, 0, 6, "X20")               '電話番号
-                Case 10 : SetDat(i) = Def(1, 8, 99999999, 0, 6, "911 , ")     '預り金
-                Case 11 To 16 : SetDat(i) = Def(1, 8, 99999999, 0, 6, "408 0/ ") '日付
-                Case 18 : SetDat(i) = Def(1, 4, 99.9D, 0, 6, "9021 .")        '消費税率
-                Case 21 : SetDat(i) = Def(1, 5, 99999, 0, 8, "005 0")         '紹介者
-                Case 22 : SetDat(i) = Def(0, 322, 0, 0, 6, "X99")             '備考（行数は別に見る）
-                Case 29 To 33 : SetDat(i) = Def(1, 8, 99999999, 0, 6, "Z08")  '受託番号
-                Case Else : SetDat(i) = Def(0, 60, 0, 0, 6, "X60")            '物件所在・摘要
-            End Select
+            With SetDat(i)
+                Select Case i
+                    Case 0, 20                              '集計コード・差出人
+                        .Set01 = 1
+                        .Set02 = 2
+                        .Set03 = 0
+                        .Set04 = 99
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 8
+                        .Set08 = "002 0"
+                    Case 1, 2, 17, 19                       '区分
+                        .Set01 = 1
+                        .Set02 = 1
+                        .Set03 = 0
+                        .Set04 = 9
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "X01"
+                    Case 3, 5                               '依頼者名
+                        .Set01 = 0
+                        .Set02 = 44
+                        .Set03 = 0
+                        .Set04 = 0
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "X44"
+                    Case 4, 6                               '敬称
+                        .Set01 = 0
+                        .Set02 = 4
+                        .Set03 = 0
+                        .Set04 = 0
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "X04"
+                    Case 7                                  'フリガナ
+                        .Set01 = 0
+                        .Set02 = 18
+                        .Set03 = 0
+                        .Set04 = 0
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "X18"
+                    Case 9                                  '電話番号
+                        .Set01 = 0
+                        .Set02 = 20
+                        .Set03 = 0
+                        .Set04 = 0
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "X20"
+                    Case 10                                 '預り金
+                        .Set01 = 1
+                        .Set02 = 8
+                        .Set03 = 0
+                        .Set04 = 99999999
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "911 , "
+                    Case 11 To 16                           '日付
+                        .Set01 = 1
+                        .Set02 = 8
+                        .Set03 = 0
+                        .Set04 = 99999999
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "408 0/ "
+                    Case 18                                 '消費税率
+                        .Set01 = 1
+                        .Set02 = 4
+                        .Set03 = 0
+                        .Set04 = 99.9D
+                        .Set05 = 0
+                        .Set06 = 0
+                        .Set07 = 6
+                        .Set08 = "9021 ."
+                    Case 21                                 '紹介者
+                        .Set01 = 1
+                        .Set02 = 5
+                        .Set03 = 0
+                        .Set04 = 99999
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 8
+                        .Set08 = "005 0"
+                    Case 22                                 '備考（行数は別に見る）
+                        .Set01 = 0
+                        .Set02 = 322
+                        .Set03 = 0
+                        .Set04 = 0
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "X99"
+                    Case 29 To 33                           '受託番号
+                        .Set01 = 1
+                        .Set02 = 8
+                        .Set03 = 0
+                        .Set04 = 99999999
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "Z08"
+                    Case 8, 23 To 28                        '物件所在・摘要
+                        .Set01 = 0
+                        .Set02 = 60
+                        .Set03 = 0
+                        .Set04 = 0
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "X60"
+                End Select
+            End With
         Next
-        SetDtA = {Def(1, 1, 9, 0, 6, "X01"), Def(1, 1, 9, 0, 6, "X01")}
 
-        ctlInpMsg = New Hashtable
-        Dim Nam() As String = {"年度", "受付番号（空白で次の番号）", "報酬区分(0:土地、1:建物)", "登記区分", "登記名",
-            "集計コード", "地域区分(1:耕地、2:村落地(原野)、3:準市街地、4:市街地、5:過疎市街地、9:その他)", "法人区分(1:法人、2:個人)",
-            "依頼者氏名（下段）", "敬称（下段）", "依頼者氏名（上段）", "敬称（上段）", "フリガナ", "物件所在", "電話番号", "預り金",
-            "受託年月日", "申請年月日", "受領年月日", "引渡年月日", "請求書発行日", "代金受領日", "消費税区分(0:内税、1:外税)", "消費税率",
-            "消費税端数処理(0:切り捨て、1:四捨五入、2:切り上げ)", "差出人コード", "紹介者コード", "備考",
-            "摘要（調査業務）", "摘要（測量業務）", "摘要（申請手続業務）", "摘要（書類の作成等）", "摘要（附則１）", "摘要（附則２）",
-            "受託番号１", "受託番号２（開始）", "受託番号２（終了）", "受託番号３（開始）", "受託番号３（終了）",
-            "位置（下段）(0:左詰め、1:右詰め)", "位置（上段）(0:左詰め、1:右詰め)"}
-        For i = 0 To Nam.Length - 1
-            Select Case i
-                Case Is <= MAXKEY : ctlInpMsg.Add("TxtKey" & Format(i, "00"), Nam(i) & "を入力して下さい。")
-                Case Is <= MAXKEY + 1 + MAXDAT : ctlInpMsg.Add("TxtDat" & Format(i - MAXKEY - 1, "00"), Nam(i) & "を入力して下さい。")
-                Case Else : ctlInpMsg.Add("TxtDtA" & Format(i - MAXKEY - MAXDAT - 2, "00"), Nam(i) & "を入力して下さい。")
-            End Select
+        '入力条件（位置）
+        ReDim SetDtA(MAXDTA)
+        For i = 0 To MAXDTA
+            With SetDtA(i)
+                Select Case i
+                    Case 0, 1                               '位置（下段・上段）
+                        .Set01 = 1
+                        .Set02 = 1
+                        .Set03 = 0
+                        .Set04 = 9
+                        .Set05 = 0
+                        .Set06 = 1
+                        .Set07 = 6
+                        .Set08 = "X01"
+                End Select
+            End With
         Next
-        Dim CmbSrc() As String = {"0:土地|1:建物", "1:耕地|2:村落地(原野)|3:準市街地|4:市街地|5:過疎市街地|9:その他", "1:法人|2:個人",
-                                  "0:内税|1:外税", "0:切り捨て|1:四捨五入|2:切り上げ", "0:左詰め|1:右詰め", "0:左詰め|1:右詰め"}
-        Dim CmbMsg() As Integer = {2, 6, 7, 22, 24, 39, 40}
-        For i = 0 To CmbSrc.Length - 1
-            ' Each combo box gets its own table, so that the boxes keep their own selection.
-            Dim dt As New DataTable
-            dt.Columns.Add("SKB000") : dt.Columns.Add("SKB001")
-            For Each itm As String In CmbSrc(i).Split("|"c)
-                dt.Rows.Add(itm.Split(":"c))
-            Next
-            Dim cmb As ComboBox = If(i <= 4, CmbDat(i), CmbDtA(i - 5))
-            cmb.DataSource = dt
-            cmb.ValueMember = "SKB000"
-            cmb.DisplayMember = "SKB001"
-            ctlInpMsg.Add(cmb.Name, Nam(CmbMsg(i)).Split("("c)(0) & "を選択して下さい。")
+
+        '入力案内
+        ctlInpMsg = New Hashtable
+        ctlInpMsg.Add("TxtKey00", "年度を入力して下さい。")
+        ctlInpMsg.Add("TxtKey01", "受付番号（空白で次の番号）を入力して下さい。")
+        ctlInpMsg.Add("TxtKey02", "報酬区分(0:土地、1:建物)を入力して下さい。")
+        ctlInpMsg.Add("TxtKey03", "登記区分を入力して下さい。")
+        ctlInpMsg.Add("TxtKey04", "登記名を入力して下さい。")
+        ctlInpMsg.Add("TxtDat00", "集計コードを入力して下さい。")
+        ctlInpMsg.Add("TxtDat01", "地域区分(1:耕地、2:村落地(原野)、3:準市街地、4:市街地、5:過疎市街地、9:その他)を入力して下さい。")
+        ctlInpMsg.Add("TxtDat02", "法人区分(1:法人、2:個人)を入力して下さい。")
+        ctlInpMsg.Add("TxtDat03", "依頼者氏名（下段）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat04", "敬称（下段）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat05", "依頼者氏名（上段）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat06", "敬称（上段）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat07", "フリガナを入力して下さい。")
+        ctlInpMsg.Add("TxtDat08", "物件所在を入力して下さい。")
+        ctlInpMsg.Add("TxtDat09", "電話番号を入力して下さい。")
+        ctlInpMsg.Add("TxtDat10", "預り金を入力して下さい。")
+        ctlInpMsg.Add("TxtDat11", "受託年月日を入力して下さい。")
+        ctlInpMsg.Add("TxtDat12", "申請年月日を入力して下さい。")
+        ctlInpMsg.Add("TxtDat13", "受領年月日を入力して下さい。")
+        ctlInpMsg.Add("TxtDat14", "引渡年月日を入力して下さい。")
+        ctlInpMsg.Add("TxtDat15", "請求書発行日を入力して下さい。")
+        ctlInpMsg.Add("TxtDat16", "代金受領日を入力して下さい。")
+        ctlInpMsg.Add("TxtDat17", "消費税区分(0:内税、1:外税)を入力して下さい。")
+        ctlInpMsg.Add("TxtDat18", "消費税率を入力して下さい。")
+        ctlInpMsg.Add("TxtDat19", "消費税端数処理(0:切り捨て、1:四捨五入、2:切り上げ)を入力して下さい。")
+        ctlInpMsg.Add("TxtDat20", "差出人コードを入力して下さい。")
+        ctlInpMsg.Add("TxtDat21", "紹介者コードを入力して下さい。")
+        ctlInpMsg.Add("TxtDat22", "備考を入力して下さい。")
+        ctlInpMsg.Add("TxtDat23", "摘要（調査業務）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat24", "摘要（測量業務）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat25", "摘要（申請手続業務）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat26", "摘要（書類の作成等）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat27", "摘要（附則１）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat28", "摘要（附則２）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat29", "受託番号１を入力して下さい。")
+        ctlInpMsg.Add("TxtDat30", "受託番号２（開始）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat31", "受託番号２（終了）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat32", "受託番号３（開始）を入力して下さい。")
+        ctlInpMsg.Add("TxtDat33", "受託番号３（終了）を入力して下さい。")
+        ctlInpMsg.Add("TxtDtA00", "位置（下段）(0:左詰め、1:右詰め)を入力して下さい。")
+        ctlInpMsg.Add("TxtDtA01", "位置（上段）(0:左詰め、1:右詰め)を入力して下さい。")
+        ctlInpMsg.Add("CmbDat00", "報酬区分を選択して下さい。")
+        ctlInpMsg.Add("CmbDat01", "地域区分を選択して下さい。")
+        ctlInpMsg.Add("CmbDat02", "法人区分を選択して下さい。")
+        ctlInpMsg.Add("CmbDat03", "消費税区分を選択して下さい。")
+        ctlInpMsg.Add("CmbDat04", "消費税端数処理を選択して下さい。")
+        ctlInpMsg.Add("CmbDtA00", "位置（下段）を選択して下さい。")
+        ctlInpMsg.Add("CmbDtA01", "位置（上段）を選択して下さい。")
+
+        '選択肢
+        Dim wkDtTbl As DataTable
+        Dim wkDtRow As DataRow
+        ' Each combo box gets its own table, so that the boxes keep their own selection.
+        '報酬区分
+        wkDtTbl = New DataTable()
+        wkDtTbl.Columns.Add("SKB000", GetType(System.String))
+        wkDtTbl.Columns.Add("SKB001", GetType(System.String))
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "0"
+        wkDtRow.Item("SKB001") = "土地"
+        wkDtTbl.Rows.Add(wkDtRow)
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "1"
+        wkDtRow.Item("SKB001") = "建物"
+        wkDtTbl.Rows.Add(wkDtRow)
+        CmbDat(0).DataSource = wkDtTbl
+        CmbDat(0).ValueMember = "SKB000"
+        CmbDat(0).DisplayMember = "SKB001"
+
+        '地域区分
+        wkDtTbl = New DataTable()
+        wkDtTbl.Columns.Add("SKB000", GetType(System.String))
+        wkDtTbl.Columns.Add("SKB001", GetType(System.String))
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "1"
+        wkDtRow.Item("SKB001") = "耕地"
+        wkDtTbl.Rows.Add(wkDtRow)
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "2"
+        wkDtRow.Item("SKB001") = "村落地(原野)"
+        wkDtTbl.Rows.Add(wkDtRow)
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "3"
+        wkDtRow.Item("SKB001") = "準市街地"
+        wkDtTbl.Rows.Add(wkDtRow)
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "4"
+        wkDtRow.Item("SKB001") = "市街地"
+        wkDtTbl.Rows.Add(wkDtRow)
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "5"
+        wkDtRow.Item("SKB001") = "過疎市街地"
+        wkDtTbl.Rows.Add(wkDtRow)
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "9"
+        wkDtRow.Item("SKB001") = "その他"
+        wkDtTbl.Rows.Add(wkDtRow)
+        CmbDat(1).DataSource = wkDtTbl
+        CmbDat(1).ValueMember = "SKB000"
+        CmbDat(1).DisplayMember = "SKB001"
+
+        '法人区分
+        wkDtTbl = New DataTable()
+        wkDtTbl.Columns.Add("SKB000", GetType(System.String))
+        wkDtTbl.Columns.Add("SKB001", GetType(System.String))
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "1"
+        wkDtRow.Item("SKB001") = "法人"
+        wkDtTbl.Rows.Add(wkDtRow)
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "2"
+        wkDtRow.Item("SKB001") = "個人"
+        wkDtTbl.Rows.Add(wkDtRow)
+        CmbDat(2).DataSource = wkDtTbl
+        CmbDat(2).ValueMember = "SKB000"
+        CmbDat(2).DisplayMember = "SKB001"
+
+        '消費税区分
+        wkDtTbl = New DataTable()
+        wkDtTbl.Columns.Add("SKB000", GetType(System.String))
+        wkDtTbl.Columns.Add("SKB001", GetType(System.String))
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "0"
+        wkDtRow.Item("SKB001") = "内税"
+        wkDtTbl.Rows.Add(wkDtRow)
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "1"
+        wkDtRow.Item("SKB001") = "外税"
+        wkDtTbl.Rows.Add(wkDtRow)
+        CmbDat(3).DataSource = wkDtTbl
+        CmbDat(3).ValueMember = "SKB000"
+        CmbDat(3).DisplayMember = "SKB001"
+
+        '消費税端数処理
+        wkDtTbl = New DataTable()
+        wkDtTbl.Columns.Add("SKB000", GetType(System.String))
+        wkDtTbl.Columns.Add("SKB001", GetType(System.String))
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "0"
+        wkDtRow.Item("SKB001") = "切り捨て"
+        wkDtTbl.Rows.Add(wkDtRow)
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "1"
+        wkDtRow.Item("SKB001") = "四捨五入"
+        wkDtTbl.Rows.Add(wkDtRow)
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "2"
+        wkDtRow.Item("SKB001") = "切り上げ"
+        wkDtTbl.Rows.Add(wkDtRow)
+        CmbDat(4).DataSource = wkDtTbl
+        CmbDat(4).ValueMember = "SKB000"
+        CmbDat(4).DisplayMember = "SKB001"
+
+        '位置（下段・上段）
+        wkDtTbl = New DataTable()
+        wkDtTbl.Columns.Add("SKB000", GetType(System.String))
+        wkDtTbl.Columns.Add("SKB001", GetType(System.String))
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "0"
+        wkDtRow.Item("SKB001") = "左詰め"
+        wkDtTbl.Rows.Add(wkDtRow)
+        wkDtRow = wkDtTbl.NewRow()
+        wkDtRow.Item("SKB000") = "1"
+        wkDtRow.Item("SKB001") = "右詰め"
+        wkDtTbl.Rows.Add(wkDtRow)
+        For i = 0 To MAXDTA
+            CmbDtA(i).DataSource = wkDtTbl.Copy()
+            CmbDtA(i).ValueMember = "SKB000"
+            CmbDtA(i).DisplayMember = "SKB001"
         Next
 
         'ファンクションキー（更新・削除は参照のみの権限では空白）
-        Dim Cap() As String = {"更　新", "削　除", "", "", "印　刷", "", "", "次画面", "取　消", "", "", "終　了"}
-        Dim Tip() As String = {"更新して次の事件を入力します", "この登記区分の事件簿を削除します", "", "", "更新して報酬額計算書・請求書を印刷します", "", "",
-                               "更新して資料調査等画面に進みます", "入力を取り消して最初からやり直します", "", "", "更新せず終了します"}
-        For i = 0 To MAXFKY
-            If Cap(i) <> "" And Not (i < 2 And ExeArgument.AccKbn <> 0) Then
-                CmdFky(i).Text = vbCrLf & Cap(i)
-                ToolTip1.SetToolTip(CmdFky(i), Tip(i))
-            End If
-            CmdFky(i).TabStop = False
-        Next
+        If ExeArgument.AccKbn = 0 Then
+            CmdFky(0).Text = vbNewLine & "更　新"
+            CmdFky(1).Text = vbNewLine & "削　除"
+        End If
+        CmdFky(4).Text = vbNewLine & "印　刷"
+        CmdFky(7).Text = vbNewLine & "次画面"
+        CmdFky(8).Text = vbNewLine & "取　消"
+        CmdFky(11).Text = vbNewLine & "終　了"
+
+        'ToolTip
+        If ExeArgument.AccKbn = 0 Then
+            ToolTip1.SetToolTip(CmdFky(0), "更新して次の事件を入力します")
+            ToolTip1.SetToolTip(CmdFky(1), "この登記区分の事件簿を削除します")
+        End If
+        ToolTip1.SetToolTip(CmdFky(4), "更新して報酬額計算書・請求書を印刷します")
+        ToolTip1.SetToolTip(CmdFky(7), "更新して資料調査等画面に進みます")
+        ToolTip1.SetToolTip(CmdFky(8), "入力を取り消して最初からやり直します")
+        ToolTip1.SetToolTip(CmdFky(11), "更新せず終了します")
+
         ' Only TxtKak keeps a tab stop: the cursor moves through SET_CSR, not the tab order.
-        For Each ctl As Control In GetAllControls(Me)
-            If TypeOf ctl Is TextBox And ctl IsNot TxtKak Then ctl.TabStop = False
+        For i = 0 To MAXKEY
+            TxtKey(i).TabStop = False
+        Next
+        For i = 0 To MAXDAT
+            TxtDat(i).TabStop = False
+        Next
+        For i = 0 To MAXDTA
+            TxtDtA(i).TabStop = False
+        Next
+        TxtPre.TabStop = False
+        TxtNxt.TabStop = False
+        TxtCsr.TabStop = False
+        For i = 0 To MAXFKY
+            CmdFky(i).TabStop = False
         Next
 
     End Sub
