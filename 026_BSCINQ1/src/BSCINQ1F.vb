@@ -4,28 +4,14 @@
 ''' the next column is the code and the one after it the name. ACCESS lists the user IDs of its
 ''' START rows only, without any other column. SelCD and SelNM stay "" when nothing is picked.
 ''' </summary>
-Public Class BSCINQ1F
+Partial Public Class BSCINQ1F
     Inherits Form
 
     Public SelCD As String = ""
     Public SelNM As String = ""
-    Friend WithEvents LstCod As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True,
-        .MultiSelect = False, .HideSelection = False, .GridLines = True}
-    Friend WithEvents CmdSel As New Button With {.Text = "選択(Enter)", .Size = New Size(110, 32), .Location = New Point(180, 8)}
-    Friend WithEvents CmdCan As New Button With {.Text = "取消(Esc)", .Size = New Size(110, 32), .Location = New Point(300, 8), .DialogResult = DialogResult.Cancel}
 
     Public Sub New(fileIdx As Integer, sw1 As Integer, sw2 As Integer, key0 As String, key1 As String)
-        Text = "コード照会"
-        Font = New Font("ＭＳ ゴシック", 11)
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        StartPosition = FormStartPosition.CenterScreen
-        MinimizeBox = False : MaximizeBox = False : ShowInTaskbar = False
-        ClientSize = New Size(420, 440)
-        Dim pnl As New Panel With {.Dock = DockStyle.Bottom, .Height = 48}
-        pnl.Controls.AddRange({CmdSel, CmdCan})
-        Controls.AddRange({LstCod, pnl})
-        AcceptButton = CmdSel
-        CancelButton = CmdCan
+        InitializeComponent()
 
         Dim keys() As String = {key0, key1}
         Dim cod As Integer = If(fileIdx = MACC, 0, If(key1 <> "", 2, If(key0 <> "", 1, 0)))

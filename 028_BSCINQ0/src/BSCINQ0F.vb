@@ -5,27 +5,13 @@
 ''' Mid 6,5); it stays "" when nothing is picked. Every caller passes 0, 0, "", "" after the table,
 ''' so those arguments select nothing.
 ''' </summary>
-Public Class BSCINQ0F
+Partial Public Class BSCINQ0F
     Inherits Form
 
     Public SelCD As String = ""
-    Friend WithEvents LstCas As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True,
-        .MultiSelect = False, .HideSelection = False, .GridLines = True}
-    Friend WithEvents CmdSel As New Button With {.Text = "選択(Enter)", .Size = New Size(110, 32), .Location = New Point(420, 8)}
-    Friend WithEvents CmdCan As New Button With {.Text = "取消(Esc)", .Size = New Size(110, 32), .Location = New Point(540, 8), .DialogResult = DialogResult.Cancel}
 
     Public Sub New(fileIdx As Integer, sw1 As Integer, sw2 As Integer, key0 As String, key1 As String)
-        Text = "事件簿照会"
-        Font = New Font("ＭＳ ゴシック", 11)
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        StartPosition = FormStartPosition.CenterScreen
-        MinimizeBox = False : MaximizeBox = False : ShowInTaskbar = False
-        ClientSize = New Size(680, 480)
-        Dim pnl As New Panel With {.Dock = DockStyle.Bottom, .Height = 48}
-        pnl.Controls.AddRange({CmdSel, CmdCan})
-        Controls.AddRange({LstCas, pnl})
-        AcceptButton = CmdSel
-        CancelButton = CmdCan
+        InitializeComponent()
 
         LstCas.Columns.Add("受付番号", 120)
         For Each c As Integer In {2, 4, 9}
