@@ -49,6 +49,32 @@ Public MustInherit Class ScreenTestBase
         Application.DoEvents()
     End Sub
 
+    ' What the message boxes closed by Answer said.
+    Protected ReadOnly said As New List(Of String)
+
+    ' The next window that opens over the screen is handed to act (a dialog) or, by default, closed
+    ' with its message kept in said (a message box).
+    Protected Sub Answer(Optional act As Action(Of Form) = Nothing)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x IsNot form AndAlso x.Visible)
+                               If w Is Nothing Then Exit Sub
+                               t.Stop()
+                               If act IsNot Nothing Then act(w) : Exit Sub
+                               said.Add(CStr(w.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(w)))
+                               w.DialogResult = DialogResult.OK
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Puts a program in the copy folder that writes the argument given (e.g. "$1") to the file it names.</summary>
+    Protected Function NotingProgram(name As String, arg As String) As String
+        Dim noted As String = db.Folder & name & ".noted"
+        File.WriteAllText(db.Folder & name, "#!/bin/sh" & vbLf & "echo """ & arg & """ > '" & noted & "'" & vbLf)
+        Process.Start("chmod", "+x " & db.Folder & name).WaitForExit()
+        Return noted
+    End Function
+
 End Class
 
 ''' <summary>The fee screens on a case: its keys (one JB01 row) go into the copy first.</summary>

@@ -112,18 +112,9 @@ Public Class WeldetiaTests
         Assert.Equal({"事件簿入力", "事件簿照会"}, {Ctl("CmdPrg0").Text, Ctl("CmdPrg1").Text}.Select(Function(t) t.Split(ControlChars.Cr)(0)))
         Assert.Equal({True, False}, {Ctl("CmdPrg0").Enabled, Ctl("CmdPrg1").Enabled})
 
-        Dim said As String = Nothing
-        Dim answer As New Timer With {.Interval = 50}
-        AddHandler answer.Tick, Sub()
-                                    Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot form AndAlso f.Visible)
-                                    If box Is Nothing Then Exit Sub
-                                    answer.Dispose()
-                                    said = CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(box))
-                                    box.DialogResult = DialogResult.OK
-                                End Sub
-        answer.Start()
+        Answer()
         CType(Ctl("CmdPrg0"), Button).PerformClick()
-        Assert.Equal("TOTJB01.EXEを起動できませんでした。", said)
+        Assert.Equal({"TOTJB01.EXEを起動できませんでした。"}, said)
         Assert.Equal("TOTJB01", ZALBEFENStart.ExeArgument.PgName)
         Assert.Equal(2, ZALBEFENStart.ExeArgument.AccKbn)
     End Sub

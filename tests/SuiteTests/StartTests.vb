@@ -55,20 +55,11 @@ Public Class LoginTests
     <Fact>
     Public Sub LoginRefusesAWrongUserOrPasswordAndStartsTheMenuForAStoredUser()
         ' The menu is a program in the copy folder that notes the argument block it was started with.
-        File.WriteAllText(db.Folder & "WELDETIA.exe", "#!/bin/sh" & vbLf & "echo ""$1"" > '" & db.Folder & "started'" & vbLf)
-        Process.Start("chmod", "+x " & db.Folder & "WELDETIA.exe").WaitForExit()
+        Dim started As String = NotingProgram("WELDETIA.exe", "$1")
         GetType(BscSettings).GetField("_BinPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, db.Folder)
-        Dim said As New List(Of String)
-        Dim answer As New Timer With {.Interval = 50}
-        AddHandler answer.Tick, Sub()
-                                    Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot form AndAlso f.Visible)
-                                    If box Is Nothing Then Exit Sub
-                                    said.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.GetValue(box)))
-                                    box.DialogResult = DialogResult.OK
-                                End Sub
-        answer.Start()
         Open(Function() New START.BSCPASF)
         For Each login In {({"ADMIN", "wrong"}), ({"NOBODY", "admin"})}
+            Answer()
             Press(Keys.Enter, "TxtDat0", login(0))
             Press(Keys.Enter, "TxtDat1", login(1))
             Assert.Same(Ctl("TxtDat1"), form.ActiveControl)
@@ -77,8 +68,7 @@ Public Class LoginTests
 
         Press(Keys.Enter, "TxtDat0", "admin")
         Press(Keys.Enter, "TxtDat1", "admin")
-        answer.Dispose()
         Assert.True(form.IsDisposed)
-        Assert.StartsWith(",ADMIN,START,", File.ReadAllText(db.Folder & "started"))
+        Assert.StartsWith(",ADMIN,START,", File.ReadAllText(started))
     End Sub
 End Class

@@ -22,7 +22,7 @@ Public Class TOTKKAITests
     End Sub
 
     ' Answers the message box that the next key opens, as the user would.
-    Private Sub Answer(button As DialogResult)
+    Private Overloads Sub Answer(button As DialogResult)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                Dim msg As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x IsNot form)

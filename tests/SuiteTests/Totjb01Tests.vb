@@ -22,7 +22,7 @@ Public Class Totjb01Tests
     End Sub
 
     ''' <summary>Does something that opens a dialog, answers it with the button given, and gives the dialog's title.</summary>
-    Private Function Answer(action As Action, Optional reply As DialogResult = DialogResult.OK) As String
+    Private Overloads Function Answer(action As Action, Optional reply As DialogResult = DialogResult.OK) As String
         Dim said As String = Nothing
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()

@@ -113,9 +113,7 @@ Public Class Totjb04Tests
     <Fact>
     Public Sub HelpFromTheRegisterOpensTheManualAtTheLandPage()
         ' A viewer on the path that notes the page it is asked for.
-        Dim noted As String = db.Folder & "page.txt", keep As String = Environment.GetEnvironmentVariable("PATH")
-        File.WriteAllText(db.Folder & "Acrobat.exe", "#!/bin/sh" & vbLf & "echo ""$2"" > '" & noted & "'" & vbLf)
-        Process.Start("chmod", "+x " & db.Folder & "Acrobat.exe").WaitForExit()
+        Dim noted As String = NotingProgram("Acrobat.exe", "$2"), keep As String = Environment.GetEnvironmentVariable("PATH")
         ZALBEFENStart.ExeArgument.PgName = "TOTJB01"
         ZALBEFENStart.ExeArgument.SendCode1 = "201901112008"
         Try

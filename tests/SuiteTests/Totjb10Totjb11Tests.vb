@@ -13,9 +13,6 @@ Imports Xunit
 Public Class Totjb10Totjb11Tests
     Inherits ScreenTestBase
 
-    ' What the message boxes and dialogs answered by Answer said.
-    Private ReadOnly said As New List(Of String)
-
     Public Sub New()
         ' The next program is looked for in an empty folder, so its launch fails with the code's message naming it.
         GetType(BscSettings).GetField("_BinPath", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, db.Folder)
@@ -45,21 +42,6 @@ Public Class Totjb10Totjb11Tests
         Application.DoEvents()
         Ctl(name).Text = text
         Press(Keys.Enter)
-    End Sub
-
-    ' The next window that opens over the screen is handed to act (a dialog) or, by default, closed
-    ' with its message kept in said (a message box).
-    Private Sub Answer(Optional act As Action(Of Form) = Nothing)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim w As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x IsNot form AndAlso x.Visible)
-                               If w Is Nothing Then Exit Sub
-                               t.Stop()
-                               If act IsNot Nothing Then act(w) : Exit Sub
-                               said.Add(CStr(w.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(w)))
-                               w.DialogResult = DialogResult.OK
-                           End Sub
-        t.Start()
     End Sub
 
     ' The code inquiry: picks the row with the code given.
