@@ -186,7 +186,7 @@ Public Class BSCPRT
             '   用紙の設定
             '-----------------------
             WritePrivateProfileString("Printer", "Size_Kind   ", PrtDlg.PrinterSettings.DefaultPageSettings.PaperSize.RawKind, appSettings.PrtPath & IniFile)
-            WritePrivateProfileString("Printer", "Size_Name   ", (PrtDlg.PrinterSettings.DefaultPageSettings.PaperSize.PaperName), appSettings.PrtPath & IniFile)
+            WritePrivateProfileString("Printer", "Size_Name   ", PrtDlg.PrinterSettings.DefaultPageSettings.PaperSize.PaperName, appSettings.PrtPath & IniFile)
             WritePrivateProfileString("Printer", "Size_Width  ", PrtDlg.PrinterSettings.DefaultPageSettings.PaperSize.Width, appSettings.PrtPath & IniFile)
             WritePrivateProfileString("Printer", "Size_Height ", PrtDlg.PrinterSettings.DefaultPageSettings.PaperSize.Height, appSettings.PrtPath & IniFile)
             '-----------------------
