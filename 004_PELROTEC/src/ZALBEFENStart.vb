@@ -45,14 +45,14 @@ Public Class ZALBEFENStart
     '''  iniファイル読込
     ''' </summary>
     Public Shared Function ReadIniFile(strIniFile As String, strSection As String, strKey As String) As String
-        Dim sksk As New Text.StringBuilder
+        Dim IniValue As New Text.StringBuilder
 
         ' GetPrivateProfileString copies at most Capacity characters including the terminating
         ' null, so values longer than 254 characters come back cut.
-        sksk.Capacity = 255
+        IniValue.Capacity = 255
         ' A missing key and an empty value both copy zero characters, and both return "".
-        If GetPrivateProfileString(strSection, strKey, "", sksk, sksk.Capacity, strIniFile) > 0 Then
-            Return RTrim(sksk.ToString)
+        If GetPrivateProfileString(strSection, strKey, "", IniValue, IniValue.Capacity, strIniFile) > 0 Then
+            Return RTrim(IniValue.ToString)
         Else
             Return ""
         End If
@@ -450,14 +450,11 @@ PG_START_EXIT:
 
         '--- 接続詳細設定
         Dim con As New SQLiteConnectionStringBuilder With {
-            .DataSource = txtDbPath.ToString
+            .DataSource = txtDbPath
         }
 
-        '--- connectString取得
-        Dim connStr As String = con.ToString
-
         '--- 接続文字列を返す
-        Return connStr
+        Return con.ToString
 
     End Function
 
@@ -468,12 +465,8 @@ PG_START_EXIT:
         ' The leading comma puts field n at Args(n) after Split. UserName "U1", ExeName "A" and
         ' the rest cleared give ",U1,A,,0,0,,,", which splits into nine parts. A value that
         ' contains a comma shifts every later field.
-        Dim rtnString As String
-
-        rtnString = String.Format(",{0},{1},{2},{3},{4},{5},{6},{7}", ExeArgument.UserName, ExeArgument.ExeName, ExeArgument.PgName,
+        Return String.Format(",{0},{1},{2},{3},{4},{5},{6},{7}", ExeArgument.UserName, ExeArgument.ExeName, ExeArgument.PgName,
                                   ExeArgument.AccKbn, ExeArgument.Kidosu, ExeArgument.SendCode1, ExeArgument.SendCode2, ExeArgument.BusyoCode)
-
-        Return rtnString
 
     End Function
 
