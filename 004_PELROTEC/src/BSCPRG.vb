@@ -547,9 +547,9 @@ Public Class BSCPRG
         Dim ResultStr As String = ""
 
 
-        Dim JStr As New JapaneseCalendar
-        Dim cEnglish As New CultureInfo("ja-JP", True)
-        cEnglish.DateTimeFormat.Calendar = JStr
+        Dim JCalendar As New JapaneseCalendar
+        Dim cJapanese As New CultureInfo("ja-JP", True)
+        cJapanese.DateTimeFormat.Calendar = JCalendar
 
         Dim DtStr As String = ""
 
@@ -560,7 +560,7 @@ Public Class BSCPRG
 
         For i As Integer = Asc("A") To Asc("Z")
             Dim s As String = ChrW(i)
-            Dim era As Integer = cEnglish.DateTimeFormat.GetEra(s)
+            Dim era As Integer = cJapanese.DateTimeFormat.GetEra(s)
             If (era > 0) Then dic.Add(era, s)
         Next
 
@@ -580,20 +580,20 @@ Public Class BSCPRG
                     dtm = DateTime.Parse(sNarrowDate.Substring(0, 4) & "/" & sNarrowDate.Substring(4, 2) & "/" & sNarrowDate.Substring(6, 2))
                     If sFormat <> "" Then
                         DtStr = sFormat
-                        Dim eet As String = dtm.ToString("yy", cEnglish)
+                        Dim EraYear As String = dtm.ToString("yy", cJapanese)
 
                         DtStr = Replace(DtStr, "yyyy", sDate.Substring(0, 4))
                         DtStr = Replace(DtStr, "yy", sDate.Substring(2, 2))
                         DtStr = Replace(DtStr, "y", sDate.Substring(2, 2).TrimStart("0"c))
 
-                        DtStr = Replace(DtStr, "ee", eet.Substring(0, 2))
+                        DtStr = Replace(DtStr, "ee", EraYear.Substring(0, 2))
 
-                        If eet.Substring(0, 2).TrimStart("0"c) = 1 Then
+                        If EraYear.Substring(0, 2).TrimStart("0"c) = 1 Then
 
                             DtStr = Replace(DtStr, "e", "元")
 
                         Else
-                            DtStr = Replace(DtStr, "e", eet.Substring(0, 2).TrimStart("0"c))
+                            DtStr = Replace(DtStr, "e", EraYear.Substring(0, 2).TrimStart("0"c))
 
                         End If
 
@@ -635,18 +635,18 @@ Public Class BSCPRG
                         DtStr = Replace(DtStr, "www", ChkTxt)
                         DtStr = Replace(DtStr, "ww", ChkTxt.Substring(0, 1))
                         If DtStr.IndexOf("ggg") >= 0 Then
-                            DtStr = Replace(DtStr, "ggg", dtm.ToString("ggg", cEnglish))
+                            DtStr = Replace(DtStr, "ggg", dtm.ToString("ggg", cJapanese))
                         End If
 
                         If DtStr.IndexOf("gg") >= 0 Then
-                            Dim wEra As Integer = JStr.GetEra(dtm)
-                            Dim EraName As String = cEnglish.DateTimeFormat.GetAbbreviatedEraName(wEra)
+                            Dim wEra As Integer = JCalendar.GetEra(dtm)
+                            Dim EraName As String = cJapanese.DateTimeFormat.GetAbbreviatedEraName(wEra)
                             DtStr = Replace(DtStr, "gg", EraName)
 
                         End If
                         If DtStr.IndexOf("g") >= 0 Then
 
-                            Dim wEra As Integer = JStr.GetEra(dtm)
+                            Dim wEra As Integer = JCalendar.GetEra(dtm)
                             Dim EraName As String = dic(wEra)
                             DtStr = Replace(DtStr, "g", EraName)
                         End If
@@ -680,13 +680,13 @@ Public Class BSCPRG
     End Function
     Public Function GetWare(ByVal YMD As String) As String
 
-        Dim cEnglish As New CultureInfo("ja-JP", True)
+        Dim cJapanese As New CultureInfo("ja-JP", True)
         Dim tDate As New DateTime
         Dim WrkYMD As String
-        Dim JStr As New JapaneseCalendar
-        cEnglish.DateTimeFormat.Calendar = JStr
+        Dim JCalendar As New JapaneseCalendar
+        cJapanese.DateTimeFormat.Calendar = JCalendar
         tDate = New DateTime(Val(Mid(YMD, 1, 4)), Val(Mid(YMD, 5, 2)), Val(Mid(YMD, 7, 2)))
-        WrkYMD = tDate.ToString("ggyy", cEnglish)
+        WrkYMD = tDate.ToString("ggyy", cJapanese)
         If Mid(WrkYMD, 1, 2) = "明治" Then
             WrkYMD = ("1M") + WrkYMD
         End If
@@ -736,16 +736,16 @@ Public Class BSCPRG
 
     End Function
     Public Function ChkGen(ByVal RcvGen As String) As Integer
-        Dim cEnglish As New CultureInfo("ja-JP", True)
+        Dim cJapanese As New CultureInfo("ja-JP", True)
         Dim ErrCod As Integer = 0
 
         If RcvGen <> "" Then
             Try
                 ' 和暦に設定
-                cEnglish.DateTimeFormat.Calendar = New JapaneseCalendar()
+                cJapanese.DateTimeFormat.Calendar = New JapaneseCalendar()
 
                 Dim DtStr As String = ChgGen(RcvGen.ToUpper) + ("01/12/31")
-                Date.ParseExact(DtStr, "ggyy/MM/dd", cEnglish)
+                Date.ParseExact(DtStr, "ggyy/MM/dd", cJapanese)
             Catch ex As Exception
 
                 ErrCod = 9
@@ -847,9 +847,9 @@ Public Class BSCPRG
         '**画面入力値の対象項目(上)バイト数取得
         Do While iter.MoveNext() '対象文字をEnumeratorから取得
             If System.Text.Encoding.GetEncoding(932).GetByteCount(iter.Current) > 2 Then
-                Data_Len = CInt(Data_Len) + 2
+                Data_Len = Data_Len + 2
             Else
-                Data_Len = CInt(Data_Len) + LenB(CStr(iter.Current))
+                Data_Len = Data_Len + LenB(CStr(iter.Current))
             End If
         Loop
         If Data_Len > LinfB Then Linfw = 2
@@ -876,7 +876,7 @@ Public Class BSCPRG
         Dim sourceBytes As Byte() = System.Text.Encoding.UTF8.GetBytes(pSourceString)
 
         ' 鍵生成関数で鍵作成
-        gfp(password, aes.KeySize, key, aes.BlockSize, iv)
+        MakeKeyAndIV(password, aes.KeySize, key, aes.BlockSize, iv)
 
         ' 鍵Ｉncv の設定
         aes.Key = key
@@ -918,7 +918,7 @@ Public Class BSCPRG
         aes.KeySize = 256
 
         ' 鍵生成関数で鍵作成
-        gfp(password, aes.KeySize, key, aes.BlockSize, iv)
+        MakeKeyAndIV(password, aes.KeySize, key, aes.BlockSize, iv)
 
         ' 鍵Ｉncv の設定
         aes.Key = key
@@ -958,10 +958,10 @@ Public Class BSCPRG
     '--------------------------------------------------------------------------
     Public Shared _saltString As String = "UExBQ0VIT0xERVJTQUxU"
 
-    Private Sub gfp(ByVal password As String, ByVal keySize As Integer, ByRef key As Byte(), ByVal blockSize As Integer, ByRef iv As Byte())
+    Private Sub MakeKeyAndIV(ByVal password As String, ByVal keySize As Integer, ByRef key As Byte(), ByVal blockSize As Integer, ByRef iv As Byte())
 
         Dim pp As New Random()
-        Dim iteq As Integer = 1000
+        Dim iterations As Integer = 1000
         Dim saltBytes As Byte()
         Dim rgb As Rfc2898DeriveBytes
         Dim pSaltbyte As Byte() = New Byte(64 - 1) {}
@@ -977,7 +977,7 @@ Public Class BSCPRG
         saltBytes = System.Convert.FromBase64String(_saltString)
 
         ' 鍵、初期ベクトルの生成
-        rgb = New Rfc2898DeriveBytes(password, saltBytes, iteq)
+        rgb = New Rfc2898DeriveBytes(password, saltBytes, iterations)
         key = rgb.GetBytes(keySize \ 8)
         iv = rgb.GetBytes(blockSize \ 8)
     End Sub
