@@ -23,40 +23,32 @@ Partial Public Class RyoukinControl
     ''' It returns Nothing when no such label exists.
     ''' </summary>
     Private Function LblBtA(index As Integer) As Label
-        Dim ctrl As Control() = {TabPage1.Controls("LblBtA" & Format(index, "00"))}
-        Return ctrl(0)
+        Return TabPage1.Controls("LblBtA" & Format(index, "00"))
     End Function
     ''' <summary>
     ''' Same lookup on TabPage2. B and D labels live on the second tab, while A and C labels live on
     ''' the first.
     ''' </summary>
     Private Function LblBtB(index As Integer) As Label
-        Dim ctrl As Control() = {TabPage2.Controls("LblBtB" & Format(index, "00"))}
-        Return ctrl(0)
+        Return TabPage2.Controls("LblBtB" & Format(index, "00"))
     End Function
     Private Function LblBtC(index As Integer) As Label
-        Dim ctrl As Control() = {TabPage1.Controls("LblBtC" & Format(index, "00"))}
-        Return ctrl(0)
+        Return TabPage1.Controls("LblBtC" & Format(index, "00"))
     End Function
     Private Function LblBtD(index As Integer) As Label
-        Dim ctrl As Control() = {TabPage2.Controls("LblBtD" & Format(index, "00"))}
-        Return ctrl(0)
+        Return TabPage2.Controls("LblBtD" & Format(index, "00"))
     End Function
     Private Function LblKnA(index As Integer) As Label
-        Dim ctrl As Control() = {TabPage1.Controls("LblKnA" & Format(index, "00"))}
-        Return ctrl(0)
+        Return TabPage1.Controls("LblKnA" & Format(index, "00"))
     End Function
     Private Function LblKnB(index As Integer) As Label
-        Dim ctrl As Control() = {TabPage2.Controls("LblKnB" & Format(index, "00"))}
-        Return ctrl(0)
+        Return TabPage2.Controls("LblKnB" & Format(index, "00"))
     End Function
     Private Function LblSmA(index As Integer) As Label
-        Dim ctrl As Control() = {TabPage1.Controls("LblSmA" & Format(index, "00"))}
-        Return ctrl(0)
+        Return TabPage1.Controls("LblSmA" & Format(index, "00"))
     End Function
     Private Function LblSmB(index As Integer) As Label
-        Dim ctrl As Control() = {TabPage2.Controls("LblSmB" & Format(index, "00"))}
-        Return ctrl(0)
+        Return TabPage2.Controls("LblSmB" & Format(index, "00"))
     End Function
 
     Private _KeyNendo As String
@@ -223,7 +215,7 @@ Partial Public Class RyoukinControl
             End Select
         End Set
     End Property
-    Private Sub LblBtA00_MouseHover(sender As Object, e As EventArgs) Handles LblBtA01.MouseHover, LblBtB01.MouseHover, LblBtA02.MouseHover _
+    Private Sub LblBt_MouseHover(sender As Object, e As EventArgs) Handles LblBtA01.MouseHover, LblBtB01.MouseHover, LblBtA02.MouseHover _
         , LblBtB02.MouseHover, LblBtA03.MouseHover, LblBtB03.MouseHover, LblBtA04.MouseHover, LblBtB04.MouseHover, LblBtA05.MouseHover, LblBtB05.MouseHover _
         , LblBtA06.MouseHover, LblBtB06.MouseHover, LblBtA07.MouseHover, LblBtB07.MouseHover, LblBtA08.MouseHover, LblBtB08.MouseHover _
         , LblBtA09.MouseHover, LblBtB09.MouseHover, LblBtA10.MouseHover, LblBtB10.MouseHover, LblBtA11.MouseHover, LblBtB11.MouseHover _
@@ -336,7 +328,7 @@ Partial Public Class RyoukinControl
         If SW = 0 Then Jiken.Read()
         ' 9 is kept when no slot among 0 to 5 matches ReadCode, so later reads use slot 9.
         _TabNo = 9
-        For i As Integer = 0 To 5
+        For i As Integer = 0 To clsJiken.MaxTab
             ' Slot i matches when its Jiken(i) value followed by its registration code equals
             ' ReadCode. The loop does not stop early, so if several slots match, the last one
             ' wins.
