@@ -125,7 +125,7 @@ Public Class ZalbefenKaisya
 
                     Scn.Open()
 
-                    Using Sdr = Scn.CreateCommand()
+                    Using Scmd = Scn.CreateCommand()
 
                         ' Column 0 is the key. Every selected column is wrapped in IFNULL so
                         ' the CType casts below never meet DBNull: INTEGER and REAL columns
@@ -136,7 +136,7 @@ Public Class ZalbefenKaisya
                         For FldCnt = 1 To CType(BSCSHR.DEFTBL(2, BSCSHR.KKAI), Integer)
                             ' The type is compared in upper case. Any type other than INTEGER
                             ' or REAL, including a blank one, gets the '' default.
-                            Select Case UCase(CType(BSCSHR.DEFITM(BSCSHR.KKAI, FldCnt, 1), String))
+                            Select Case UCase(BSCSHR.DEFITM(BSCSHR.KKAI, FldCnt, 1))
                                 Case "INTEGER", "REAL"
                                     Sql = Sql & ", IFNULL(" & BSCSHR.FILITM(BSCSHR.KKAI, FldCnt) _
                                       & ",  0) AS " & BSCSHR.FILITM(BSCSHR.KKAI, FldCnt)
@@ -150,8 +150,8 @@ Public Class ZalbefenKaisya
                         ' share that key, the loop leaves the values of the last row read.
                         Sql = Sql & " WHERE " & BSCSHR.FILITM(BSCSHR.KKAI, 0) & " = '0000'"
                         Sql = Sql & " ORDER BY " & BSCSHR.FILITM(BSCSHR.KKAI, 0) & " ASC"
-                        Sdr.CommandText = Sql
-                        Using SdrR = Sdr.ExecuteReader()
+                        Scmd.CommandText = Sql
+                        Using SdrR = Scmd.ExecuteReader()
                             ' This is set as soon as the query runs, before any row is read.
                             ' OpnSts 0 with HasSts 9 therefore means the query worked but no
                             ' record matched. Any exception before this line leaves OpnSts at
