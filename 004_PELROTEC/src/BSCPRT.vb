@@ -110,7 +110,7 @@ Public Class BSCPRT
             '       プリンタの情報をセットする
             '--------------------------------------------------------------------
             If PrtAri = True Then
-                PrtDlg.PrinterSettings.PrinterName = PrinterName.ToString
+                PrtDlg.PrinterSettings.PrinterName = PrinterName
                 '-----------------------
                 '   用紙の設定
                 '-----------------------

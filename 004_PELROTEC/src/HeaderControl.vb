@@ -319,8 +319,7 @@ Public Class HeaderControl
 
     Private Sub TitleImg_Click(sender As Object, e As EventArgs) Handles TitleImg.Click
         Dim msgTitle As String = "福太郎"
-        ' 64 is the Information icon style.
-        Dim msgStyle As MsgBoxStyle = 64
+        Dim msgStyle As MsgBoxStyle = MsgBoxStyle.Information
         Dim msgPrompt As String = "福太郎NEO Version 6.0.5"
         msgPrompt += vbCrLf
         msgPrompt += vbCrLf & "© 2023 Sample Works, Ltd."
