@@ -27,14 +27,14 @@ Partial Public Class BSCACCF
         Erase SetDat
         Erase DspDat
         Erase WrkDat
-        ' Sizes fix one key field and two data fields. The loops 0 To 0 and 0 To 1 elsewhere in
-        ' the form must match these bounds.
-        ReDim SetKey(0)
-        ReDim SetDat(1)
-        ReDim DspKey(0, 9)
-        ReDim DspDat(1, 9)
-        ReDim WrkKey(0)
-        ReDim WrkDat(1)
+        ' Sizes fix one key field and two data fields, the bounds MAXKEY and MAXDAT that the
+        ' loops over them elsewhere in the form also use.
+        ReDim SetKey(MAXKEY)
+        ReDim SetDat(MAXDAT)
+        ReDim DspKey(MAXKEY, 9)
+        ReDim DspDat(MAXDAT, 9)
+        ReDim WrkKey(MAXKEY)
+        ReDim WrkDat(MAXDAT)
         '
         With SetKey(0)
             ' Set01 and Set06 feed the key-press check as FncTyp and FncSbt. Set08 is the display
@@ -102,7 +102,7 @@ Partial Public Class BSCACCF
         '//* KEY MOD
         '
         Dim i As Integer
-        For i = 0 To 0
+        For i = 0 To MAXKEY
 
             ' TabIndex numbers run in order: key, data, TxtPre, function keys, TxtNxt, TxtKak.
             TxtKey(i).TabIndex = j
@@ -115,7 +115,7 @@ Partial Public Class BSCACCF
 
         '//* DAT MOD
         '
-        For i = 0 To 1
+        For i = 0 To MAXDAT
 
             TxtDat(i).TabIndex = j
             j = j + 1
@@ -157,7 +157,7 @@ Partial Public Class BSCACCF
         '
         Dim i As Integer
         '
-        For i = 0 To 1
+        For i = 0 To MAXDAT
 
             WrkDat(i) = ""
             TxtDat(i).Text = ""
@@ -181,7 +181,7 @@ Partial Public Class BSCACCF
             '
             '//* CLEAR KEY DATA
             '
-            For i = 0 To 0
+            For i = 0 To MAXKEY
                 '
                 WrkKey(i) = ""
                 TxtKey(i).Text = ""

@@ -92,7 +92,7 @@ Partial Public Class BSCACCF
     Private Function CHK_PUT() As Integer
         CSR_CTL = 2
 
-        For IDX As Integer = 0 To 0
+        For IDX As Integer = 0 To MAXKEY
             FcsNam = "Key"
             FcsInd = IDX
             TxtSetSub(FcsNam, FcsInd, 0)
@@ -104,7 +104,7 @@ Partial Public Class BSCACCF
                 TxtSetSub(FcsNam, FcsInd, 1)
             End If
         Next
-        For IDX As Integer = 0 To 1
+        For IDX As Integer = 0 To MAXDAT
             FcsNam = "Dat"
             FcsInd = IDX
             TxtSetSub(FcsNam, FcsInd, 0)
@@ -189,10 +189,10 @@ Partial Public Class BSCACCF
         End Try
 
         ' These steps also run after a database error, so the screen still opens with empty data.
-        For KEYIDX = 0 To 0
+        For KEYIDX = 0 To MAXKEY
             TxtKey(KEYIDX).Enabled = False
         Next
-        For DATIDX = 0 To 1
+        For DATIDX = 0 To MAXDAT
             TxtSetSub("Dat", DATIDX, 1)
             TxtDat(DATIDX).Enabled = True
         Next
