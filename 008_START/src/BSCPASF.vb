@@ -4,8 +4,8 @@ Public Class BSCPASF
     Const MAXDAT As Integer = 1
     '
     Dim SetDat() As BSCSHR.SetDef
-    Dim DspDat(,) As String = New String(1, 9) {}
-    Dim WrkDat() As Object = New Object(1) {}
+    Dim DspDat(,) As String = New String(MAXDAT, 9) {}
+    Dim WrkDat() As Object = New Object(MAXDAT) {}
     '
     Dim FcsInd As Integer
     Dim FcsNam As String
@@ -467,7 +467,7 @@ Public Class BSCPASF
         '
         CSR_CTL = 2
         '
-        For i = 0 To 1
+        For i = 0 To MAXDAT
             FcsNam = "Dat"
             FcsInd = i
             '
