@@ -604,10 +604,7 @@ Public Class WELDETIAF
 #End Region
 #Region "観覧者によるアクセス"
 
-    ''' <summary>
-    ''' This handles DoubleClick, even though the method is named for Click.
-    ''' </summary>
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.DoubleClick
+    Private Sub PictureBox1_DoubleClick(sender As Object, e As EventArgs) Handles PictureBox1.DoubleClick
         '' 観覧者からのアクセスでは URL へ飛ばす
         Process.Start("http://www.vendor.example/")
 
