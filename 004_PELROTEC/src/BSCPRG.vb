@@ -193,8 +193,8 @@ Public Class BSCPRG
                     If Val(SyrTxt) <> 0 Then
                         Dim apstr As String = String.Format("{0:00}", Math.Truncate(Single.Parse(SyrTxt)))
                         Dim TMPWRK As Integer = Single.Parse(SyrTxt) * 100
-                        Dim CHILIKI As Integer = Math.Truncate(Single.Parse(SyrTxt)) * 100
-                        Dim TMIWRK As Integer = TMPWRK - CHILIKI
+                        Dim INTWRK As Integer = Math.Truncate(Single.Parse(SyrTxt)) * 100
+                        Dim TMIWRK As Integer = TMPWRK - INTWRK
                         Dim bpstr As String = String.Format("{0:00}", TMIWRK)
                         RslStr = apstr & SndTps & bpstr
                     Else
@@ -310,8 +310,8 @@ Public Class BSCPRG
 
                 Dim apstr As String = String.Format("{0:00}", Math.Truncate(Single.Parse(SyrTxt)))
                 Dim TMPWRK As Integer = Single.Parse(SyrTxt) * 100
-                Dim CHILIKI As Integer = Math.Truncate(Single.Parse(SyrTxt)) * 100
-                Dim TMIWRK As Integer = TMPWRK - CHILIKI
+                Dim INTWRK As Integer = Math.Truncate(Single.Parse(SyrTxt)) * 100
+                Dim TMIWRK As Integer = TMPWRK - INTWRK
 
                 Dim bpstr As String = String.Format("{0:00}", TMIWRK)
 
@@ -931,9 +931,9 @@ Public Class BSCPRG
         Dim retBytes As Byte() = System.Convert.FromBase64String(pSourceString)
         Dim ms As New MemoryStream(retBytes)
         ' 復号オブジェクトの設定
-        Dim encryptor As ICryptoTransform = aes.CreateDecryptor()
+        Dim decryptor As ICryptoTransform = aes.CreateDecryptor()
         ' 復号
-        Dim cs As New CryptoStream(ms, encryptor, CryptoStreamMode.Read)
+        Dim cs As New CryptoStream(ms, decryptor, CryptoStreamMode.Read)
         Dim srDecrypto As New StreamReader(cs, System.Text.Encoding.UTF8)
         Dim sourceString As String = srDecrypto.ReadToEnd.Replace("" & Chr(0) & "", "")
         srDecrypto.Close()

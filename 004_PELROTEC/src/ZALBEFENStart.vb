@@ -261,7 +261,6 @@ PG_START_EXIT:
         ' Reads TBL000.CSV (column 1 is the table name, column 2 its definition file), then each
         ' definition file into DEFITM and FILITM. The first problem returns 3 with DlgTTL and
         ' DlgMSG set.
-        Dim MBkc As Integer = 9
         Dim FLNAME As String
         Dim iii As Integer, jjj As Integer
 
