@@ -235,9 +235,9 @@ Public Class BSCPREF
             Case Chr(System.Windows.Forms.Keys.Tab)
                 Call Focus_Set(TxtCsr)
             Case Else
-                Dim KeyPua As String
-                KeyPua = e.KeyChar
-                Call TxtObj.ChkKpsSub(CType(Me.ActiveControl, System.Windows.Forms.TextBox), 7, 0, KeyPua, e)
+                Dim KeyChr As String
+                KeyChr = e.KeyChar
+                Call TxtObj.ChkKpsSub(CType(Me.ActiveControl, System.Windows.Forms.TextBox), 7, 0, KeyChr, e)
         End Select
 
     End Sub
