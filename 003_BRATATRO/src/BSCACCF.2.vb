@@ -250,8 +250,8 @@ Partial Public Class BSCACCF
                     e.Handled = True
                     Exit Sub
                 End If
-                Dim InpCRC As String
-                InpCRC = CChar(e.KeyChar)
+                Dim InpChr As String
+                InpChr = e.KeyChar
                 Dim FncTyp As Integer
                 Dim FncSbt As Integer
                 '
@@ -273,7 +273,7 @@ Partial Public Class BSCACCF
                 End Select
                 '
                 'check KEYPRESS
-                Call PELROTEC.ZALBEFENStart.TxtObj.ChkKpsSub(CType(ActiveControl, System.Windows.Forms.TextBox), FncTyp, FncSbt, InpCRC, e)
+                Call PELROTEC.ZALBEFENStart.TxtObj.ChkKpsSub(CType(ActiveControl, System.Windows.Forms.TextBox), FncTyp, FncSbt, InpChr, e)
                 '
             End If
             '
