@@ -114,13 +114,13 @@ Public Class BSCPRT
                 '-----------------------
                 '   用紙の設定
                 '-----------------------
-                Dim sRawKind As PaperSource = New PaperSource
+                Dim sPaperSource As PaperSource = New PaperSource
                 ' An empty or unreadable INI value throws here, and the empty Catch skips every
                 ' setting after it. The order of these reads therefore decides what is still
                 ' applied.
-                sRawKind.RawKind = CType(ReadIniFile(appSettings.PrtPath & IniFile, "Printer", "Source_Kind"), Integer)   'PaperKind
-                sRawKind.SourceName = ReadIniFile(appSettings.PrtPath & IniFile, "Printer", "Source_Name")                'PaperKindName
-                PrtDlg.PrinterSettings.DefaultPageSettings.PaperSource = sRawKind
+                sPaperSource.RawKind = CType(ReadIniFile(appSettings.PrtPath & IniFile, "Printer", "Source_Kind"), Integer)   'PaperKind
+                sPaperSource.SourceName = ReadIniFile(appSettings.PrtPath & IniFile, "Printer", "Source_Name")                'PaperKindName
+                PrtDlg.PrinterSettings.DefaultPageSettings.PaperSource = sPaperSource
 
                 Dim sPaperSize As PaperSize = New PaperSize
                 sPaperSize.RawKind = CType(ReadIniFile(appSettings.PrtPath & IniFile, "Printer", "Size_Kind"), Integer)     'PaperSizeKind
@@ -145,11 +145,11 @@ Public Class BSCPRT
                 '-----------------------
                 '   解像度の読み込み
                 '-----------------------
-                Dim RoKind As PrinterResolution = New PrinterResolution
-                RoKind.Kind = CType(ReadIniFile(appSettings.PrtPath & IniFile, "Printer", "Resolu_Kind"), PrinterResolutionKind) 'ResoluKind
-                RoKind.X = CType(ReadIniFile(appSettings.PrtPath & IniFile, "Printer", "Resolu_X"), Integer)           'Resolution x
-                RoKind.Y = CType(ReadIniFile(appSettings.PrtPath & IniFile, "Printer", "Resolu_Y"), Integer)           'Resolution y
-                PrtDlg.PrinterSettings.DefaultPageSettings.PrinterResolution = RoKind
+                Dim sResolution As PrinterResolution = New PrinterResolution
+                sResolution.Kind = CType(ReadIniFile(appSettings.PrtPath & IniFile, "Printer", "Resolu_Kind"), PrinterResolutionKind) 'ResoluKind
+                sResolution.X = CType(ReadIniFile(appSettings.PrtPath & IniFile, "Printer", "Resolu_X"), Integer)           'Resolution x
+                sResolution.Y = CType(ReadIniFile(appSettings.PrtPath & IniFile, "Printer", "Resolu_Y"), Integer)           'Resolution y
+                PrtDlg.PrinterSettings.DefaultPageSettings.PrinterResolution = sResolution
 
                 '-----------------------
                 ' Its value, true for color printing, false for monochrome.
