@@ -177,8 +177,8 @@ Partial Public Class TOTKKAIF
         BSCSHR.ADOSTR(9) = WrkDat(9)
         BSCSHR.ADOFLG(10) = 1
         BSCSHR.ADOSTR(10) = WrkDat(10)
-        BSCSHR.ADOFLG(MAXFKY) = 1
-        BSCSHR.ADOSTR(MAXFKY) = WrkDat(MAXFKY)
+        BSCSHR.ADOFLG(11) = 1
+        BSCSHR.ADOSTR(11) = WrkDat(11)
         BSCSHR.ADOFLG(12) = 1
         BSCSHR.ADOSTR(12) = WrkDat(12)
         BSCSHR.ADOFLG(13) = 1
@@ -275,7 +275,7 @@ Partial Public Class TOTKKAIF
     Private Sub Connect_CmbEvent()
 
         ' 0 to 8 covers the nine combos that DAT_GET fills.
-        For I As Integer = 0 To 8
+        For I As Integer = 0 To MAXCMB
             AddHandler CmbDat(I).Enter, AddressOf CmbDat_Enter
             AddHandler CmbDat(I).Leave, AddressOf CmbDat_Leave
             AddHandler CmbDat(I).SelectedIndexChanged, AddressOf CmbDat_SelectedIndexChanged
