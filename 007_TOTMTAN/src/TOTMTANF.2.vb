@@ -459,17 +459,15 @@ Partial Public Class TOTMTANF
         TnkKbn(9) = "0" : TnkCd(9) = "10"
         TnkNam(10) = "基本三角点等現地踏査"
         TnkKbn(10) = "0" : TnkCd(10) = "11"
-        ' MAXFKY (11) is used here as an item index. Changing the function key count would move
-        ' this entry and the start of the land list.
-        TnkNam(MAXFKY) = "受託内容･申請者本人確認"
-        TnkKbn(MAXFKY) = "0" : TnkCd(MAXFKY) = "12"
+        TnkNam(11) = "受託内容･申請者本人確認"
+        TnkKbn(11) = "0" : TnkCd(11) = "12"
 
         Dim sIdx As Integer = 0
 
         ' The item list depends on the selector value held in WrkKey(0) when this runs. The SW
         ' reset further down comes after this read, so it does not change which list is built.
         If Val(WrkKey(0)) = 0 Then
-            sIdx = MAXFKY
+            sIdx = 11
             ' The land list starts at index 12 and fills exactly 12 to 29 (18 items), which is
             ' MAXDAT. One more item here would run past the arrays.
             sIdx += 1
