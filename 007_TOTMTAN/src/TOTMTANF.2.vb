@@ -286,8 +286,8 @@ Partial Public Class TOTMTANF
         WrkDat = Nothing
 
         ' SetKey holds one element and SetDat holds 30 (0 to MAXDAT).
-        ReDim SetKey(0)
-        ReDim WrkKey(0)
+        ReDim SetKey(MAXKEY)
+        ReDim WrkKey(MAXKEY)
         ReDim SetDat(MAXDAT)
         ReDim WrkDat(MAXDAT)
 
@@ -295,7 +295,7 @@ Partial Public Class TOTMTANF
         '----------------------------------------------------------------------------
         '　入力条件設定  
         '----------------------------------------------------------------------------
-        For idx = 0 To 0
+        For idx = 0 To MAXKEY
             With SetKey(idx)
                 If idx = 0 Then
                     .Set01 = 1 : .Set02 = 1 : .Set03 = 0 : .Set04 = 1
@@ -371,7 +371,7 @@ Partial Public Class TOTMTANF
         '　  テキスト名
         '----------------------------------------------------------------------------
         W_TabIdx = 0
-        For idx = 0 To 0
+        For idx = 0 To MAXKEY
             TxtKey(idx).TabIndex = W_TabIdx
             W_TabIdx = W_TabIdx + 1
             TxtKey(idx).TabStop = False
@@ -521,7 +521,7 @@ Partial Public Class TOTMTANF
         ' SW 0 also resets the selector to 0 and re-enables it, while SW 1 keeps the current
         ' selector.
         If SW <= 0 Then
-            For idx = 0 To 0
+            For idx = 0 To MAXKEY
                 WrkKey(idx) = 0
                 TxtKey(idx).Text = "0"
                 TxtKey(idx).Enabled = True

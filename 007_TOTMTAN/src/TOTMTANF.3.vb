@@ -413,7 +413,7 @@ Partial Public Class TOTMTANF
     Private Function CHK_PUT() As Integer
         CSR_CTL = 2
 
-        For I As Integer = 0 To 0 'キー部
+        For I As Integer = 0 To MAXKEY 'キー部
             FcsNam = "Key"
             FcsInd = I
             ' The text is rewritten from the work buffer before it is checked, so this pass
@@ -496,7 +496,7 @@ Partial Public Class TOTMTANF
         End Using
 
         '入力欄写し
-        For J As Integer = 0 To 0
+        For J As Integer = 0 To MAXKEY
             TxtSetSub("Key", J, 1)
         Next
         '入力欄写し
