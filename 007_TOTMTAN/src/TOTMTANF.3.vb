@@ -256,13 +256,12 @@ Partial Public Class TOTMTANF
     End Sub
 
     Private Sub CmbDat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' This local FcsInd hides the form field of the same name.
-        Dim FcsInd As Integer = Val(Replace(sender.name, "CmbDat", ""))
+        Dim CmbInd As Integer = Val(Replace(sender.name, "CmbDat", ""))
         ' Runs only while the combo itself has focus. Setting SelectedValue from DatSetFnc while a
         ' key field is focused therefore does not reload the data.
         If FcsNam = "Cmb" Then
-            If FcsInd = 0 Then
-                WrkKey(0) = CmbDat(FcsInd).SelectedValue
+            If CmbInd = 0 Then
+                WrkKey(0) = CmbDat(CmbInd).SelectedValue
                 TxtKey(0).Text = WrkKey(0)
             End If
             DAT_GET()
@@ -272,14 +271,14 @@ Partial Public Class TOTMTANF
 
     Private Sub CmdFky_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Entering key 0 sets a forward move, and any other key keeps focus where it is.
-        Dim FcsInd As Integer = Val(Replace(sender.name, "CmdFky", ""))
+        Dim FkyInd As Integer = Val(Replace(sender.name, "CmdFky", ""))
         '前後指示
-        If FcsInd <> 0 Then
+        If FkyInd <> 0 Then
             CSR_CTL = 0
         Else
             CSR_CTL = 2
         End If
-        If FcsInd = 0 Then
+        If FkyInd = 0 Then
             LblMsg(0).Text = "デ－タを確認後､ファンクションキ－の選択を行って下さい｡"
             FNC_SET()
         End If
@@ -445,7 +444,7 @@ Partial Public Class TOTMTANF
 
     Private Sub DAT_GET()
         Dim SqlCmd As String = ""
-        Dim wRKzND As Integer
+        Dim WrkTnk As Integer
 
         ' Clears the fields before loading, so slots with no matching row keep the cleared value.
         Call CLR_SUB(1)
@@ -481,10 +480,10 @@ Partial Public Class TOTMTANF
                                 ' key, so for category 0 a row keyed "2" sorts after a row keyed
                                 ' "0" and overwrites that slot.
                                 If TnkKbn(J) = reader(BSCSHR.FILITM(BSCSHR.MTNK, 1)) And TnkCd(J) = reader(BSCSHR.FILITM(BSCSHR.MTNK, 2)) Then
-                                    wRKzND = 0
+                                    WrkTnk = 0
                                     ' A value column that does not parse as an integer loads as 0.
-                                    Integer.TryParse(reader(BSCSHR.FILITM(BSCSHR.MTNK, 4)), wRKzND)
-                                    WrkDat(J) = wRKzND
+                                    Integer.TryParse(reader(BSCSHR.FILITM(BSCSHR.MTNK, 4)), WrkTnk)
+                                    WrkDat(J) = WrkTnk
                                     Exit For
                                 End If
                             Next
