@@ -571,7 +571,7 @@ Partial Public Class BillingCsvExporter
                                     '項目数分セット
                                     For index = 0 To w_Num
 
-                                        mName = myReader.GetName(CInt(index))
+                                        mName = myReader.GetName(index)
                                         ' CSV quoting doubles embedded quotes. For example, a"b
                                         ' becomes "a""b".
                                         mName = """" & mName.Replace("""", """""") & """"
@@ -658,15 +658,15 @@ Partial Public Class BillingCsvExporter
 
                                                     For index = 0 To w_Num
 
-                                                        mName = myReader(myReader.GetName(CInt(index))).ToString
-                                                        w_fldName = myReader.GetName(CInt(index))
+                                                        mName = myReader(myReader.GetName(index)).ToString
+                                                        w_fldName = myReader.GetName(index)
                                                         ' The single names row is repeated for each
                                                         ' requester, with 依頼者No replaced by the 0-based
                                                         ' requester index.
                                                         If w_fldName = "依頼者No" Then
                                                             mName = w_idt.ToString
 
-                                                        ElseIf myReader.GetFieldType(CInt(index)).Name = "String" Then
+                                                        ElseIf myReader.GetFieldType(index).Name = "String" Then
                                                             mName = """" & mName.Replace("""", """""") & """"
                                                         Else
                                                             mName = mName.Replace("""", """""")

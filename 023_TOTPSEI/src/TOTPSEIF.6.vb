@@ -452,8 +452,8 @@ Partial Public Class TOTPSEIF
         Dim WrkTyp As Boolean
         Dim UpDwnFlg As Boolean
 
-        WrkTyp = CBool(Val(DataValues(2)) = 1)
-        UpDwnFlg = CBool(Val(DataValues(2)) = 3)
+        WrkTyp = Val(DataValues(2)) = 1
+        UpDwnFlg = Val(DataValues(2)) = 3
 
         GridView1.Enabled = Not (WrkTyp)
         If GridView1.Enabled = True Then
@@ -470,7 +470,7 @@ Partial Public Class TOTPSEIF
         ChkBox02.Enabled = Not (UpDwnFlg)
         ChkBox03.Enabled = Not (WrkTyp)
 
-        LblAlert.Visible = CBool(WrkTyp)
+        LblAlert.Visible = WrkTyp
 
     End Sub
 
