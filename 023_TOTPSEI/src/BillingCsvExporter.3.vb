@@ -552,7 +552,7 @@ Partial Public Class BillingCsvExporter
                                 Dim w_fldName As String
                                 Dim JDate As Long
                                 Dim BDate As Long
-                                Dim nibun As Long
+                                Dim fldIdx As Long
 
                                 Dim SEIKYU As BillingLine()
 
@@ -683,15 +683,15 @@ Partial Public Class BillingCsvExporter
 
                                                     strOut = ""
 
-                                                    For nibun = 0 To w_Num
-                                                        mName = myReader(myReader.GetName(CInt(nibun))).ToString
-                                                        If myReader.GetFieldType(CInt(nibun)).Name = "String" Then
+                                                    For fldIdx = 0 To w_Num
+                                                        mName = myReader(myReader.GetName(CInt(fldIdx))).ToString
+                                                        If myReader.GetFieldType(CInt(fldIdx)).Name = "String" Then
                                                             mName = """" & mName.Replace("""", """""") & """"
                                                         Else
                                                             mName = mName.Replace("""", """""")
                                                         End If
                                                         strOut = strOut & mName & ","
-                                                    Next nibun
+                                                    Next fldIdx
 
                                                     '請求書 タイトル
                                                     strOut = strOut & BSCSHR.PrtKbn1 & ","                   ' 印刷種類
@@ -845,11 +845,11 @@ Partial Public Class BillingCsvExporter
                                                 ' line.
                                                 If (JDate <> 0 Or BDate <> 0) Then
 
-                                                    For nibun = 0 To w_Num
+                                                    For fldIdx = 0 To w_Num
 
-                                                        mName = myReader(myReader.GetName(CInt(nibun))).ToString
+                                                        mName = myReader(myReader.GetName(CInt(fldIdx))).ToString
                                                         If MainLpCnt = 7 Then
-                                                            w_fldName = myReader.GetName(CInt(nibun))
+                                                            w_fldName = myReader.GetName(CInt(fldIdx))
                                                             If w_fldName = "受託番号" Then
                                                                 If BDate = 0 Then
                                                                     If JDate <> 0 Then
@@ -874,30 +874,30 @@ Partial Public Class BillingCsvExporter
                                                             End If
                                                         End If
 
-                                                        If myReader.GetFieldType(CInt(nibun)).Name = "String" Then
+                                                        If myReader.GetFieldType(CInt(fldIdx)).Name = "String" Then
                                                             mName = """" & mName.Replace("""", """""") & """"
                                                         Else
                                                             mName = mName.Replace("""", """""")
                                                         End If
 
                                                         strOut = strOut & mName & ","
-                                                    Next nibun
+                                                    Next fldIdx
                                                     strOut = Microsoft.VisualBasic.Left(strOut, Len(strOut) - 1)
                                                     PrintLine(FileNum, strOut)
                                                 End If
                                             Case Else
 
 
-                                                For nibun = 0 To w_Num
+                                                For fldIdx = 0 To w_Num
 
-                                                    mName = myReader(myReader.GetName(CInt(nibun))).ToString
-                                                    If myReader.GetFieldType(CInt(nibun)).Name = "String" Then
+                                                    mName = myReader(myReader.GetName(CInt(fldIdx))).ToString
+                                                    If myReader.GetFieldType(CInt(fldIdx)).Name = "String" Then
                                                         mName = """" & mName.Replace("""", """""") & """"
                                                     Else
                                                         mName = mName.Replace("""", """""")
                                                     End If
                                                     strOut = strOut & mName & ","
-                                                Next nibun
+                                                Next fldIdx
                                                 strOut = Microsoft.VisualBasic.Left(strOut, Len(strOut) - 1)
                                                 PrintLine(FileNum, strOut)
 
