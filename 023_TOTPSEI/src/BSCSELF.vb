@@ -88,9 +88,9 @@ Public Partial Class BSCSELF
                             ElseIf PrtKbn1 = 1 And i = PrtBusu And PrtKbn6 = 1 Then
                                 BillingCsvExporter.ExportReportCsv(1, LblDsp(2))
                             End If
-                            Dim Pflf As New IXRELIA.BSCPREF
-                            Pflf.ShowDialog(Me)
-                            Pflf.Dispose()
+                            Dim PREF As New IXRELIA.BSCPREF
+                            PREF.ShowDialog(Me)
+                            PREF.Dispose()
                         Next i
                     Else
                         Dim wPrtBusu As Long

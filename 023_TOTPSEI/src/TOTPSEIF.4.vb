@@ -414,7 +414,7 @@ Partial Public Class TOTPSEIF
     Private Sub CmbDat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles PrintTypeComboBox.SelectedIndexChanged
 
 
-        Dim Tok As Object = Mid(sender.name, 4, 3)
+        Dim Nam As Object = Mid(sender.name, 4, 3)
         Dim Index As Integer
         ' Mid from position 7 of "CmbDat00" gives "00", which is index 0.
         Index = Val(Mid(sender.name, 7))

@@ -141,8 +141,7 @@ Partial Public Class TOTPSEIF
         Dim SQL As String = ""
 
         Dim WrkKBN As String
-        Dim xSyu As String
-        Dim xXXX As List(Of String)
+        Dim WrkSyu As String
 
         Dim i As Integer
         Dim j As Integer = 0
@@ -150,8 +149,7 @@ Partial Public Class TOTPSEIF
 
         ' ﾊﾟﾗ情報取得
         WrkKBN = DataValues(0)
-        xSyu = Key
-        xXXX = New List(Of String)
+        WrkSyu = Key
 
         CLR_SUB(1)
 
@@ -178,7 +176,7 @@ Partial Public Class TOTPSEIF
 
                     cm.CommandText = SQL
                     cm.Parameters.AddWithValue("@Kbn", If(WrkKBN, ""))
-                    cm.Parameters.AddWithValue("@Syu", If(xSyu, ""))
+                    cm.Parameters.AddWithValue("@Syu", If(WrkSyu, ""))
 
                     Using RR = cm.ExecuteReader
 
@@ -224,7 +222,7 @@ Partial Public Class TOTPSEIF
 
                     cm.CommandText = SQL
                     cm.Parameters.AddWithValue("@Kbn", If(WrkKBN, ""))
-                    cm.Parameters.AddWithValue("@Syu", If(xSyu, ""))
+                    cm.Parameters.AddWithValue("@Syu", If(WrkSyu, ""))
 
                     Using RR = cm.ExecuteReader
 
@@ -281,7 +279,7 @@ Partial Public Class TOTPSEIF
 
                         cm.CommandText = SQL
                         cm.Parameters.AddWithValue("@Kbn", If(WrkKBN, ""))
-                        cm.Parameters.AddWithValue("@Syu", If(xSyu, ""))
+                        cm.Parameters.AddWithValue("@Syu", If(WrkSyu, ""))
 
                         Using RR = cm.ExecuteReader
 
