@@ -641,9 +641,7 @@ Public Class TOTPPRTF
             ' the first pass (i = 0) provides.
             TxtSetSub("Dat", i, 1)
 
-            '※修正依頼書№194修正-----start
             CmbDat(0).SelectedValue = Format(Integer.Parse(TxtDat(0).Text), "0")
-            '※修正依頼書№194修正-----end
 
         Next
 
