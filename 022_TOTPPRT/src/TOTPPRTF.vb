@@ -54,10 +54,10 @@ Public Class TOTPPRTF
             ' without a numeric tail would throw.
             If TypeOf CurControl Is TextBox _
                     And Len(CurControl.Name) > 6 Then
-                Dim CMBTXT = DirectCast(CurControl, TextBox)
-                AddHandler CMBTXT.Enter, AddressOf CtrlEnterEvent
-                AddHandler CMBTXT.MouseDown, AddressOf CtrlTextMouseDownEvent
-                AddHandler CMBTXT.Leave, AddressOf CtrlTextLeaveEvent
+                Dim txt = DirectCast(CurControl, TextBox)
+                AddHandler txt.Enter, AddressOf CtrlEnterEvent
+                AddHandler txt.MouseDown, AddressOf CtrlTextMouseDownEvent
+                AddHandler txt.Leave, AddressOf CtrlTextLeaveEvent
             End If
         Next
 
@@ -69,14 +69,14 @@ Public Class TOTPPRTF
     ''' </summary>
     Private Function GetAllControls(ByVal top As Control) As Control()
         Try
-            Dim sw As New ArrayList
+            Dim al As New ArrayList
             Dim ctl As Control
 
             For Each ctl In top.Controls
-                sw.Add(ctl)
-                sw.AddRange(GetAllControls(ctl))
+                al.Add(ctl)
+                al.AddRange(GetAllControls(ctl))
             Next ctl
-            Return DirectCast(sw.ToArray(GetType(Control)), Control())
+            Return DirectCast(al.ToArray(GetType(Control)), Control())
         Catch ex As Exception
             Throw ex
         End Try
@@ -85,7 +85,7 @@ Public Class TOTPPRTF
     Private Sub CtrlEnterEvent(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If (TypeOf sender Is TextBox) Then
-            Dim CMBTXT = DirectCast(sender, TextBox)
+            Dim txt = DirectCast(sender, TextBox)
 
             ' フィ－ルド名とインデックス№をｾｯﾄする
             FcsNam = sender.name.ToString.Substring(3, 3)
@@ -101,7 +101,7 @@ Public Class TOTPPRTF
 
             DirectCast(sender, TextBox).SelectAll()
 
-            CMBTXT.Tag = True
+            txt.Tag = True
 
             ' ﾌｧﾝｸｼｮﾝｷｰの設定
             FNC_SET()
@@ -110,14 +110,14 @@ Public Class TOTPPRTF
     End Sub
 
     Private Sub CtrlTextMouseDownEvent(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Dim CMBTXT As TextBox
+        Dim txt As TextBox
         If (TypeOf sender Is TextBox) Then
-            CMBTXT = DirectCast(sender, TextBox)
+            txt = DirectCast(sender, TextBox)
             ' Tag is set on Enter. The first mouse click after entering re-selects all text
             ' instead of dropping the selection at the caret.
-            If CMBTXT.Tag Then
+            If txt.Tag Then
                 DirectCast(sender, TextBox).SelectAll()
-                CMBTXT.Tag = False
+                txt.Tag = False
             End If
         End If
     End Sub
@@ -1029,12 +1029,12 @@ Public Class TOTPPRTF
                 Select Case FInd
 
                     Case 0
-                        Dim GENGO As Integer
+                        Dim PrtTyp As Integer
                         ' TxtDat(0) must hold a digit, or Integer.Parse throws.
-                        GENGO = Integer.Parse(TxtDat(0).Text)
+                        PrtTyp = Integer.Parse(TxtDat(0).Text)
 
                         ' Print type 3 (年間集計表) uses A4 portrait. All other types use A4 landscape.
-                        If GENGO = 3 Then
+                        If PrtTyp = 3 Then
                             LblSyr.Text = "A4縦"
                         Else
                             LblSyr.Text = "A4横"
