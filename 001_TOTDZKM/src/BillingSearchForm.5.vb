@@ -36,9 +36,9 @@ Partial Public Class BillingSearchForm
         WK_SQL = CreateSQL_GRD()
 
         Try
-            Using base_ As New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString())
-                base_.Open()
-                Using cmd1 As SQLiteCommand = base_.CreateCommand
+            Using con As New SQLiteConnection(PELROTEC.ZALBEFENStart.GetConnectionString())
+                con.Open()
+                Using cmd1 As SQLiteCommand = con.CreateCommand
                     cmd1.CommandText = WK_SQL
 
                     Using reader As SQLiteDataReader = cmd1.ExecuteReader
