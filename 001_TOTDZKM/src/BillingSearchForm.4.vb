@@ -302,23 +302,23 @@ Partial Public Class BillingSearchForm
 
                                 Case 15 To 18
                                     'ダイアログの準備
-                                    Dim sFileName As String = ""
+                                    Dim SelCd As String = ""
 
                                     Select Case _focusIndex
                                         Case 15 To 16
                                             Dim f As New BSCINQ1F(PELROTEC.BSCSHR.MITD, 0, 0, "", "")
                                             f.ShowDialog()
-                                            sFileName = Trim(f.SelCD)
+                                            SelCd = Trim(f.SelCD)
 
                                         Case 17 To 18
                                             Dim f As New BSCINQ1F(PELROTEC.BSCSHR.MTNT, 0, 0, "", "")
                                             f.ShowDialog()
-                                            sFileName = Trim(f.SelCD)
+                                            SelCd = Trim(f.SelCD)
                                     End Select
 
                                     ' An all-blank code after Trim counts as cancelled.
-                                    If (sFileName <> "") Then
-                                        _workData(_focusIndex) = sFileName
+                                    If (SelCd <> "") Then
+                                        _workData(_focusIndex) = SelCd
                                         TxtDat(_focusIndex).Text = _workData(_focusIndex)
                                         CSR_NEXT()
                                     Else
