@@ -21,12 +21,12 @@ Partial Public Class DataEntryForm
         ' later replaces these with new arrays of the same sizes.
         DatValues = New Object(9) {}
         DtAValues = New Object(9) {}
-        _amountCol3 = New Object(9) {}
+        DtBValues = New Object(9) {}
         DtCValues = New Object(9) {}
         DtDValues = New Object(3) {}
         DtEValues = New Object(9) {}
         DtFValues = New Object(9) {}
-        _altAmountCol3 = New Object(9) {}
+        DtGValues = New Object(9) {}
         DtHValues = New Object(9) {}
         ' While GridBarSw is False, VBar_VisibleChanged leaves the parent width alone.
         GridBarSw = False
@@ -339,7 +339,7 @@ Partial Public Class DataEntryForm
         SetDtA = Nothing
         DtAValues = Nothing
         SetDtB = Nothing
-        _amountCol3 = Nothing
+        DtBValues = Nothing
         SetDtC = Nothing
         DtCValues = Nothing
         SetDtD = Nothing
@@ -349,7 +349,7 @@ Partial Public Class DataEntryForm
         SetDtF = Nothing
         DtFValues = Nothing
         SetDtG = Nothing
-        _altAmountCol3 = Nothing
+        DtGValues = Nothing
         SetDtH = Nothing
         DtHValues = Nothing
     End Sub
@@ -366,7 +366,7 @@ Partial Public Class DataEntryForm
         SetDtA = Nothing
         DtAValues = Nothing
         SetDtB = Nothing
-        _amountCol3 = Nothing
+        DtBValues = Nothing
         SetDtC = Nothing
         DtCValues = Nothing
         SetDtD = Nothing
@@ -376,7 +376,7 @@ Partial Public Class DataEntryForm
         SetDtF = Nothing
         DtFValues = Nothing
         SetDtG = Nothing
-        _altAmountCol3 = Nothing
+        DtGValues = Nothing
         SetDtH = Nothing
         DtHValues = Nothing
 
@@ -394,12 +394,12 @@ Partial Public Class DataEntryForm
 
         ReDim DatValues(9)
         ReDim DtAValues(9)
-        ReDim _amountCol3(9)
+        ReDim DtBValues(9)
         ReDim DtCValues(9)
         ReDim DtDValues(3)
         ReDim DtEValues(9)
         ReDim DtFValues(9)
-        ReDim _altAmountCol3(9)
+        ReDim DtGValues(9)
         ReDim DtHValues(9)
 
         Dim i As Integer
@@ -671,7 +671,7 @@ Partial Public Class DataEntryForm
                     TxtDtA(i).Enabled = False
                     ' The DtB column resets to KAGEN, not 0, and its text comes from TxtSetSub
                     ' instead of a literal.
-                    _amountCol3(i) = KAGEN
+                    DtBValues(i) = KAGEN
                     TxtSetSub("DtB", i, 1)
                     TxtDtB(i).Enabled = False
                     DtCValues(i) = 0
@@ -701,7 +701,7 @@ Partial Public Class DataEntryForm
                     TxtDtF(i).Text = "0"
                     TxtDtF(i).Enabled = False
                     ' The DtG column resets to KAGEN, as the DtB column does for land rows.
-                    _altAmountCol3(i) = KAGEN
+                    DtGValues(i) = KAGEN
                     TxtSetSub("DtG", i, 1)
                     TxtDtG(i).Enabled = False
                     DtHValues(i) = 0

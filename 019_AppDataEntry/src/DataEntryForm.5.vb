@@ -70,7 +70,7 @@ Partial Public Class DataEntryForm
                     Case "DtA"
                         WrkObjData = DtAValues(FInd)
                     Case "DtB"
-                        WrkObjData = _amountCol3(FInd)
+                        WrkObjData = DtBValues(FInd)
                     Case "DtC"
                         WrkObjData = DtCValues(FInd)
                     Case "DtD"
@@ -80,7 +80,7 @@ Partial Public Class DataEntryForm
                     Case "DtF"
                         WrkObjData = DtFValues(FInd)
                     Case "DtG"
-                        WrkObjData = _altAmountCol3(FInd)
+                        WrkObjData = DtGValues(FInd)
                     Case "DtH"
                         WrkObjData = DtHValues(FInd)
                 End Select
@@ -141,7 +141,7 @@ Partial Public Class DataEntryForm
                     Case "DtA"
                         DtAValues(FInd) = WrkObjData
                     Case "DtB"
-                        _amountCol3(FInd) = WrkObjData
+                        DtBValues(FInd) = WrkObjData
                     Case "DtC"
                         DtCValues(FInd) = WrkObjData
                     Case "DtD"
@@ -151,7 +151,7 @@ Partial Public Class DataEntryForm
                     Case "DtF"
                         DtFValues(FInd) = WrkObjData
                     Case "DtG"
-                        _altAmountCol3(FInd) = WrkObjData
+                        DtGValues(FInd) = WrkObjData
                     Case "DtH"
                         DtHValues(FInd) = WrkObjData
                 End Select

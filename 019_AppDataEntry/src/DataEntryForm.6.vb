@@ -58,7 +58,7 @@ Partial Public Class DataEntryForm
                                     ' value outside the arrays' bounds throws here.
                                     DatValues(Val(Dr.Item(FILITM(JB07, 5)))) = Val(Dr.Item(FILITM(JB07, 6)))
                                     DtAValues(Val(Dr.Item(FILITM(JB07, 5)))) = Val(Dr.Item(FILITM(JB07, 7)))
-                                    _amountCol3(Val(Dr.Item(FILITM(JB07, 5)))) = Val(Dr.Item(FILITM(JB07, 8)))
+                                    DtBValues(Val(Dr.Item(FILITM(JB07, 5)))) = Val(Dr.Item(FILITM(JB07, 8)))
                                     DtCValues(Val(Dr.Item(FILITM(JB07, 5)))) = Val(Dr.Item(FILITM(JB07, 9)))
                                 Case "1"
                                     ' Column 4 separates the single fixed row (0) from the
@@ -71,7 +71,7 @@ Partial Public Class DataEntryForm
                                     Else
                                         DtEValues(Val(Dr.Item(FILITM(JB07, 5)))) = Val(Dr.Item(FILITM(JB07, 6)))
                                         DtFValues(Val(Dr.Item(FILITM(JB07, 5)))) = Val(Dr.Item(FILITM(JB07, 7)))
-                                        _altAmountCol3(Val(Dr.Item(FILITM(JB07, 5)))) = Val(Dr.Item(FILITM(JB07, 8)))
+                                        DtGValues(Val(Dr.Item(FILITM(JB07, 5)))) = Val(Dr.Item(FILITM(JB07, 8)))
                                         DtHValues(Val(Dr.Item(FILITM(JB07, 5)))) = Val(Dr.Item(FILITM(JB07, 9)))
                                     End If
                             End Select
@@ -201,11 +201,11 @@ Partial Public Class DataEntryForm
                             ADOFLG(7) = 1
                             ADOSTR(7) = DtAValues(i)
                             ADOFLG(8) = 1
-                            ADOSTR(8) = _amountCol3(i)
+                            ADOSTR(8) = DtBValues(i)
                             ADOFLG(9) = 1
                             ADOSTR(9) = DtCValues(i)
 
-                            KingakuA = KingakuCalcFnc(DtAValues(i), _amountCol3(i), DtCValues(i))
+                            KingakuA = KingakuCalcFnc(DtAValues(i), DtBValues(i), DtCValues(i))
                             ADOFLG(10) = 1
                             ADOSTR(10) = KingakuA
                             GokeiKingaku = GokeiKingaku + KingakuA
@@ -282,11 +282,11 @@ Partial Public Class DataEntryForm
                             ADOFLG(7) = 1
                             ADOSTR(7) = DtFValues(i)
                             ADOFLG(8) = 1
-                            ADOSTR(8) = _altAmountCol3(i)
+                            ADOSTR(8) = DtGValues(i)
                             ADOFLG(9) = 1
                             ADOSTR(9) = DtHValues(i)
 
-                            KingakuA = KingakuCalcFnc(DtFValues(i), _altAmountCol3(i), DtHValues(i))
+                            KingakuA = KingakuCalcFnc(DtFValues(i), DtGValues(i), DtHValues(i))
                             ADOFLG(10) = 1
                             ADOSTR(10) = KingakuA
                             GokeiKingaku = GokeiKingaku + KingakuA
@@ -337,7 +337,7 @@ Partial Public Class DataEntryForm
         Select Case JikenKey2
             Case "0"
                 For i = 0 To 9
-                    WORK_KINGAKU = KingakuCalcFnc(DtAValues(i), _amountCol3(i), DtCValues(i))
+                    WORK_KINGAKU = KingakuCalcFnc(DtAValues(i), DtBValues(i), DtCValues(i))
                     LblDtA(i).Text = Format(WORK_KINGAKU, "#,##0")
                     GOKEI_KINGAKU = GOKEI_KINGAKU + WORK_KINGAKU
                 Next
@@ -346,7 +346,7 @@ Partial Public Class DataEntryForm
                 LblDtB(0).Text = Format(WORK_KINGAKU, "#,##0")
                 GOKEI_KINGAKU = GOKEI_KINGAKU + WORK_KINGAKU
                 For i = 0 To 9
-                    WORK_KINGAKU = KingakuCalcFnc(DtFValues(i), _altAmountCol3(i), DtHValues(i))
+                    WORK_KINGAKU = KingakuCalcFnc(DtFValues(i), DtGValues(i), DtHValues(i))
                     LblDtC(i).Text = Format(WORK_KINGAKU, "#,##0")
                     GOKEI_KINGAKU = GOKEI_KINGAKU + WORK_KINGAKU
                 Next

@@ -137,12 +137,12 @@ Partial Public Class DataEntryForm
     ''' starts as Nothing. Object elements take any value, so readers must convert them before use.
     ''' </summary>
     Private DtAValues() As Object
-    Private _amountCol3() As Object
+    Private DtBValues() As Object
     Private DtCValues() As Object
     Private DtDValues() As Object
     Private DtEValues() As Object
     Private DtFValues() As Object
-    Private _altAmountCol3() As Object
+    Private DtGValues() As Object
     Private DtHValues() As Object
 
     ''' <summary>
