@@ -11,7 +11,7 @@ Partial Public Class DataEntryForm
     '***************************************************************************************************
     Private Sub MoveFocus(ByVal SW1 As Integer, ByVal sw2 As Integer)
 
-        ' Reset to normal mode. CheckTableHasData sets mode 2 while it scans.
+        ' Reset to normal mode. CHK_TBL sets mode 2 while it scans.
         CursorControl = 0
         Select Case SW1
             Case 0
@@ -21,7 +21,7 @@ Partial Public Class DataEntryForm
                             ' Nothing moves unless every visible cell of this table passes
                             ' DatSetFnc. If one fails, the cursor has already been placed on that
                             ' cell.
-                            If (CheckTableHasData(0) = 0) Then
+                            If (CHK_TBL(0) = 0) Then
                                 If FocusIndex > 0 Then
                                     BSCSHR.Focus_Set(TxtTa1(FocusIndex - 1))        ' 行移動（上）
                                 Else
@@ -51,7 +51,7 @@ Partial Public Class DataEntryForm
                         End If
                     Case 4              ' 行移動（下）
                         If Mid(FocusName, 1, 2) = "Ta" Then
-                            If (CheckTableHasData(0) = 0) Then
+                            If (CHK_TBL(0) = 0) Then
                                 ' A logical row of 7 is the last of the 8 rows (0 to 7), so moving
                                 ' down leaves Ta for the first row of Tb.
                                 If FocusIndex + VSBar1.Value = 7 Then
@@ -79,7 +79,7 @@ Partial Public Class DataEntryForm
                 Select Case sw2
                     Case 3              ' 行移動（上）
                         If Mid(FocusName, 1, 2) = "Tb" Then
-                            If (CheckTableHasData(1) = 0) Then
+                            If (CHK_TBL(1) = 0) Then
                                 If FocusIndex > 0 Then
                                     BSCSHR.Focus_Set(TxtTb1(FocusIndex - 1))        ' 行移動（上）
                                 Else
@@ -109,7 +109,7 @@ Partial Public Class DataEntryForm
                         End If
                     Case 4              ' 行移動（下）
                         If Mid(FocusName, 1, 2) = "Tb" Then
-                            If (CheckTableHasData(1) = 0) Then
+                            If (CHK_TBL(1) = 0) Then
                                 If FocusIndex + VSBar2.Value = 7 Then
                                     BSCSHR.Focus_Set(TxtTc0(0))
                                 Else
@@ -133,7 +133,7 @@ Partial Public Class DataEntryForm
                 Select Case sw2
                     Case 3              ' 行移動（上）
                         If Mid(FocusName, 1, 2) = "Tc" Then
-                            If (CheckTableHasData(2) = 0) Then
+                            If (CHK_TBL(2) = 0) Then
                                 If FocusIndex > 0 Then
                                     BSCSHR.Focus_Set(TxtTc1(FocusIndex - 1))        ' 行移動（上）
                                 Else
@@ -160,7 +160,7 @@ Partial Public Class DataEntryForm
                         End If
                     Case 4              ' 行移動（下）
                         If Mid(FocusName, 1, 2) = "Tc" Then
-                            If (CheckTableHasData(2) = 0) Then
+                            If (CHK_TBL(2) = 0) Then
                                 ' Below the last row of Tc, focus leaves the tables for
                                 ' KakTextBox.
                                 If FocusIndex + VSBar3.Value = 7 Then
@@ -334,7 +334,7 @@ Partial Public Class DataEntryForm
     ''' Returns 0 when every cell in visible slots 0 to 4 and columns 0 to TbElementCnt passes
     ''' DatSetFnc. Returns 1 at the first cell that fails.
     ''' </summary>
-    Private Function CheckTableHasData(ByVal SW As Integer) As Integer
+    Private Function CHK_TBL(ByVal SW As Integer) As Integer
         Dim LEVEL As String
         Dim LOOP1 As Integer
         Dim LOOP2 As Integer
@@ -369,7 +369,7 @@ Partial Public Class DataEntryForm
                     Call SET_CSR()
                     ' On failure the saved focus is not restored. FocusName and FocusIndex stay on
                     ' the failing cell so SET_CSR can show it.
-                    CheckTableHasData = 1
+                    CHK_TBL = 1
                     Exit Function
                 End If
                 Call TxtSetSub(FocusName, FocusIndex, 1)
@@ -379,7 +379,7 @@ Partial Public Class DataEntryForm
         FocusName = OldNam
         FocusIndex = OldInd
 
-        CheckTableHasData = 0
+        CHK_TBL = 0
     End Function
 
     ''' <summary>
