@@ -6,14 +6,14 @@ Partial Public Class DataEntryForm
 	''' <summary>
 	''' Upper bound 7 gives eight slots, indexed 0 to 7.
 	''' </summary>
-	Dim TaUnitPrice(7) As Object
-	Dim TaAdjustment(7) As Object
+	Dim TaKagen(7) As Object
+	Dim TaTanka(7) As Object
 	Dim TbQuantity(7) As Object
-	Dim TbUnitPrice(7) As Object
-	Dim TbAdjustment(7) As Object
+	Dim TbKagen(7) As Object
+	Dim TbTanka(7) As Object
 	Dim TcQuantity(7) As Object
-	Dim TcUnitPrice(7) As Object
-	Dim TcAdjustment(7) As Object
+	Dim TcKagen(7) As Object
+	Dim TcTanka(7) As Object
 	Dim GridBarSw As Boolean = False
 	Dim TbElementCnt As Integer = 2
 

@@ -146,20 +146,20 @@ Partial Public Class DataEntryForm
         SetTa1 = Nothing
         SetTa2 = Nothing
         TaQuantity = Nothing
-        TaUnitPrice = Nothing
-        TaAdjustment = Nothing
+        TaKagen = Nothing
+        TaTanka = Nothing
         SetTb0 = Nothing
         SetTb1 = Nothing
         SetTb2 = Nothing
         TbQuantity = Nothing
-        TbUnitPrice = Nothing
-        TbAdjustment = Nothing
+        TbKagen = Nothing
+        TbTanka = Nothing
         SetTc0 = Nothing
         SetTc1 = Nothing
         SetTc2 = Nothing
         TcQuantity = Nothing
-        TcUnitPrice = Nothing
-        TcAdjustment = Nothing
+        TcKagen = Nothing
+        TcTanka = Nothing
     End Sub
 
     '
@@ -182,20 +182,20 @@ Partial Public Class DataEntryForm
         SetTa1 = Nothing
         SetTa2 = Nothing
         TaQuantity = Nothing
-        TaUnitPrice = Nothing
-        TaAdjustment = Nothing
+        TaKagen = Nothing
+        TaTanka = Nothing
         SetTb0 = Nothing
         SetTb1 = Nothing
         SetTb2 = Nothing
         TbQuantity = Nothing
-        TbUnitPrice = Nothing
-        TbAdjustment = Nothing
+        TbKagen = Nothing
+        TbTanka = Nothing
         SetTc0 = Nothing
         SetTc1 = Nothing
         SetTc2 = Nothing
         TcQuantity = Nothing
-        TcUnitPrice = Nothing
-        TcAdjustment = Nothing
+        TcKagen = Nothing
+        TcTanka = Nothing
 
         ' The limit arrays hold 5 entries (0-4), one per screen row. The value arrays below hold 8
         ' entries (0-7), and CLR_SUB resets all 8.
@@ -210,14 +210,14 @@ Partial Public Class DataEntryForm
         ReDim SetTc2(4)
 
         ReDim TaQuantity(7)
-        ReDim TaUnitPrice(7)
-        ReDim TaAdjustment(7)
+        ReDim TaKagen(7)
+        ReDim TaTanka(7)
         ReDim TbQuantity(7)
-        ReDim TbUnitPrice(7)
-        ReDim TbAdjustment(7)
+        ReDim TbKagen(7)
+        ReDim TbTanka(7)
         ReDim TcQuantity(7)
-        ReDim TcUnitPrice(7)
-        ReDim TcAdjustment(7)
+        ReDim TcKagen(7)
+        ReDim TcTanka(7)
 
         ' Every row uses the same limits: quantity -999 to 999, rate 0 to 999 and unit price
         ' -99,999,999 to 99,999,999.
@@ -440,14 +440,14 @@ Partial Public Class DataEntryForm
             'ワークのクリア
             TaQuantity(wCntF) = 0
             ' The rate starts at KAGEN (100), not 0.
-            TaUnitPrice(wCntF) = KAGEN
-            TaAdjustment(wCntF) = 0
+            TaKagen(wCntF) = KAGEN
+            TaTanka(wCntF) = 0
             TbQuantity(wCntF) = 0
-            TbUnitPrice(wCntF) = KAGEN
-            TbAdjustment(wCntF) = 0
+            TbKagen(wCntF) = KAGEN
+            TbTanka(wCntF) = 0
             TcQuantity(wCntF) = 0
-            TcUnitPrice(wCntF) = KAGEN
-            TcAdjustment(wCntF) = 0
+            TcKagen(wCntF) = KAGEN
+            TcTanka(wCntF) = 0
             wCntF = wCntF + 1
         Loop
 

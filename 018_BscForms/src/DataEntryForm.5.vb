@@ -53,21 +53,21 @@ Partial Public Class DataEntryForm
                         ' uses element 7.
                         WrkTxt = TaQuantity(FInd + VSBar1.Value)
                     Case "Ta1"
-                        WrkTxt = TaUnitPrice(FInd + VSBar1.Value)
+                        WrkTxt = TaKagen(FInd + VSBar1.Value)
                     Case "Ta2"
-                        WrkTxt = TaAdjustment(FInd + VSBar1.Value)
+                        WrkTxt = TaTanka(FInd + VSBar1.Value)
                     Case "Tb0"
                         WrkTxt = TbQuantity(FInd + VSBar2.Value)
                     Case "Tb1"
-                        WrkTxt = TbUnitPrice(FInd + VSBar2.Value)
+                        WrkTxt = TbKagen(FInd + VSBar2.Value)
                     Case "Tb2"
-                        WrkTxt = TbAdjustment(FInd + VSBar2.Value)
+                        WrkTxt = TbTanka(FInd + VSBar2.Value)
                     Case "Tc0"
                         WrkTxt = TcQuantity(FInd + VSBar3.Value)
                     Case "Tc1"
-                        WrkTxt = TcUnitPrice(FInd + VSBar3.Value)
+                        WrkTxt = TcKagen(FInd + VSBar3.Value)
                     Case "Tc2"
-                        WrkTxt = TcAdjustment(FInd + VSBar3.Value)
+                        WrkTxt = TcTanka(FInd + VSBar3.Value)
                 End Select
                 WrkTxt = TxtObj.TxtDspSub(WrkTxt, WrkFmt, SW)
             Case 2
@@ -121,21 +121,21 @@ Partial Public Class DataEntryForm
                     Case "Ta0"
                         TaQuantity(FInd + VSBar1.Value) = WrkTxt
                     Case "Ta1"
-                        TaUnitPrice(FInd + VSBar1.Value) = WrkTxt
+                        TaKagen(FInd + VSBar1.Value) = WrkTxt
                     Case "Ta2"
-                        TaAdjustment(FInd + VSBar1.Value) = WrkTxt
+                        TaTanka(FInd + VSBar1.Value) = WrkTxt
                     Case "Tb0"
                         TbQuantity(FInd + VSBar2.Value) = WrkTxt
                     Case "Tb1"
-                        TbUnitPrice(FInd + VSBar2.Value) = WrkTxt
+                        TbKagen(FInd + VSBar2.Value) = WrkTxt
                     Case "Tb2"
-                        TbAdjustment(FInd + VSBar2.Value) = WrkTxt
+                        TbTanka(FInd + VSBar2.Value) = WrkTxt
                     Case "Tc0"
                         TcQuantity(FInd + VSBar3.Value) = WrkTxt
                     Case "Tc1"
-                        TcUnitPrice(FInd + VSBar3.Value) = WrkTxt
+                        TcKagen(FInd + VSBar3.Value) = WrkTxt
                     Case "Tc2"
-                        TcAdjustment(FInd + VSBar3.Value) = WrkTxt
+                        TcTanka(FInd + VSBar3.Value) = WrkTxt
                 End Select
         End Select
 

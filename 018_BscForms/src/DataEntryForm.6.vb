@@ -19,16 +19,16 @@ Partial Public Class DataEntryForm
         '   単価
         Call TNK_GET(rcvKey2)
 
-        ' Defaults for every row before the stored rows are read: unit price KAGEN and the kind's
-        ' price from TNK_GET as the adjustment; any stored row then overwrites its slot.
+        ' Defaults for every row before the stored rows are read: rate KAGEN and the kind's
+        ' price from TNK_GET as the unit price; any stored row then overwrites its slot.
         Dim I As Integer
         For I = 0 To 7
-            TaUnitPrice(I) = KAGEN
-            TbUnitPrice(I) = KAGEN
-            TcUnitPrice(I) = KAGEN
-            TaAdjustment(I) = Me.WrkPrice0
-            TbAdjustment(I) = Me.WrkPrice1
-            TcAdjustment(I) = Me.WrkPrice2
+            TaKagen(I) = KAGEN
+            TbKagen(I) = KAGEN
+            TcKagen(I) = KAGEN
+            TaTanka(I) = Me.WrkPrice0
+            TbTanka(I) = Me.WrkPrice1
+            TcTanka(I) = Me.WrkPrice2
         Next I
 
         '---------------------------------------------------------------------------
@@ -78,18 +78,18 @@ Partial Public Class DataEntryForm
                             Select Case Val(DBDR(FILITM(JB06, 4)))
                                 Case 0
                                     TaQuantity(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 6)))
-                                    TaUnitPrice(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 7)))
-                                    TaAdjustment(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 8)))
+                                    TaKagen(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 7)))
+                                    TaTanka(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 8)))
 
                                 Case 1
                                     TbQuantity(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 6)))
-                                    TbUnitPrice(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 7)))
-                                    TbAdjustment(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 8)))
+                                    TbKagen(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 7)))
+                                    TbTanka(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 8)))
 
                                 Case 2
                                     TcQuantity(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 6)))
-                                    TcUnitPrice(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 7)))
-                                    TcAdjustment(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 8)))
+                                    TcKagen(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 7)))
+                                    TcTanka(Val(DBDR(FILITM(JB06, 5)))) = Val(DBDR(FILITM(JB06, 8)))
                             End Select
                         Loop
                         ProcessingKind = 0
@@ -142,7 +142,7 @@ Partial Public Class DataEntryForm
 
         '初期化
         Me.WrkPrice0 = 0
-        ' A kind with no price row keeps 0, and in DAT_GET that 0 becomes the default adjustment
+        ' A kind with no price row keeps 0, and in DAT_GET that 0 becomes the default unit price
         ' for the kind.
         Me.WrkPrice1 = 0
         Me.WrkPrice2 = 0
@@ -248,14 +248,14 @@ Partial Public Class DataEntryForm
                     BSCSHR.ADOSTR(6) = TaQuantity(I)
 
                     BSCSHR.ADOFLG(7) = 1
-                    BSCSHR.ADOSTR(7) = TaUnitPrice(I)
+                    BSCSHR.ADOSTR(7) = TaKagen(I)
 
                     BSCSHR.ADOFLG(8) = 1
-                    BSCSHR.ADOSTR(8) = TaAdjustment(I)
+                    BSCSHR.ADOSTR(8) = TaTanka(I)
 
                     ' The same amount is stored on the row and added to the total, so the job
                     ' total always equals the sum of the saved rows.
-                    Ryou = ZalbefenToti.KingakuCalcFnc(Me.TaQuantity(I), Me.TaUnitPrice(I), Me.TaAdjustment(I))
+                    Ryou = ZalbefenToti.KingakuCalcFnc(Me.TaQuantity(I), Me.TaKagen(I), Me.TaTanka(I))
                     BSCSHR.ADOFLG(9) = 1
                     BSCSHR.ADOSTR(9) = Ryou
                     ' SumRec collects the amounts of all three kinds and is written to the job
@@ -294,12 +294,12 @@ Partial Public Class DataEntryForm
                     BSCSHR.ADOSTR(6) = TbQuantity(I)
 
                     BSCSHR.ADOFLG(7) = 1
-                    BSCSHR.ADOSTR(7) = TbUnitPrice(I)
+                    BSCSHR.ADOSTR(7) = TbKagen(I)
 
                     BSCSHR.ADOFLG(8) = 1
-                    BSCSHR.ADOSTR(8) = TbAdjustment(I)
+                    BSCSHR.ADOSTR(8) = TbTanka(I)
 
-                    Ryou = ZalbefenToti.KingakuCalcFnc(Me.TbQuantity(I), Me.TbUnitPrice(I), Me.TbAdjustment(I))
+                    Ryou = ZalbefenToti.KingakuCalcFnc(Me.TbQuantity(I), Me.TbKagen(I), Me.TbTanka(I))
                     BSCSHR.ADOFLG(9) = 1
                     BSCSHR.ADOSTR(9) = Ryou
                     SumRec += Ryou
@@ -336,12 +336,12 @@ Partial Public Class DataEntryForm
                     BSCSHR.ADOSTR(6) = TcQuantity(I)
 
                     BSCSHR.ADOFLG(7) = 1
-                    BSCSHR.ADOSTR(7) = TcUnitPrice(I)
+                    BSCSHR.ADOSTR(7) = TcKagen(I)
 
                     BSCSHR.ADOFLG(8) = 1
-                    BSCSHR.ADOSTR(8) = TcAdjustment(I)
+                    BSCSHR.ADOSTR(8) = TcTanka(I)
 
-                    Ryou = ZalbefenToti.KingakuCalcFnc(Me.TcQuantity(I), Me.TcUnitPrice(I), Me.TcAdjustment(I))
+                    Ryou = ZalbefenToti.KingakuCalcFnc(Me.TcQuantity(I), Me.TcKagen(I), Me.TcTanka(I))
                     BSCSHR.ADOFLG(9) = 1
                     BSCSHR.ADOSTR(9) = Ryou
                     SumRec += Ryou

@@ -232,7 +232,7 @@ Partial Public Class DataEntryForm
             Select Case SW1
                 Case 0
                     ' Val treats a blank or non-numeric quantity as 0, so such a row is shown
-                    ' empty, with adjustment 0 and amount 0.
+                    ' empty, with unit price 0 and amount 0.
                     If Val(TaQuantity(LC + VSBar1.Value)) <> 0 Then
                         Call TxtSetSub("Ta0", LC, 1)
                         TxtTa0(LC).Enabled = True
@@ -241,7 +241,7 @@ Partial Public Class DataEntryForm
                         Call TxtSetSub("Ta2", LC, 1)
                         TxtTa2(LC).Enabled = True
                         ' The amount uses a thousands separator, e.g. 12345 is shown as "12,345".
-                        LblDtA(LC).Text = Format(ZalbefenToti.KingakuCalcFnc(TaQuantity(LC + VSBar1.Value), TaUnitPrice(LC + VSBar1.Value), TaAdjustment(LC + VSBar1.Value)), "#,##0")
+                        LblDtA(LC).Text = Format(ZalbefenToti.KingakuCalcFnc(TaQuantity(LC + VSBar1.Value), TaKagen(LC + VSBar1.Value), TaTanka(LC + VSBar1.Value)), "#,##0")
                     Else
                         TxtTa0(LC).Text = ""
                         Call TxtSetSub("Ta0", LC, 1)
@@ -258,7 +258,7 @@ Partial Public Class DataEntryForm
                         TxtTb1(LC).Enabled = True
                         Call TxtSetSub("Tb2", LC, 1)
                         TxtTb2(LC).Enabled = True
-                        LblDtB(LC).Text = Format(ZalbefenToti.KingakuCalcFnc(TbQuantity(LC + VSBar2.Value), TbUnitPrice(LC + VSBar2.Value), TbAdjustment(LC + VSBar2.Value)), "#,##0")
+                        LblDtB(LC).Text = Format(ZalbefenToti.KingakuCalcFnc(TbQuantity(LC + VSBar2.Value), TbKagen(LC + VSBar2.Value), TbTanka(LC + VSBar2.Value)), "#,##0")
                     Else
                         TxtTb0(LC).Text = ""
                         Call TxtSetSub("Tb0", LC, 1)
@@ -275,7 +275,7 @@ Partial Public Class DataEntryForm
                         TxtTc1(LC).Enabled = True
                         Call TxtSetSub("Tc2", LC, 1)
                         TxtTc2(LC).Enabled = True
-                        LblDtC(LC).Text = Format(ZalbefenToti.KingakuCalcFnc(TcQuantity(LC + VSBar3.Value), TcUnitPrice(LC + VSBar3.Value), TcAdjustment(LC + VSBar3.Value)), "#,##0")
+                        LblDtC(LC).Text = Format(ZalbefenToti.KingakuCalcFnc(TcQuantity(LC + VSBar3.Value), TcKagen(LC + VSBar3.Value), TcTanka(LC + VSBar3.Value)), "#,##0")
                     Else
                         TxtTc0(LC).Text = ""
                         Call TxtSetSub("Tc0", LC, 1)
@@ -402,9 +402,9 @@ Partial Public Class DataEntryForm
         Next LC
 
         For LC = 0 To 7
-            wTa2(LC) = ZalbefenToti.KingakuCalcFnc(TaQuantity(LC), TaUnitPrice(LC), TaAdjustment(LC))
-            wTb2(LC) = ZalbefenToti.KingakuCalcFnc(TbQuantity(LC), TbUnitPrice(LC), TbAdjustment(LC))
-            wTc2(LC) = ZalbefenToti.KingakuCalcFnc(TcQuantity(LC), TcUnitPrice(LC), TcAdjustment(LC))
+            wTa2(LC) = ZalbefenToti.KingakuCalcFnc(TaQuantity(LC), TaKagen(LC), TaTanka(LC))
+            wTb2(LC) = ZalbefenToti.KingakuCalcFnc(TbQuantity(LC), TbKagen(LC), TbTanka(LC))
+            wTc2(LC) = ZalbefenToti.KingakuCalcFnc(TcQuantity(LC), TcKagen(LC), TcTanka(LC))
             ' The total is kept as Long. It starts at 0, the default for a Long local.
             wGOUKEI = wGOUKEI + (wTa2(LC) + wTb2(LC) + wTc2(LC))
         Next LC
