@@ -297,7 +297,7 @@ Partial Public Class CaseBillingForm
 
         VSBar1.Value = 0
 
-        ' Zero or a negative SW also resets the header, the confirmation boxes and SupplementKind.
+        ' Zero or a negative SW also resets the header, the confirmation boxes and ProcessingKind.
         ' A positive SW keeps them.
         If SW <= 0 Then
             For GyoInd = 0 To 2
@@ -311,7 +311,7 @@ Partial Public Class CaseBillingForm
             TxtPre.Enabled = False
             NextTextBox.Enabled = False
             ConfirmTextBox.Enabled = False
-            SupplementKind = 0
+            ProcessingKind = 0
         End If
 
     End Sub

@@ -57,7 +57,7 @@ Partial Public Class CaseBillingForm
                 Using dr = cmd.ExecuteReader
                     C1 = 0
                     ' A case with no saved kind '0' or '2' row takes the defaults below and
-                    ' SupplementKind 0. Any saved row gives SupplementKind 1.
+                    ' ProcessingKind 0. Any saved row gives ProcessingKind 1.
                     If dr.HasRows = True Then
                         While dr.Read
                             If Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 4))) = 0 Then
@@ -77,11 +77,11 @@ Partial Public Class CaseBillingForm
                                 DtCWorkValues(5) = Val(dr.Item(BSCSHR.FILITM(BSCSHR.JB10, 8)))
                             End If
                         End While
-                        SupplementKind = 1
+                        ProcessingKind = 1
                     Else
                         DtCWorkValues(0) = "その他"
                         DtCWorkValues(3) = ""
-                        SupplementKind = 0
+                        ProcessingKind = 0
                     End If
                 End Using
 
@@ -118,7 +118,7 @@ Partial Public Class CaseBillingForm
         ' Kind 2 is set after loading, so the data is still shown, but DAT_PUT returns without
         ' saving anything.
         If ZALBEFENStart.ExeArgument.AccKbn = 2 Then
-            Me.SupplementKind = 2
+            Me.ProcessingKind = 2
         End If
 
         For C1 = 0 To 9 Step 1
@@ -207,7 +207,7 @@ Partial Public Class CaseBillingForm
 
         ' When either guard applies, nothing is deleted or written.
         If Me.NENJI_KEY = 1 Then Exit Sub
-        If Me.SupplementKind = 2 Then Exit Sub
+        If Me.ProcessingKind = 2 Then Exit Sub
 
         '総括表セーブ SoejiMule が依り 変動を求める
         Using BSCcn As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString)

@@ -86,7 +86,7 @@ Partial Public Class CaseBillingForm
     ''' calling a member such as Length on Nothing throws.
     ''' </summary>
     Dim TTK_KEY As String
-    Dim SupplementKind As Integer
+    Dim ProcessingKind As Integer
     Dim FieldIndex As Integer
     ''' <summary>
     ''' Long is 64-bit, so the product of this cost and a count stays in range well past Integer's
