@@ -181,7 +181,7 @@ Partial Public Class BoundaryFeeForm
                 Select Case SW2
                     Case 3          '上矢印キー か
                         If Mid$(_focusName, 1, 2) = "Tb" Then
-                            If CheckTableEntries(SW1, CInt(_focusIndex)) <> 0 Then      'テーブルマスター参照処理がONの時
+                            If CheckTableEntries(SW1, _focusIndex) <> 0 Then      'テーブルマスター参照処理がONの時
                                 Call SET_CSR()
                                 Exit Sub                                           '処理をしないときは抜ける
                             End If
@@ -198,7 +198,7 @@ Partial Public Class BoundaryFeeForm
                                     ' rows through DSP_SET before focus is set.
                                     VSBar1.Value -= 1
                                     If TxtTb0(_focusIndex).Focused = True Then
-                                        Call TxtSetSub(_focusName, CInt(_focusIndex), 0)
+                                        Call TxtSetSub(_focusName, _focusIndex, 0)
                                         Call Sel_Set(TxtTb0(_focusIndex))
                                         TxtTb0(_focusIndex).Tag = True
                                     Else
@@ -209,7 +209,7 @@ Partial Public Class BoundaryFeeForm
                         End If
                     Case 4          ' Down arrow Key / Enter Key
                         If Mid$(_focusName, 1, 2) = "Tb" Then
-                            If CheckTableEntries(SW1, CInt(_focusIndex)) <> 0 Then      'テーブルマスター参照処理がONの時
+                            If CheckTableEntries(SW1, _focusIndex) <> 0 Then      'テーブルマスター参照処理がONの時
                                 Call SET_CSR()
                                 Exit Sub                                           '処理をしないときは抜ける
                             End If
@@ -223,7 +223,7 @@ Partial Public Class BoundaryFeeForm
                                 Else
                                     VSBar1.Value += 1
                                     If TxtTb0(_focusIndex).Focused = True Then
-                                        Call TxtSetSub(_focusName, CInt(_focusIndex), 0)
+                                        Call TxtSetSub(_focusName, _focusIndex, 0)
                                         Call Sel_Set(TxtTb0(_focusIndex))
                                         TxtTb0(_focusIndex).Tag = True
                                     Else
@@ -306,7 +306,7 @@ Partial Public Class BoundaryFeeForm
                     For j = 0 To 2
                         _focusName = String.Format("Tb{0}", j.ToString)
                         _focusIndex = i
-                        Call TxtSetSub(_focusName, CInt(_focusIndex), 0)
+                        Call TxtSetSub(_focusName, _focusIndex, 0)
                         If DatSetFnc() <> 0 Then
                             _cursorControl = 0
                             Call SET_CSR()
@@ -316,7 +316,7 @@ Partial Public Class BoundaryFeeForm
                             CheckTableEntries = 1
                             Exit Function
                         End If
-                        Call TxtSetSub(_focusName, CInt(_focusIndex), 1)
+                        Call TxtSetSub(_focusName, _focusIndex, 1)
                     Next j
                 Next i
         End Select
@@ -337,11 +337,11 @@ Partial Public Class BoundaryFeeForm
         End If
         For i = 0 To 8
             If Val(WorkTableCol0(i + VSBar1.Value)) <> 0.0 Then
-                Call TxtSetSub("Tb0", CInt(i), 1)
+                Call TxtSetSub("Tb0", i, 1)
                 TxtTb0(i).Enabled = True
-                Call TxtSetSub("Tb1", CInt(i), 1)
+                Call TxtSetSub("Tb1", i, 1)
                 TxtTb1(i).Enabled = True
-                Call TxtSetSub("Tb2", CInt(i), 1)
+                Call TxtSetSub("Tb2", i, 1)
                 TxtTb2(i).Enabled = True
                 '事業費計算
                 Kngk = ZalbefenToti.KingakuCalcFnc(WorkTableCol0(i + VSBar1.Value), WorkTableCol1(i + VSBar1.Value), WorkTableCol2(i + VSBar1.Value))
@@ -350,10 +350,10 @@ Partial Public Class BoundaryFeeForm
                 ' An empty row shows 0 in columns 0 and 2 and an amount of 0 on screen. The work
                 ' arrays are not changed.
                 TxtTb0(i).Text = 0
-                Call TxtSetSub("Tb0", CInt(i), 1)
-                Call TxtSetSub("Tb1", CInt(i), 1)
+                Call TxtSetSub("Tb0", i, 1)
+                Call TxtSetSub("Tb1", i, 1)
                 TxtTb2(i).Text = 0
-                Call TxtSetSub("Tb2", CInt(i), 1)
+                Call TxtSetSub("Tb2", i, 1)
                 LblDtB(i).Text = 0
             End If
         Next i

@@ -121,9 +121,9 @@ Partial Public Class BoundaryFeeForm
             If CType(sender, System.Windows.Forms.VScrollBar).Visible Then
                 ' Seventeen pixels are added so the grid stays wide enough beside its vertical
                 ' scroll bar. Resizing happens only while GridBarSw is set.
-                CObj(CType(sender, System.Windows.Forms.VScrollBar).Parent).Width = GridWidth + 17
+                CType(sender, System.Windows.Forms.VScrollBar).Parent.Width = GridWidth + 17
             Else
-                CObj(CType(sender, System.Windows.Forms.VScrollBar).Parent).Width = GridWidth
+                CType(sender, System.Windows.Forms.VScrollBar).Parent.Width = GridWidth
             End If
         End If
     End Sub
