@@ -168,7 +168,7 @@ Partial Public Class DataEntryForm
 			FocusName = (sender.name).ToString.Substring(3, 3)
 			FocusIndex = Integer.Parse((sender.name).ToString.Substring(6))
 			' Red 255, green 255, blue 144 gives the light yellow that marks the active field.
-			sender.BackColor = Color.FromArgb(255, CInt(&HFF), CInt(&H90))
+			sender.BackColor = Color.FromArgb(255, &HFF, &H90)
 			' ctlInpMsg must be filled before any field gets focus; a name with no entry yields
 			' Nothing and the message label goes blank.
 			LblMsg(0).Text = ctlInpMsg.Item(sender.name)
