@@ -101,7 +101,7 @@ Partial Public Class DataEntryForm
         ' The last two characters are the row, e.g. "LblBkA03" gives 3. Val gives 0 for a
         ' non-numeric tail.
         Dim sInd As String = Strings.Right(sender.name, 2)
-        Dim iInd As Integer = CDbl(Val(sInd))
+        Dim iInd As Integer = Val(sInd)
         Dim sNam As String = sender.name.ToString.Replace(sInd, "").Replace("Lbl", "")
 
         ' "LblBak" maps to the Dat column; any other "Bk?" group maps to "Dt?", e.g. "BkA" becomes
