@@ -112,7 +112,7 @@ Public Class SeiCalF
             'フォーカス行
             FcsInd = Integer.Parse(sender.name.ToString.Substring(6))
             'フォーカス項目の背景色を黄色にする
-            sender.BackColor = Color.FromArgb(CType(255, Long), CType(255, Long), CType(144, Long))
+            sender.BackColor = Color.FromArgb(255, 255, 144)
 
             'ポップアップメッセージを設定
             LblMsg(0).Text = CStr(ctlInpMsg.Item(sender.name))
