@@ -322,8 +322,8 @@ Partial Public Class CaseBillingForm
     Private Sub Form_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyName As String
         Dim KpsLen As Integer
-        Dim KpsTGClash1 As Integer
-        Dim KpsTGClash2 As Integer
+        Dim KpsSet01 As Integer
+        Dim KpsSet06 As Integer
 
         On Error Resume Next
 
@@ -360,20 +360,20 @@ Partial Public Class CaseBillingForm
                     ' definition.
                     Select Case _focusName
                         Case "Dat"
-                            KpsTGClash1 = SetDat(_focusIndex).Set01
-                            KpsTGClash2 = SetDat(_focusIndex).Set06
+                            KpsSet01 = SetDat(_focusIndex).Set01
+                            KpsSet06 = SetDat(_focusIndex).Set06
                         Case "DtA"
-                            KpsTGClash1 = SetDtA(_focusIndex).Set01
-                            KpsTGClash2 = SetDtA(_focusIndex).Set06
+                            KpsSet01 = SetDtA(_focusIndex).Set01
+                            KpsSet06 = SetDtA(_focusIndex).Set06
                         Case "DtB"
-                            KpsTGClash1 = SetDtB(_focusIndex).Set01
-                            KpsTGClash2 = SetDtB(_focusIndex).Set06
+                            KpsSet01 = SetDtB(_focusIndex).Set01
+                            KpsSet06 = SetDtB(_focusIndex).Set06
                         Case "DtC"
-                            KpsTGClash1 = SetDtC(_focusIndex).Set01
-                            KpsTGClash2 = SetDtC(_focusIndex).Set06
+                            KpsSet01 = SetDtC(_focusIndex).Set01
+                            KpsSet06 = SetDtC(_focusIndex).Set06
                         Case "DtD"
-                            KpsTGClash1 = SetDtD(_focusIndex).Set01
-                            KpsTGClash2 = SetDtD(_focusIndex).Set06
+                            KpsSet01 = SetDtD(_focusIndex).Set01
+                            KpsSet06 = SetDtD(_focusIndex).Set06
                         ' Typed characters are rejected in the confirmation box. The filter values
                         ' stay 0 there.
                         Case "Kak"
@@ -381,7 +381,7 @@ Partial Public Class CaseBillingForm
                         Case Else
                             Exit Sub
                     End Select
-                    Call TxtObj.ChkKpsSub(DirectCast(Me.ActiveControl, TextBox), KpsTGClash1, KpsTGClash2, KeyName, eventArgs)
+                    Call TxtObj.ChkKpsSub(DirectCast(Me.ActiveControl, TextBox), KpsSet01, KpsSet06, KeyName, eventArgs)
                 End If
             End If
         Else
