@@ -28,18 +28,18 @@ Partial Public Class BoundaryFeeForm
         SetDtC = Nothing
         WorkDataC = Nothing
 
-        ReDim SetDtA(2)
-		' MaxFkyCount - 3 is 8, which gives 9 entries, one per visible row TxtTb0(0) to TxtTb0(8).
+        ReDim SetDtA(MaxDtACount)
+		' MAXTB0 is 8, which gives 9 entries, one per visible row TxtTb0(0) to TxtTb0(8).
 		' The row loops in this file use a literal 8, so this size has to stay at 8.
-		ReDim SetTb0(MaxFkyCount - 3)
-		ReDim SetTb1(MaxFkyCount - 3)
-		ReDim SetTb2(MaxFkyCount - 3)
-		ReDim SetDtC(2)
-        ReDim WorkDataA(2)
+		ReDim SetTb0(MAXTB0)
+		ReDim SetTb1(MAXTB0)
+		ReDim SetTb2(MAXTB0)
+		ReDim SetDtC(MaxDtCCount)
+        ReDim WorkDataA(MaxDtACount)
         ReDim WorkTableCol0(MaxRowIndex)
         ReDim WorkTableCol1(MaxRowIndex)
         ReDim WorkTableCol2(MaxRowIndex)
-        ReDim WorkDataC(2)
+        ReDim WorkDataC(MaxDtCCount)
 
         i% = 0
         Do
