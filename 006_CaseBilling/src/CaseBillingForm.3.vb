@@ -26,19 +26,19 @@ Partial Public Class CaseBillingForm
         SetDtD = Nothing
         DtDWorkValues = Nothing
 
-        ReDim SetDat(9)
+        ReDim SetDat(MAXTBL)
         ReDim MainWorkValues(MaxLineCount)
-        ReDim SetDtA(9)
+        ReDim SetDtA(MAXTBL)
         ReDim DtAWorkValues(MaxLineCount)
-        ReDim SetDtB(9)
+        ReDim SetDtB(MAXTBL)
         ReDim DtBWorkValues(MaxLineCount)
         ' Supplementary items: indexes 0 and 3 are names, 1 and 4 unit prices, 2 and 5 quantities,
         ' giving two items of three fields each.
-        ReDim SetDtC(5)
-        ReDim DtCWorkValues(5)
+        ReDim SetDtC(MaxDataCCount)
+        ReDim DtCWorkValues(MaxDataCCount)
         ' Travel fields: 0 is distance, 1 is trip count, and 2 is the computed amount.
-        ReDim SetDtD(2)
-        ReDim DtDWorkValues(2)
+        ReDim SetDtD(MaxDataDCount)
+        ReDim DtDWorkValues(MaxDataDCount)
 
         For CtlInd = 0 To 9
             With SetDat(CtlInd)
