@@ -122,8 +122,8 @@ Partial Public Class CaseBillingForm
         Dim I As Integer
         Dim STRPOS As Integer
         Dim EDPOS As Integer
-        Const NODATA = 0
-        Const HASDATA = 1
+        Const CHK_OK = 0
+        Const CHK_NG = 1
 
         ' -1 checks all ten visible rows; any other value checks only that screen row.
         If SPos = -1 Then
@@ -148,7 +148,7 @@ Partial Public Class CaseBillingForm
             If DatSetFnc() Then
                 _cursorControl = 0
                 SET_CSR()
-                ValidateRows = HASDATA
+                ValidateRows = CHK_NG
                 Exit Function
             End If
             TxtSetSub(_focusName, _focusIndex, 1)
@@ -160,7 +160,7 @@ Partial Public Class CaseBillingForm
             If DatSetFnc() Then
                 _cursorControl = 0
                 SET_CSR()
-                ValidateRows = HASDATA
+                ValidateRows = CHK_NG
                 Exit Function
             End If
             TxtSetSub(_focusName, _focusIndex, 1)
@@ -172,7 +172,7 @@ Partial Public Class CaseBillingForm
             If DatSetFnc() Then
                 _cursorControl = 0
                 SET_CSR()
-                ValidateRows = HASDATA
+                ValidateRows = CHK_NG
                 Exit Function
             End If
             TxtSetSub(_focusName, _focusIndex, 1)
@@ -181,7 +181,7 @@ Partial Public Class CaseBillingForm
 
         _focusName = OldNam
         _focusIndex = OldInd
-        ValidateRows = NODATA
+        ValidateRows = CHK_OK
 
     End Function
 
