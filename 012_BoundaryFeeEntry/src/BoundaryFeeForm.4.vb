@@ -12,7 +12,7 @@ Partial Public Class BoundaryFeeForm
     '****************************************************************************************************************************
     Private Sub DAT_PUT(ByVal rcvKey2 As String, ByVal rcvKey3 As String)    '帳票・事業区分・項目区分の更新
         Dim i As Integer
-        Dim tmpint As Long
+        Dim Kngk As Long
         Dim GokeKng As Long
         '
         GokeKng = 0
@@ -71,11 +71,11 @@ Partial Public Class BoundaryFeeForm
             ADOFLG(8) = 1
             ADOSTR(8) = CStr(WorkDataA(2))
             '金額計算
-            tmpint = ZalbefenToti.KingakuCalcFnc(WorkDataA(0), WorkDataA(1), WorkDataA(2))
+            Kngk = ZalbefenToti.KingakuCalcFnc(WorkDataA(0), WorkDataA(1), WorkDataA(2))
             ADOFLG(9) = 1
-            ADOSTR(9) = CStr(tmpint)
+            ADOSTR(9) = CStr(Kngk)
             '合計額
-            GokeKng = GokeKng + tmpint
+            GokeKng = GokeKng + Kngk
             Call PELROTEC.ZALBEFENStart.ADO_UPD(PELROTEC.BSCSHR.JB08)                      '事業内訳②のデーターを挿入
         End If
         '
@@ -104,11 +104,11 @@ Partial Public Class BoundaryFeeForm
                 ADOFLG(8) = 1
                 ADOSTR(8) = CStr(WorkTableCol2(i))
                 '金額計算
-                tmpint = ZalbefenToti.KingakuCalcFnc(WorkTableCol0(i), WorkTableCol1(i), WorkTableCol2(i))
+                Kngk = ZalbefenToti.KingakuCalcFnc(WorkTableCol0(i), WorkTableCol1(i), WorkTableCol2(i))
                 ADOFLG(9) = 1
-                ADOSTR(9) = CStr(tmpint)
+                ADOSTR(9) = CStr(Kngk)
                 '合計額
-                GokeKng = GokeKng + tmpint
+                GokeKng = GokeKng + Kngk
                 Call PELROTEC.ZALBEFENStart.ADO_UPD(PELROTEC.BSCSHR.JB08)                      '事業内訳②のデーターを挿入
             End If
         Next
@@ -135,11 +135,11 @@ Partial Public Class BoundaryFeeForm
             ADOFLG(8) = 1
             ADOSTR(8) = CStr(WorkDataC(2))
             '金額計算
-            tmpint = ZalbefenToti.KingakuCalcFnc(WorkDataC(0), WorkDataC(1), WorkDataC(2))
+            Kngk = ZalbefenToti.KingakuCalcFnc(WorkDataC(0), WorkDataC(1), WorkDataC(2))
             ADOFLG(9) = 1
-            ADOSTR(9) = CStr(tmpint)
+            ADOSTR(9) = CStr(Kngk)
             '合計額
-            GokeKng = GokeKng + tmpint
+            GokeKng = GokeKng + Kngk
             Call PELROTEC.ZALBEFENStart.ADO_UPD(PELROTEC.BSCSHR.JB08)
         End If
 
