@@ -330,8 +330,7 @@ Partial Public Class TOTJB01F
             WrkKey(2) = Mid(ZALBEFENStart.ExeArgument.SendCode1, 10, 1)
             ' The tenth character selects the combo value. A non-numeric character becomes "0".
             Me.CmbDat(0).SelectedValue = Format(Val(WrkKey(2)), "0")
-            ' Here MAXFKY is used only as the start position 11.
-            WrkKey(3) = Mid(ZALBEFENStart.ExeArgument.SendCode1, MAXFKY, 2)
+            WrkKey(3) = Mid(ZALBEFENStart.ExeArgument.SendCode1, 11, 2)
             'データの取得
             Call DAT_GET(0)
             ' After a passed-in code is loaded, focus starts on TxtDat(0) instead of the key

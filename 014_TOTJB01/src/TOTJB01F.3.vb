@@ -330,8 +330,7 @@ Partial Public Class TOTJB01F
                                 RTN = 1
                             End If
 
-                        ' MAXFKY is 11, so this range covers the date fields 11 through 16.
-                        Case MAXFKY To 16
+                        Case 11 To 16
                             If Val(TxtDat(FcsInd).Text) <> 0 Then
                                 wStr = TxtDat(FcsInd).Text
                                 wSu = "0"
@@ -348,7 +347,7 @@ Partial Public Class TOTJB01F
                             Else
                                 ' A blank or zero date defaults to today only in field 11. Fields
                                 ' 12 to 16 stay blank, and wStr stays empty.
-                                If FcsInd = MAXFKY Then
+                                If FcsInd = 11 Then
                                     TxtDat(FcsInd).Text = Format(Now, "yyyyMMdd")
                                     wStr = TxtDat(FcsInd).Text
                                 End If

@@ -61,7 +61,7 @@ Partial Public Class TOTJB01F
                         BSCSHR.ADOFLG(8) = 1
                         BSCSHR.ADOSTR(8) = WrkDat(32)       '消費税課税フラグ（定石）
                         BSCSHR.ADOFLG(9) = 1
-                        BSCSHR.ADOSTR(9) = WrkDat(MAXDAT)   '前置表示
+                        BSCSHR.ADOSTR(9) = WrkDat(33)       '前置表示
                         ' Column 23 is flagged on every save. So when WrkKey(3) is below "90" it
                         ' is written as an empty string, not left as it was.
                         BSCSHR.ADOFLG(23) = 1
@@ -102,8 +102,8 @@ Partial Public Class TOTJB01F
                         BSCSHR.ADOSTR(29) = WrkDat(4)     '請求項目有無フラグ
                         BSCSHR.ADOFLG(32) = 1
                         BSCSHR.ADOSTR(32) = WrkDat(5)     '消費税課税フラグ
-                        BSCSHR.ADOFLG(MAXDAT) = 1
-                        BSCSHR.ADOSTR(MAXDAT) = WrkDat(6) '前置表示
+                        BSCSHR.ADOFLG(33) = 1
+                        BSCSHR.ADOSTR(33) = WrkDat(6)     '前置表示
                         ''SATTELライン対応
                         '
                         BSCSHR.ADOFLG(3) = 1
@@ -115,13 +115,11 @@ Partial Public Class TOTJB01F
                         BSCSHR.ADOFLG(8) = 1
                         BSCSHR.ADOSTR(8) = WrkDat(10)    'サフィックス行数
                         BSCSHR.ADOFLG(9) = 1
-                        ' WrkDat(MAXFKY) is WrkDat(11), and column MAXFKY below is column 11. Both
-                        ' follow the constant.
-                        BSCSHR.ADOSTR(9) = WrkDat(MAXFKY)
+                        BSCSHR.ADOSTR(9) = WrkDat(11)
                         BSCSHR.ADOFLG(10) = 1
                         BSCSHR.ADOSTR(10) = WrkDat(12)
-                        BSCSHR.ADOFLG(MAXFKY) = 1
-                        BSCSHR.ADOSTR(MAXFKY) = WrkDat(13) 'サフィックス値段
+                        BSCSHR.ADOFLG(11) = 1
+                        BSCSHR.ADOSTR(11) = WrkDat(13) 'サフィックス値段
                         BSCSHR.ADOFLG(12) = 1
                         BSCSHR.ADOSTR(12) = WrkDat(14)  '交通費行数
                         BSCSHR.ADOFLG(13) = 1
@@ -252,7 +250,7 @@ Partial Public Class TOTJB01F
                             ' This must stay 11 to match the Case list. A larger bound leaves
                             ' pFILENO unchanged and repeats the JB11 delete, and a smaller one
                             ' skips tables.
-                            For i = 1 To MAXFKY
+                            For i = 1 To 11
                                 '
                                 Select Case i
                                     Case 1 : pFILENO = BSCSHR.JB01     '事件簿サフィックス情報
