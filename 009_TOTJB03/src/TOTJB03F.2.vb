@@ -122,11 +122,9 @@ Partial Public Class TOTJB03F
             JikenKey0 = Mid(ExeArgument.SendCode1, 1, 4)    '年度　"2007"
             JikenKey1 = Mid(ExeArgument.SendCode1, 5, 5)    '事業　"SHI93"
             JikenKey2 = Mid(ExeArgument.SendCode1, 10, 1)   '年次
-            ' MAXFKY is 11 and is used here as a start position. SendCode1 is therefore split into
-            ' 4, 5, 1 and 2 characters at positions 1, 5, 10 and 11, and changing MAXFKY would
-            ' move this last slice. Mid returns a shorter or empty piece when the code is shorter
-            ' than 12 characters.
-            JikenKey3 = Mid(ExeArgument.SendCode1, MAXFKY, 2)   '年次
+            ' SendCode1 is split into 4, 5, 1 and 2 characters at positions 1, 5, 10 and 11. Mid
+            ' returns a shorter or empty piece when the code is shorter than 12 characters.
+            JikenKey3 = Mid(ExeArgument.SendCode1, 11, 2)   '年次
             If ExeArgument.SendCode2 <> "" Then
                 ' SendCode2 must be numeric when present, because Integer.Parse throws otherwise.
                 NENJI_KEY = Integer.Parse(ExeArgument.SendCode2) '公募　

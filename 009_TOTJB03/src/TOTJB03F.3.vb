@@ -233,9 +233,7 @@ Partial Public Class TOTJB03F
                 SQL &= vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB03, 7) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB03, 7) & "'"
                 SQL &= vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB03, 9) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB03, 9) & "'"
                 SQL &= vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB03, 10) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB03, 10) & "'"
-                ' MAXFKY is 11, so this selects column 11. Changing the key count would silently
-                ' change the column read here and at the matching reader line.
-                SQL &= vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB03, MAXFKY) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB03, MAXFKY) & "'"
+                SQL &= vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB03, 11) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB03, 11) & "'"
                 SQL &= vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB03, 13) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB03, 13) & "'"
                 SQL &= vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB03, 14) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB03, 14) & "'"
                 SQL &= vbCrLf & "  ,IFNULL(" & BSCSHR.FILITM(BSCSHR.JB03, 15) & ",'') AS '" & BSCSHR.FILITM(BSCSHR.JB03, 15) & "'"
@@ -269,7 +267,7 @@ Partial Public Class TOTJB03F
                             WrkDtA(3) = Val(dr(BSCSHR.FILITM(BSCSHR.JB03, 7)))
                             WrkDtA(4) = Val(dr(BSCSHR.FILITM(BSCSHR.JB03, 9)))
                             WrkDtA(5) = Val(dr(BSCSHR.FILITM(BSCSHR.JB03, 10)))
-                            WrkDtA(6) = Val(dr(BSCSHR.FILITM(BSCSHR.JB03, MAXFKY)))
+                            WrkDtA(6) = Val(dr(BSCSHR.FILITM(BSCSHR.JB03, 11)))
                             WrkDtB(0) = Val(dr(BSCSHR.FILITM(BSCSHR.JB03, 13)))
                             WrkDtB(1) = Val(dr(BSCSHR.FILITM(BSCSHR.JB03, 14)))
                             WrkDtB(2) = Val(dr(BSCSHR.FILITM(BSCSHR.JB03, 15)))

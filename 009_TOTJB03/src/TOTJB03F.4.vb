@@ -78,8 +78,8 @@ Partial Public Class TOTJB03F
                 ADOFLG(10) = 1
                 ADOSTR(10) = WrkDtA(5)
 
-                ADOFLG(MAXFKY) = 1
-                ADOSTR(MAXFKY) = WrkDtA(6)
+                ADOFLG(11) = 1
+                ADOSTR(11) = WrkDtA(6)
 
                 TOUKI2Y = KingakuCalcFnc(WrkDtA(4), WrkDtA(5), WrkDtA(6))
 
@@ -122,7 +122,7 @@ Partial Public Class TOTJB03F
                 ADO_UPD(JB03)
 
                 ' The arrays are reused for JB01 with the same four keys, and only the total in
-                ' field MAXFKY is set.
+                ' field 11 is set.
                 ReDim ADOSTR(DEFTBL(2, JB01))
                 ReDim ADOFLG(DEFTBL(2, JB01))
 
@@ -139,8 +139,8 @@ Partial Public Class TOTJB03F
                 ADOSTR(3) = rcvKey3
 
                 '合計
-                ADOFLG(MAXFKY) = 1
-                ADOSTR(MAXFKY) = TOUKI3Y
+                ADOFLG(11) = 1
+                ADOSTR(11) = TOUKI3Y
 
                 ADO_UPD(JB01)
 
