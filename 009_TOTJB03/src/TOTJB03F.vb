@@ -193,7 +193,7 @@ Partial Public Class TOTJB03F
             FcsInd = Integer.Parse(sender.name.ToString.Substring(6))
 
             '選択されているコントロールの色   ２０２０／１／８ 
-            sender.BackColor = Color.FromArgb(CType((CType(255, Byte)), Integer), CType((CType(255, Byte)), Integer), CType((CType(144, Byte)), Integer))
+            sender.BackColor = Color.FromArgb(255, 255, 144)
 
             '注意書き
             LblMsg(0).Text = CStr(ctlInpMsg.Item(sender.name))
