@@ -65,7 +65,7 @@ Partial Public Class TOTJB02F
                         KbnInd = SetDat(1).Set06
                     Case "Kak"
                         ' The confirm field takes no typed characters.
-                        e.Handled = "True"
+                        e.Handled = True
                         Exit Sub
                     Case Else
                         Exit Sub

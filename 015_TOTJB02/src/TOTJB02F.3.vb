@@ -283,10 +283,10 @@ Partial Public Class TOTJB02F
                 LblDtA(i).Text = 0
             End If
         Next
-        LblDpA(2).Text = Format(CLng(KingakuSum), "#,##0")
+        LblDpA(2).Text = Format(KingakuSum, "#,##0")
         ' The whole ToukiKingaku value is read, changed and assigned back through the property.
         Dim ToukiKingaku As msKingaku = RyoukinControl1.ToukiKingaku
-        ToukiKingaku.JB02 = CLng(KingakuSum)
+        ToukiKingaku.JB02 = KingakuSum
         RyoukinControl1.ToukiKingaku = ToukiKingaku
 
     End Sub

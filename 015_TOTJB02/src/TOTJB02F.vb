@@ -172,7 +172,7 @@ Partial Public Class TOTJB02F
         ' "DtA" and FcsInd 7; any non-digit after position 6 makes Integer.Parse throw.
         FcsNam = sender.name.ToString.Substring(3, 3)
         FcsInd = Integer.Parse(sender.name.ToString.Substring(6))
-        sender.BackColor = Color.FromArgb(CInt(255), CInt(255), CInt(144))
+        sender.BackColor = Color.FromArgb(255, 255, 144)
         ' The message is looked up by the exact control name, so every key in ctlInpMsg must match
         ' a text box name; a missing key makes the Hashtable return Nothing and the label shows no
         ' text.
@@ -226,10 +226,10 @@ Partial Public Class TOTJB02F
         If GridBarSw = True Then
             If CType(sender, System.Windows.Forms.VScrollBar).Visible Then
                 'スクロールバー表示時
-                CObj(CType(sender, System.Windows.Forms.VScrollBar).Parent).Width = GridWidth + 17
+                CType(sender, System.Windows.Forms.VScrollBar).Parent.Width = GridWidth + 17
             Else
                 'スクロールバー非表示時
-                CObj(CType(sender, System.Windows.Forms.VScrollBar).Parent).Width = GridWidth
+                CType(sender, System.Windows.Forms.VScrollBar).Parent.Width = GridWidth
             End If
         End If
 
