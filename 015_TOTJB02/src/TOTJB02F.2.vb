@@ -88,10 +88,9 @@ Partial Public Class TOTJB02F
             If e.KeyCode = Keys.Down Or (e.KeyCode = Keys.Tab And e.Shift = False) Or (e.KeyCode = Keys.Enter And e.Shift = False) Then CSR_NEXT()
         End If
         If (e.KeyCode >= Keys.F1) And (e.KeyCode <= Keys.F12) Then
-            ' Keys.F1 is &H70, so subtracting it maps F1 to CmdFky(0) through F12 to CmdFky(11).
-            ' F8 gives index 7.
-            If CmdFky(e.KeyCode - &H70).Enabled Then
-                CmdFky(e.KeyCode - &H70).PerformClick()
+            ' Subtracting Keys.F1 maps F1 to CmdFky(0) through F12 to CmdFky(11). F8 gives index 7.
+            If CmdFky(e.KeyCode - Keys.F1).Enabled Then
+                CmdFky(e.KeyCode - Keys.F1).PerformClick()
             End If
         End If
 
