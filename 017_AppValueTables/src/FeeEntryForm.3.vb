@@ -184,10 +184,9 @@ Partial Public Class FeeEntryForm
             End If
         End If
 
-        ' Key codes 112 to 123 are F1 to F12 and map to function buttons 0 to 11. A disabled
-        ' button ignores its key.
-        If e.KeyCode >= 112 And e.KeyCode <= 123 Then
-            If FindFunctionButton(e.KeyCode - 112).Enabled = True Then FindFunctionButton(e.KeyCode - 112).PerformClick()
+        ' F1 to F12 map to function buttons 0 to 11. A disabled button ignores its key.
+        If e.KeyCode >= System.Windows.Forms.Keys.F1 And e.KeyCode <= System.Windows.Forms.Keys.F12 Then
+            If FindFunctionButton(e.KeyCode - System.Windows.Forms.Keys.F1).Enabled = True Then FindFunctionButton(e.KeyCode - System.Windows.Forms.Keys.F1).PerformClick()
         End If
 
         ' Escape clicks the last function button without the Enabled check that F-keys get.
