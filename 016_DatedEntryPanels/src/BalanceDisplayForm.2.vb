@@ -274,9 +274,7 @@ Partial Public Class BalanceDisplayForm
             JikenKey0 = Mid(ExeArgument.SendCode1, 1, 4) 'KEY年次
             JikenKey1 = Mid(ExeArgument.SendCode1, 5, 5) 'KEY林小班
             JikenKey2 = Mid(ExeArgument.SendCode1, 10, 1) 'KEY作業番号
-            ' Position 11 here is MaxFunctionKeys, which equals 11, so changing that constant
-            ' would also move where 作業区分 is read from SendCode1.
-            JikenKey3 = Mid(ExeArgument.SendCode1, MaxFunctionKeys, 2) 'KEY作業区分
+            JikenKey3 = Mid(ExeArgument.SendCode1, 11, 2) 'KEY作業区分
 
             If ExeArgument.SendCode2 <> "" Then
                 ' Integer.Parse throws if SendCode2 is not numeric. An empty SendCode2 means 0,
@@ -403,7 +401,7 @@ Partial Public Class BalanceDisplayForm
         ' column: count, rate or unit price.
         With SetTa(0) '点　　数
             .Set01 = 1
-            .Set02 = MaxFunctionKeys
+            .Set02 = 11
             .Set03 = -999
             .Set04 = 999
             .Set05 = 0
@@ -414,7 +412,7 @@ Partial Public Class BalanceDisplayForm
 
         With SetTa(1) '加減率
             .Set01 = 1
-            .Set02 = MaxFunctionKeys
+            .Set02 = 11
             .Set03 = 0
             .Set04 = 999
             .Set05 = 0
@@ -425,7 +423,7 @@ Partial Public Class BalanceDisplayForm
 
         With SetTa(2) '単　　価
             .Set01 = 1
-            .Set02 = MaxFunctionKeys
+            .Set02 = 11
             .Set03 = -999999999
             .Set04 = 999999999
             .Set05 = 0
@@ -436,7 +434,7 @@ Partial Public Class BalanceDisplayForm
 
         With SetTb(0) '数　　量
             .Set01 = 1
-            .Set02 = MaxFunctionKeys
+            .Set02 = 11
             .Set03 = -999
             .Set04 = 999
             .Set05 = 0
@@ -447,7 +445,7 @@ Partial Public Class BalanceDisplayForm
 
         With SetTb(1) '加減率
             .Set01 = 1
-            .Set02 = MaxFunctionKeys
+            .Set02 = 11
             .Set03 = 0
             .Set04 = 999
             .Set05 = 0
@@ -458,7 +456,7 @@ Partial Public Class BalanceDisplayForm
 
         With SetTb(2) '単　　価
             .Set01 = 1
-            .Set02 = MaxFunctionKeys
+            .Set02 = 11
             .Set03 = -999999999
             .Set04 = 999999999
             .Set05 = 0
@@ -469,7 +467,7 @@ Partial Public Class BalanceDisplayForm
 
         With SetTc(0) '数　　量
             .Set01 = 1
-            .Set02 = MaxFunctionKeys
+            .Set02 = 11
             .Set03 = -999
             .Set04 = 999
             .Set05 = 0
@@ -480,7 +478,7 @@ Partial Public Class BalanceDisplayForm
 
         With SetTc(1) '加減率
             .Set01 = 1
-            .Set02 = MaxFunctionKeys
+            .Set02 = 11
             .Set03 = 0
             .Set04 = 999
             .Set05 = 0
@@ -491,7 +489,7 @@ Partial Public Class BalanceDisplayForm
 
         With SetTc(2) '単　　価
             .Set01 = 1
-            .Set02 = MaxFunctionKeys
+            .Set02 = 11
             .Set03 = -999999999
             .Set04 = 999999999
             .Set05 = 0
