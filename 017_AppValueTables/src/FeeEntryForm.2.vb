@@ -306,9 +306,7 @@ Partial Public Class FeeEntryForm
             JikenKey0 = Mid(ZALBEFENStart.ExeArgument.SendCode1, 1, 4)
             JikenKey1 = Mid(ZALBEFENStart.ExeArgument.SendCode1, 5, 5)
             JikenKey2 = Mid(ZALBEFENStart.ExeArgument.SendCode1, 10, 1)
-            ' FunctionKeyLastIndex is 11 and serves here as the Mid start position, so changing
-            ' that constant also moves this two-character field.
-            JikenKey3 = Mid(ZALBEFENStart.ExeArgument.SendCode1, FunctionKeyLastIndex, 2)
+            JikenKey3 = Mid(ZALBEFENStart.ExeArgument.SendCode1, 11, 2)
             'キーコードの１桁をチェック（年次表示キー）
             If ZALBEFENStart.ExeArgument.SendCode2 <> "" Then
                 keyBuffer = ZALBEFENStart.ExeArgument.SendCode2
@@ -448,7 +446,7 @@ Partial Public Class FeeEntryForm
         '必須・数字のセット
         With SetTa(0) '数量
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             ' Quantity is limited to −999 through 999.
             .Set03 = -999
             .Set04 = 999
@@ -460,7 +458,7 @@ Partial Public Class FeeEntryForm
 
         With SetTa(1)
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             ' The rate lower bound is 0, so a negative rate is out of range even though Set06
             ' allows a sign.
             .Set03 = 0
@@ -473,7 +471,7 @@ Partial Public Class FeeEntryForm
 
         With SetTa(2)
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             ' Unit price is limited to ±999,999,999.
             .Set03 = -999999999
             .Set04 = 999999999
@@ -487,7 +485,7 @@ Partial Public Class FeeEntryForm
         '必須・数字のセット
         With SetTb(0) '数量
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             .Set03 = -999
             .Set04 = 999
             .Set05 = 0               '       0=四捨五入なし
@@ -498,7 +496,7 @@ Partial Public Class FeeEntryForm
 
         With SetTb(1)
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             .Set03 = 0
             .Set04 = 999
             .Set05 = 0               '       0=四捨五入なし
@@ -509,7 +507,7 @@ Partial Public Class FeeEntryForm
 
         With SetTb(2)
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             .Set03 = -999999999
             .Set04 = 999999999
             .Set05 = 0               '       0=四捨五入なし
@@ -522,7 +520,7 @@ Partial Public Class FeeEntryForm
         '必須・数字のセット
         With SetTc(0) '数量
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             .Set03 = -999
             .Set04 = 999
             .Set05 = 0               '       0=四捨五入なし
@@ -533,7 +531,7 @@ Partial Public Class FeeEntryForm
 
         With SetTc(1)
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             .Set03 = 0
             .Set04 = 999
             .Set05 = 0               '       0=四捨五入なし
@@ -544,7 +542,7 @@ Partial Public Class FeeEntryForm
 
         With SetTc(2)
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             .Set03 = -999999999
             .Set04 = 999999999
             .Set05 = 0               '       0=四捨五入なし
@@ -557,7 +555,7 @@ Partial Public Class FeeEntryForm
         '必須・数字のセット
         With SetTd(0) '数量
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             .Set03 = -999
             .Set04 = 999
             .Set05 = 0               '       0=四捨五入なし
@@ -568,7 +566,7 @@ Partial Public Class FeeEntryForm
 
         With SetTd(1)
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             .Set03 = 0
             .Set04 = 999
             .Set05 = 0               '       0=四捨五入なし
@@ -579,7 +577,7 @@ Partial Public Class FeeEntryForm
 
         With SetTd(2)
             .Set01 = 1               '       1=必須入力
-            .Set02 = FunctionKeyLastIndex
+            .Set02 = 11
             .Set03 = -999999999
             .Set04 = 999999999
             .Set05 = 0               '       0=四捨五入なし
