@@ -330,7 +330,7 @@ Partial Public Class FeeEntryForm
         Call ZalbefenToti.JikenTabPage_Create(TabControl2, JikenKey0, JikenKey1, JikenKey2, JikenKey3, 0)
 
         '処理モード
-        _paymentKind = 0
+        SyrKbn = 0
 
         '定義体の内容を初期項目にセット
         Call IntSetSub()

@@ -81,8 +81,8 @@ Partial Public Class FeeEntryForm
 
             TxtPre.Enabled = False : NextTextBox.Enabled = False : ConfirmTextBox.Enabled = False
 
-            ' 0 means new, as the _paymentKind field comment states.
-            _paymentKind = 0                                              'SYORI_KUBN = NEW
+            ' 0 means new, as the SyrKbn field comment states.
+            SyrKbn = 0                                                    'SYORI_KUBN = NEW
         End If
     End Sub
 

@@ -102,10 +102,10 @@ Partial Public Class FeeEntryForm
 
                         ' This becomes 1 whenever any row matched, even if no row had a table
                         ' value from 0 to 3.
-                        _paymentKind = 1
+                        SyrKbn = 1
 
                     Else
-                        _paymentKind = 0
+                        SyrKbn = 0
                     End If
                 End Using
             End Using
@@ -113,7 +113,7 @@ Partial Public Class FeeEntryForm
 
         '初期表示
         If PELROTEC.ZALBEFENStart.ExeArgument.AccKbn = 2 Then
-            _paymentKind = 2
+            SyrKbn = 2
         End If
 
 

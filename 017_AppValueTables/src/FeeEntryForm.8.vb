@@ -26,7 +26,7 @@ Partial Public Class FeeEntryForm
         End If
 
         '自動仕訳出力なし の場合は更新しない
-        If _paymentKind = 2 Then
+        If SyrKbn = 2 Then
             Exit Sub
         End If
 

@@ -387,8 +387,8 @@ Partial Public Class FeeEntryForm
     Private Sub BtnSansyo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSansyo.Click
         Dim wSANSYO As SANSYOF
         Dim wp As System.Drawing.Point
-        Dim idx As String = _focusName
-        Dim idx2 As Integer = _focusIndex
+        Dim wFcsNam As String = _focusName
+        Dim wFcsInd As Integer = _focusIndex
 
         wSANSYO = New SANSYOF()
         ' The location of sender is relative to its parent. Converting it through Panel2 gives the
@@ -403,8 +403,8 @@ Partial Public Class FeeEntryForm
 
         ' The focus that was saved before the dialog opened is put back, so SET_CSR acts on the
         ' cell that had focus when the button was clicked.
-        _focusName = idx
-        _focusIndex = idx2
+        _focusName = wFcsNam
+        _focusIndex = wFcsInd
 
         _cursorControl = 0
 

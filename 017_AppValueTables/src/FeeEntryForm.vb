@@ -63,7 +63,7 @@ Partial Class FeeEntryForm
     Private _focusName As String                                'フォーカスコントロール名
     Private OldInd As Integer                                   'フォーカスコントロールインデックス 1つまえ
     Private OldNam As String                                    'フォーカスコントロール名 1つまえ
-    Private _paymentKind As Integer                             ':1は照会なし
+    Private SyrKbn As Integer                                   ':1は照会なし
     Private ZENKEY As String                                    ':先頭キー内容
 
     Private Const KAGEN As Integer = 100
