@@ -289,8 +289,6 @@ Partial Public Class FeeEntryForm
             End If
         End If
 
-        Dim keyBuffer As String
-
         ' In debug mode with an empty SendCode1, fixed keys are used instead of parsing, and
         ' NENJI_KEY stays 0.
         If ZALBEFENStart.appSettings.DebugMode = True And ZALBEFENStart.ExeArgument.SendCode1 = "" Then
@@ -309,10 +307,9 @@ Partial Public Class FeeEntryForm
             JikenKey3 = Mid(ZALBEFENStart.ExeArgument.SendCode1, 11, 2)
             'キーコードの１桁をチェック（年次表示キー）
             If ZALBEFENStart.ExeArgument.SendCode2 <> "" Then
-                keyBuffer = ZALBEFENStart.ExeArgument.SendCode2
                 ' SendCode2 must hold an integer string; anything else makes Integer.Parse throw
                 ' inside Form_Load.
-                NENJI_KEY = Integer.Parse(keyBuffer)
+                NENJI_KEY = Integer.Parse(ZALBEFENStart.ExeArgument.SendCode2)
             Else
                 NENJI_KEY = 0
             End If
