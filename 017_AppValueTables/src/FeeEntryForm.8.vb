@@ -275,13 +275,13 @@ Partial Public Class FeeEntryForm
                                     ' with VSBar1.Value 2, WorkTa0(5) = 0 and WorkTa0(4) = 5,
                                     ' focus goes to TxtTa1(2).
                                     If _focusIndex + VSBar2.Value = 0 Then
-                                        Dim sw As Integer = 3
-                                        Do While sw >= 1
-                                            If WorkTa0(sw + VSBar1.Value) <> 0 Then
-                                                Focus_Set(TxtTa1(sw))
+                                        Dim IX As Integer = 3
+                                        Do While IX >= 1
+                                            If WorkTa0(IX + VSBar1.Value) <> 0 Then
+                                                Focus_Set(TxtTa1(IX))
                                                 Exit Sub
                                             End If
-                                            sw += -1
+                                            IX += -1
                                         Loop
                                         Focus_Set(TxtTa1(0))
                                     Else
@@ -328,13 +328,13 @@ Partial Public Class FeeEntryForm
                                     Focus_Set(TxtTc1(_focusIndex - 1))
                                 Else
                                     If _focusIndex + VSBar3.Value = 0 Then
-                                        Dim sw As Integer = 3
-                                        Do While sw >= 1
-                                            If WorkTb0(sw + VSBar2.Value) <> 0 Then
-                                                Focus_Set(TxtTb1(sw))
+                                        Dim IX As Integer = 3
+                                        Do While IX >= 1
+                                            If WorkTb0(IX + VSBar2.Value) <> 0 Then
+                                                Focus_Set(TxtTb1(IX))
                                                 Exit Sub
                                             End If
-                                            sw += -1
+                                            IX += -1
                                         Loop
                                         Focus_Set(TxtTb1(0))
                                     Else
@@ -381,13 +381,13 @@ Partial Public Class FeeEntryForm
                                     Focus_Set(TxtTd1(_focusIndex - 1))
                                 Else
                                     If _focusIndex + VSBar4.Value = 0 Then
-                                        Dim sw As Integer = 3
-                                        Do While sw >= 1
-                                            If WorkTc0(sw + VSBar3.Value) <> 0 Then
-                                                Focus_Set(TxtTc1(sw))
+                                        Dim IX As Integer = 3
+                                        Do While IX >= 1
+                                            If WorkTc0(IX + VSBar3.Value) <> 0 Then
+                                                Focus_Set(TxtTc1(IX))
                                                 Exit Sub
                                             End If
-                                            sw += -1
+                                            IX += -1
                                         Loop
                                         Focus_Set(TxtTc1(0))
                                     Else
