@@ -79,10 +79,9 @@ Partial Public Class CaseBillingForm
             JikenKey0 = Mid(ExeArgument.SendCode1, 1, 4)
             JikenKey1 = Mid(ExeArgument.SendCode1, 5, 5)
             JikenKey2 = Mid(ExeArgument.SendCode1, 10, 1)
-            ' BackFunctionKey is 11, and here it serves as the start position, which follows the
-            ' 4+5+1 characters before it. For example, "202300122002" gives year "2023", number
-            ' "00122", code "0" and code "02".
-            JikenKey3 = Mid(ExeArgument.SendCode1, BackFunctionKey, 2)
+            ' Position 11 follows the 4+5+1 characters before it. For example, "202300122002"
+            ' gives year "2023", number "00122", code "0" and code "02".
+            JikenKey3 = Mid(ExeArgument.SendCode1, 11, 2)
             If ExeArgument.SendCode2 <> "" Then
                 ' SendCode2 must be numeric when present, because Integer.Parse throws otherwise.
                 ' An empty value means no year setting.

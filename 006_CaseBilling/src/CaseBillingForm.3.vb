@@ -53,7 +53,7 @@ Partial Public Class CaseBillingForm
             End With
             With SetDtA(CtlInd)
                 .Set01 = 1
-                .Set02 = BackFunctionKey
+                .Set02 = 11
                 ' Unit prices are limited to -999999999 to 999999999, and quantities (below) to
                 ' -999 to 999.
                 .Set03 = -999999999D
@@ -65,7 +65,7 @@ Partial Public Class CaseBillingForm
             End With
             With SetDtB(CtlInd)
                 .Set01 = 1
-                .Set02 = BackFunctionKey
+                .Set02 = 11
                 .Set03 = -999D
                 .Set04 = 999D
                 .Set05 = 0
@@ -89,7 +89,7 @@ Partial Public Class CaseBillingForm
                         .Set08 = "X30 2 "
                     Case 1, 4
                         .Set01 = 1
-                        .Set02 = BackFunctionKey
+                        .Set02 = 11
                         .Set03 = -999999999D
                         .Set04 = 999999999D
                         .Set05 = 0
@@ -98,7 +98,7 @@ Partial Public Class CaseBillingForm
                         .Set08 = "911 , "
                     Case 2, 5
                         .Set01 = 1
-                        .Set02 = BackFunctionKey
+                        .Set02 = 11
                         .Set03 = -999D
                         .Set04 = 999D
                         .Set05 = 0

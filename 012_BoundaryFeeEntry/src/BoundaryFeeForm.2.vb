@@ -47,9 +47,7 @@ Partial Public Class BoundaryFeeForm
                 Select Case i%
                     Case 0      '測設点数
                         .Set01 = 1 '入力可否
-                        ' The item length uses the value 11 of MaxFkyCount; it is not tied to the
-                        ' number of keys.
-                        .Set02 = MaxFkyCount '項目長１
+                        .Set02 = 11 '項目長１
                         .Set03 = -999 '下限値
                         .Set04 = 999 '上限値
                         .Set05 = 0 '初期値
@@ -58,7 +56,7 @@ Partial Public Class BoundaryFeeForm
                         .Set08 = "911 , " '書式
                     Case 1      '加減率
                         .Set01 = 1
-                        .Set02 = MaxFkyCount
+                        .Set02 = 11
                         .Set03 = 0
                         .Set04 = 999
                         .Set05 = 0
@@ -67,7 +65,7 @@ Partial Public Class BoundaryFeeForm
                         .Set08 = "911   "
                     Case 2
                         .Set01 = 1       '単価
-                        .Set02 = MaxFkyCount
+                        .Set02 = 11
                         .Set03 = -999999999
                         .Set04 = 999999999
                         .Set05 = 0
@@ -83,7 +81,7 @@ Partial Public Class BoundaryFeeForm
         Do
             With SetTb0(i%)       '境界標埋設点数
                 .Set01 = 1
-                .Set02 = MaxFkyCount
+                .Set02 = 11
                 .Set03 = -999
                 .Set04 = 999
                 .Set05 = 0
@@ -94,7 +92,7 @@ Partial Public Class BoundaryFeeForm
 
             With SetTb1(i%)       '加減率
                 .Set01 = 1
-                .Set02 = MaxFkyCount
+                .Set02 = 11
                 .Set03 = 0
                 .Set04 = 999
                 .Set05 = 0
@@ -105,7 +103,7 @@ Partial Public Class BoundaryFeeForm
 
             With SetTb2(i%)       '単価
                 .Set01 = 1
-                .Set02 = MaxFkyCount
+                .Set02 = 11
                 .Set03 = -999999999
                 .Set04 = 999999999
                 .Set05 = 0
@@ -114,7 +112,7 @@ Partial Public Class BoundaryFeeForm
                 .Set08 = "911 , "
             End With
             i% = i% + 1
-        Loop Until i% > MaxFkyCount - 3
+        Loop Until i% > MAXTB0
 
         i% = 0
         Do
@@ -122,7 +120,7 @@ Partial Public Class BoundaryFeeForm
                 Select Case i%
                     Case 0    '引照点数
                         .Set01 = 1
-                        .Set02 = MaxFkyCount
+                        .Set02 = 11
                         .Set03 = -999
                         .Set04 = 999
                         .Set05 = 0
@@ -131,7 +129,7 @@ Partial Public Class BoundaryFeeForm
                         .Set08 = "911 , "
                     Case 1      '加減率
                         .Set01 = 1
-                        .Set02 = MaxFkyCount
+                        .Set02 = 11
                         .Set03 = 0
                         .Set04 = 999
                         .Set05 = 0
@@ -140,7 +138,7 @@ Partial Public Class BoundaryFeeForm
                         .Set08 = "911   "
                     Case 2
                         .Set01 = 1       '単価
-                        .Set02 = MaxFkyCount
+                        .Set02 = 11
                         .Set03 = -999999999
                         .Set04 = 999999999
                         .Set05 = 0

@@ -270,8 +270,7 @@ Partial Public Class BoundaryFeeForm
             JikenKey0 = Mid$(ZALBEFENStart.ExeArgument.SendCode1, 1, 4) '　年
             JikenKey1 = Mid$(ZALBEFENStart.ExeArgument.SendCode1, 5, 5) ' 事件Ｎｏ
             JikenKey2 = Mid$(ZALBEFENStart.ExeArgument.SendCode1, 10, 1) ' 分割
-            ' The start position 11 is taken from MaxFkyCount, which is 11.
-            JikenKey3 = Mid$(ZALBEFENStart.ExeArgument.SendCode1, MaxFkyCount, 2)
+            JikenKey3 = Mid$(ZALBEFENStart.ExeArgument.SendCode1, 11, 2)
             If ZALBEFENStart.ExeArgument.SendCode2 <> "" Then
                 ' SendCode2 must be numeric when present; any other text makes Integer.Parse
                 ' throw. A value of zero hides the year labels.

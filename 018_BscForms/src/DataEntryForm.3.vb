@@ -96,9 +96,7 @@ Partial Public Class DataEntryForm
             JikenKey0 = Mid(ExeArgument.SendCode1, 1, 4)              '事件キー(年度）
             JikenKey1 = Mid(ExeArgument.SendCode1, 5, 5)              '事件キー(番号）
             JikenKey2 = Mid(ExeArgument.SendCode1, 10, 1)              '事件キー(0:通常)
-            ' LastFunctionKeyIndex is 11, which is also the start position of the two-character
-            ' code field, so changing the constant would also move this read.
-            JikenKey3 = Mid(ExeArgument.SendCode1, LastFunctionKeyIndex, 2)                 '事件キー(符号)
+            JikenKey3 = Mid(ExeArgument.SendCode1, 11, 2)                 '事件キー(符号)
             If ExeArgument.SendCode2 <> "" Then
                 ' A non-numeric SendCode2 throws here.
                 NENJI_KEY = Integer.Parse(ExeArgument.SendCode2)

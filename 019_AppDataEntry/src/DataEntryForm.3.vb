@@ -277,12 +277,12 @@ Partial Public Class DataEntryForm
             NENJI_KEY = 0
         Else
             ' SendCode1 positions are 1-based: 1-4 go to JikenKey0, 5-9 to JikenKey1, 10 to
-            ' JikenKey2, and two characters from EscapeButtonIndex to JikenKey3. A short string
+            ' JikenKey2, and two characters from 11 to JikenKey3. A short string
             ' gives short or empty keys.
             JikenKey0 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 1, 4)
             JikenKey1 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 5, 5)
             JikenKey2 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 10, 1)
-            JikenKey3 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, EscapeButtonIndex, 2)
+            JikenKey3 = Mid(PELROTEC.ZALBEFENStart.ExeArgument.SendCode1, 11, 2)
             If PELROTEC.ZALBEFENStart.ExeArgument.SendCode2 <> "" Then
                 ' Integer.Parse throws on a non-numeric SendCode2.
                 NENJI_KEY = Integer.Parse(PELROTEC.ZALBEFENStart.ExeArgument.SendCode2)
@@ -407,7 +407,7 @@ Partial Public Class DataEntryForm
             ' Every row of a column type gets identical settings; only the column decides them.
             With SetDat(i)
                 .Set01 = 1
-                .Set02 = EscapeButtonIndex
+                .Set02 = 11
                 .Set03 = 0D
                 .Set04 = 999999.99D
                 .Set05 = 0
@@ -417,7 +417,7 @@ Partial Public Class DataEntryForm
             End With
             With SetDtA(i)
                 .Set01 = 1
-                .Set02 = EscapeButtonIndex
+                .Set02 = 11
                 .Set03 = -999D
                 .Set04 = 999D
                 .Set05 = 0
@@ -427,7 +427,7 @@ Partial Public Class DataEntryForm
             End With
             With SetDtB(i)
                 .Set01 = 1
-                .Set02 = EscapeButtonIndex
+                .Set02 = 11
                 .Set03 = 0D
                 .Set04 = 999D
                 .Set05 = 0
@@ -437,7 +437,7 @@ Partial Public Class DataEntryForm
             End With
             With SetDtC(i)
                 .Set01 = 1
-                .Set02 = EscapeButtonIndex
+                .Set02 = 11
                 .Set03 = -99999999D
                 .Set04 = 99999999D
                 .Set05 = 0
@@ -457,7 +457,7 @@ Partial Public Class DataEntryForm
                 Select Case i
                     Case 0
                         .Set01 = 1
-                        .Set02 = EscapeButtonIndex
+                        .Set02 = 11
                         .Set03 = 0D
                         .Set04 = 999999.99D
                         .Set05 = 0
@@ -466,7 +466,7 @@ Partial Public Class DataEntryForm
                         .Set08 = "9082,."
                     Case 1
                         .Set01 = 1
-                        .Set02 = EscapeButtonIndex
+                        .Set02 = 11
                         .Set03 = -999D
                         .Set04 = 999D
                         .Set05 = 0
@@ -475,7 +475,7 @@ Partial Public Class DataEntryForm
                         .Set08 = "911 , "
                     Case 2
                         .Set01 = 1
-                        .Set02 = EscapeButtonIndex
+                        .Set02 = 11
                         .Set03 = 0D
                         .Set04 = 999D
                         .Set05 = 0
@@ -484,7 +484,7 @@ Partial Public Class DataEntryForm
                         .Set08 = "911 , "
                     Case 3
                         .Set01 = 1
-                        .Set02 = EscapeButtonIndex
+                        .Set02 = 11
                         .Set03 = -99999999D
                         .Set04 = 99999999D
                         .Set05 = 0
@@ -498,7 +498,7 @@ Partial Public Class DataEntryForm
         For i = 0 To 9
             With SetDtE(i)
                 .Set01 = 1
-                .Set02 = EscapeButtonIndex
+                .Set02 = 11
                 .Set03 = 0D
                 .Set04 = 999999.99D
                 .Set05 = 0
@@ -508,7 +508,7 @@ Partial Public Class DataEntryForm
             End With
             With SetDtF(i)
                 .Set01 = 1
-                .Set02 = EscapeButtonIndex
+                .Set02 = 11
                 .Set03 = -999D
                 .Set04 = 999D
                 .Set05 = 0
@@ -518,7 +518,7 @@ Partial Public Class DataEntryForm
             End With
             With SetDtG(i)
                 .Set01 = 1
-                .Set02 = EscapeButtonIndex
+                .Set02 = 11
                 .Set03 = 0D
                 .Set04 = 999D
                 .Set05 = 0
@@ -528,7 +528,7 @@ Partial Public Class DataEntryForm
             End With
             With SetDtH(i)
                 .Set01 = 1
-                .Set02 = EscapeButtonIndex
+                .Set02 = 11
                 .Set03 = -99999999D
                 .Set04 = 99999999D
                 .Set05 = 0

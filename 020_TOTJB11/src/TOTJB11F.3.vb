@@ -215,7 +215,7 @@ Partial Public Class TOTJB11F
 
             With SetDtA(CLRCntA)
                 .Set01 = 1                      '項目属性チェックフラグ
-                .Set02 = MAXFKY                 '項目属性
+                .Set02 = 11                     '項目属性
                 ' Unit price and discount accept -999999999 to 999999999; quantity below accepts
                 ' -999 to 999.
                 .Set03 = -999999999             '項目最小値（Integerの場合）
@@ -229,7 +229,7 @@ Partial Public Class TOTJB11F
 
             With SetDtB(CLRCntA)
                 .Set01 = 1                      '項目属性チェックフラグ
-                .Set02 = MAXFKY                 '項目属性
+                .Set02 = 11                     '項目属性
                 .Set03 = -999                  '項目最小値（Integerの場合）
                 .Set04 = 999                   '項目最大値（Integerの場合）
                 .Set05 = 0                      '入力チェック
@@ -244,7 +244,7 @@ Partial Public Class TOTJB11F
         For CLRCntA = 0 To 0
             With SetDtC(CLRCntA)
                 .Set01 = 1                      '項目属性チェックフラグ
-                .Set02 = MAXFKY                 '項目属性
+                .Set02 = 11                     '項目属性
                 .Set03 = -999999999             '項目最小値（Integerの場合）
                 .Set04 = 999999999              '項目最大値（Integerの場合）
                 .Set05 = 0                      '入力チェック

@@ -376,8 +376,8 @@ Partial Public Class TOTJB11F
                         sSql = ""
                         sSql = sSql & vbCrLf & String.Format("SELECT IFNULL({0}, 0)+", FILITM(JB02, 5))
                         sSql = sSql & vbCrLf & String.Format("       IFNULL({0}, 0)+ ", FILITM(JB02, 8))
-                        sSql = sSql & vbCrLf & String.Format("       IFNULL({0}, 0) + ", FILITM(JB02, MAXFKY))
-                        sSql = sSql & vbCrLf & String.Format("       IFNULL({0}, 0) +", FILITM(JB02, MAXTBL))
+                        sSql = sSql & vbCrLf & String.Format("       IFNULL({0}, 0) + ", FILITM(JB02, 11))
+                        sSql = sSql & vbCrLf & String.Format("       IFNULL({0}, 0) +", FILITM(JB02, 14))
                         sSql = sSql & vbCrLf & String.Format("       IFNULL({0}, 0) + ", FILITM(JB02, 17))
                         sSql = sSql & vbCrLf & String.Format("       IFNULL({0}, 0) AS Sum", FILITM(JB02, 20))
                         sSql = sSql & vbCrLf & "  FROM " & FILTBL(JB02)
