@@ -1,4 +1,0 @@
-Partial Class BoundaryFeeForm
-    Inherits System.Windows.Forms.Form
-
-End Class
