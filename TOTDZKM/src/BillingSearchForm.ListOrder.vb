@@ -39,7 +39,7 @@ Partial Public Class BillingSearchForm
             NonSelectedList.SelectedIndex = NonSelectedList.Items.Count - 1
 
         Catch ex As Exception
-            MessageBox.Show(ex, "エラーが発生しました", 0, 48)
+            MessageBox.Show(ex.Message, "エラーが発生しました", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
@@ -66,7 +66,7 @@ Partial Public Class BillingSearchForm
             SelectedList.EndUpdate()
 
         Catch ex As Exception
-            MessageBox.Show(ex, "エラーが発生しました", 0, 48)
+            MessageBox.Show(ex.Message, "エラーが発生しました", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
@@ -129,7 +129,7 @@ Partial Public Class BillingSearchForm
             SelectedList.SelectedIndex = setIndex
 
         Catch ex As Exception
-            MessageBox.Show(ex, "エラーが発生しました", 0, 48)
+            MessageBox.Show(ex.Message, "エラーが発生しました", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
