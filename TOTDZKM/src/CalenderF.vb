@@ -42,9 +42,8 @@ Public Class CalenderF
     Private Sub SetBoldDate(ByVal sender As Object, ByVal e As System.EventArgs)
         RemoveHandler Application.Idle, AddressOf SetBoldDate
 
-        ' The Date becomes a string in the current culture's short date format. This gives
-        ' yyyyMMdd only when that format is yyyy/MM/dd.
-        _RtnDate = Replace(MonthCalendar1.SelectionRange.Start, "/", "")
+        ' The Date becomes a yyyyMMdd string, whatever the current culture's short date format.
+        _RtnDate = Format(MonthCalendar1.SelectionRange.Start, "yyyyMMdd")
         MonthCalendar1.BoldedDates = New DateTime() {SelDate}
         MonthCalendar1.UpdateBoldedDates()
 
