@@ -778,10 +778,12 @@ Partial Public Class BSCACCF
                                     ' ----- 20240306 -----
                                     IW.ShowDialog()
                                     IW.Close()
+                                    Dim InqCD As String = IW.SelCD
+                                    IW.Dispose()
                                     ' An empty SelCD means nothing was picked in the dialog, and
                                     ' the key is left unchanged.
-                                    If IW.SelCD = "" Then Exit Select
-                                    WrkKey(0) = IW.SelCD
+                                    If InqCD = "" Then Exit Select
+                                    WrkKey(0) = InqCD
                                     TxtKey(0).Text = CStr(WrkKey(0))
 
                                     ' A picked ID is validated and loaded exactly as if it had
