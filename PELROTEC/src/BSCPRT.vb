@@ -382,12 +382,16 @@ Public Class BSCPRT
             If (MemData.GetDataPresent(DataFormats.Bitmap)) Then
                 MemImage = CType(MemData.GetData(DataFormats.Bitmap), Drawing.Bitmap)
                 PrtDoc = New PrintDocument
-                AddHandler PrtDoc.PrintPage, AddressOf PrtDoc_PrintPage
-                PrtDoc.PrinterSettings = PrtDlg.PrinterSettings
-                PrtDoc.Print()
-                ' Print returns only after the pages are produced, so PrtDoc_PrintPage has
-                ' finished with MemImage here.
-                MemImage.Dispose()
+                Try
+                    AddHandler PrtDoc.PrintPage, AddressOf PrtDoc_PrintPage
+                    PrtDoc.PrinterSettings = PrtDlg.PrinterSettings
+                    PrtDoc.Print()
+                Finally
+                    ' Print returns only after the pages are produced, so PrtDoc_PrintPage has
+                    ' finished with MemImage here.
+                    MemImage.Dispose()
+                    PrtDoc.Dispose()
+                End Try
 
             End If
         End If
@@ -410,10 +414,10 @@ Public Class BSCPRT
                     nWidth = Round((MemImage.Width * nHeight) / MemImage.Height)
                 Else
                     ' When the image is larger than the page both ways, the side with the larger
-                    ' overshoot in pixels sets the scale. Example: a 1000x2000 image on a 700x950
-                    ' area overshoots by 300 and 1050, so the height rules and the width becomes
+                    ' ratio of image to area sets the scale. Example: a 1000x2000 image on a 700x950
+                    ' area has ratios of about 1.43 and 2.11, so the height rules and the width becomes
                     ' Round(1000*950/2000) = 475.
-                    If (MemImage.Width - nWidth) > (MemImage.Height - nHeight) Then
+                    If (CLng(MemImage.Width) * nHeight) > (CLng(MemImage.Height) * nWidth) Then
                         nHeight = Round((MemImage.Height * nWidth) / MemImage.Width)
                     Else
                         nWidth = Round((MemImage.Width * nHeight) / MemImage.Height)
