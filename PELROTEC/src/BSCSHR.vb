@@ -10,7 +10,7 @@ Public Class BSCSHR
  Public Const errTsffile As Integer = 3
  Public Const errKaiget As Integer = 4
  Public Const errKanget As Integer = 5
- Public Const errLocget As Integer = 5
+ Public Const errLocget As Integer = 6
 
  '**************************************************************
  'メニュー情報
