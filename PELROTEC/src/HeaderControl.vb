@@ -113,7 +113,7 @@ Public Class HeaderControl
         End Select
         Dim ptype As Boolean = (Me._FormType = eFormType.印刷条件画面)
 
-        Me.LblHed99.Left = Me.Left
+        Me.LblHed99.Left = 0
         Me.LblHed99.Width = Me.Width
         ' Print condition screens get a thinner band that sits higher, at 12 pixels from 36,
         ' against 16 pixels from 42.
@@ -141,6 +141,7 @@ Public Class HeaderControl
             Me.TitleImg.Visible = True
 
         Else
+            Me.LblHed0.Visible = True
             Me.LblHed0.Text = Me._FormTitle
             Me.LblHed0.AutoSize = True
             Me.LblHed0.ForeColor = Thin_Color
@@ -161,7 +162,7 @@ Public Class HeaderControl
         Me.LblHed1.AutoSize = True
         ' This keeps a 9 pixel right margin. For example, a 100 pixel label on a 640 wide control
         ' starts at 531.
-        Me.LblHed1.Left = Me.Left + Me.Width - 9 - Me.LblHed1.Width
+        Me.LblHed1.Left = Me.Width - 9 - Me.LblHed1.Width
 
         ' The buttons sit at 20 on normal screens and 24 on print condition screens.
         Dim ytmp As Integer = 20
@@ -174,9 +175,9 @@ Public Class HeaderControl
         Me.AccountBtn.Top = ytmp
         Me.AccountBtn.BackColor = tmpbk
         ' The Account position is set even when that button is hidden, so the other two buttons
-        ' never move. With Left 0 and Width 640: 640-60-66=514, HardCopy 556, Help 598, ending at
+        ' never move. With Width 640: 640-60-66=514, HardCopy 556, Help 598, ending at
         ' 620.
-        Me.AccountBtn.Left = Me.Left + Me.Width - 60 - (Me.HardCopyBtn.Width + Me.HelpBtn.Width + Me.AccountBtn.Width)
+        Me.AccountBtn.Left = Me.Width - 60 - (Me.HardCopyBtn.Width + Me.HelpBtn.Width + Me.AccountBtn.Width)
         Me.AccountBtn.Anchor = (AnchorStyles.Top Or AnchorStyles.Right)
 
 
