@@ -534,7 +534,7 @@ Public Class BSCSQL
                         UpdStr &= ") VALUES ("
                         j = 0
                         For i = 0 To DEFTBL(2, WRTFIL)
-                            If j <> 0 Then
+                            If i <> 0 Then
                                 UpdStr &= ","
                             End If
                             ' Columns flagged -1 or 1 take the given value. Columns flagged 0 get
@@ -612,7 +612,7 @@ Public Class BSCSQL
                         Sqlstr &= ") VALUES ("
                         j = 0
                         For i = 0 To DEFTBL(2, WRTFIL)
-                            If j <> 0 Then
+                            If i <> 0 Then
                                 Sqlstr &= ","
                             End If
                             ' Values follow the same rules as the insert branch of ADO_Update:
