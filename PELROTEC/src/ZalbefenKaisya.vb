@@ -124,6 +124,7 @@ Public Class ZalbefenKaisya
                 Using Scn As New SQLite.SQLiteConnection(ZALBEFENStart.GetConnectionString())
 
                     Scn.Open()
+                    OpnSts = 2
 
                     Using Scmd = Scn.CreateCommand()
 
@@ -154,8 +155,8 @@ Public Class ZalbefenKaisya
                         Using SdrR = Scmd.ExecuteReader()
                             ' This is set as soon as the query runs, before any row is read.
                             ' OpnSts 0 with HasSts 9 therefore means the query worked but no
-                            ' record matched. Any exception before this line leaves OpnSts at
-                            ' 9.
+                            ' record matched. An exception before the open completes sets
+                            ' OpnSts to 1, and any later exception sets it to 2.
                             OpnSts = 0
                             ' An exception partway through a row is caught below. Fields
                             ' assigned before it keep the row's values, and the rest keep
@@ -229,6 +230,11 @@ Public Class ZalbefenKaisya
                     End Using
                 End Using
             Catch ex As Exception
+                If OpnSts = 9 Then
+                    OpnSts = 1
+                Else
+                    OpnSts = 2
+                End If
             End Try
         End Sub
     End Structure
