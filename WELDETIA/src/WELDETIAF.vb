@@ -153,7 +153,7 @@ Public Class WELDETIAF
 
             bscdirfm.ShowDialog()
 
-            bscdirfm.Close()
+            bscdirfm.Dispose()
             Return
         End If
         '
@@ -616,7 +616,7 @@ Public Class WELDETIAF
         If USER_ACCOUNT() = 0 Then
             Dim bscaccfm As Form = New BRATATRO.BSCACCF()
             bscaccfm.ShowDialog()
-            bscaccfm.Close()
+            bscaccfm.Dispose()
             ' BSCACCF loads the viewed users' rights into the shared menu table: the user's own come back.
             Call PASS_CHK()
             Call DSP_SUB()
