@@ -243,6 +243,7 @@ Partial Public Class CaseBillingForm
         NextTextBox.TabStop = False
         ConfirmTextBox.TabIndex = CtlInd
         CtlInd = CtlInd + 1
+        ConfirmTextBox.TabStop = False
     End Sub
 
     'SWが0のときは件数をクリア
