@@ -185,6 +185,7 @@ Partial Public Class CaseBillingForm
                             _cursorControl = 0
                             Call SET_CSR()
                         End If
+                        objTTK1.Dispose()
                 End Select
 
             Case 6 'シフト +
