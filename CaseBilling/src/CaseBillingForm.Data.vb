@@ -184,9 +184,9 @@ Partial Public Class CaseBillingForm
             DtCWorkValues(0) = "その他"
             For C1 = 0 To 9 Step 1
                 TxtSetSub("Dat", C1, 1)
-                TxtDtB(C1).Enabled = True
+                TxtDat(C1).Enabled = True
                 TxtSetSub("DtA", C1, 1)
-                TxtDtB(C1).Enabled = True
+                TxtDtA(C1).Enabled = True
             Next
         End If
     End Sub
