@@ -521,6 +521,7 @@ Public Class BSCPASF
                     End Using
                 End Using
             Catch ex As System.Exception
+                System.Diagnostics.Trace.WriteLine(ex.ToString())
                 ERR_SW = 1
                 wACC002 = ""
             End Try
