@@ -302,7 +302,7 @@ Public Class BSCPREF
 
                 curPage = AxWfrControl1.GetPageNo()
                 curPage = curPage + 1
-                If curPage <= AxWfrControl1.GetPageCount Then
+                If curPage <= AxWfrControl1.GetPageCount - nAddPage Then
                     AxWfrControl1.SetPageNo(curPage)
                     Me.LblPageCount.Text = AxWfrControl1.GetPageNo + nAddPage & " / " & AxWfrControl1.GetPageCount.ToString
                 End If
@@ -391,7 +391,7 @@ Public Class BSCPREF
         ' 0, shown as "1". Typing 15 gives 14 and is cut back to 9, shown as "10".
         curPage = Val(TxtPageCount.Text) - nAddPage
 
-        If curPage < 0 Then
+        If curPage < (1 - nAddPage) Then
             curPage = (1 - nAddPage)  'nAddPage= 0:1頁目 ／ nAddPage= 1:2頁目
         End If
         If curPage >= AxWfrControl1.GetPageCount() Then
