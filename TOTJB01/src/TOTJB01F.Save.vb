@@ -232,6 +232,7 @@ Partial Public Class TOTJB01F
                         End If
 
                     Catch ex As Exception
+                        MsgBox(ex.Message, vbCritical, "エラー")
                     End Try
 
                     '
@@ -448,6 +449,7 @@ Partial Public Class TOTJB01F
             '
         Catch ex As Exception
             '
+            IRSts = 1
         End Try
         '
         Return (IRSts)
