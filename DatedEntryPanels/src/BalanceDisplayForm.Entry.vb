@@ -197,7 +197,7 @@ Partial Public Class BalanceDisplayForm
 
         X = Val(Replace(sender.name, "LblBa2", ""))
 
-        If TxtTa1(X).Enabled = True Then
+        If TxtTa2(X).Enabled = True Then
 
             _focusName = "Ta2"
             _focusIndex = X
@@ -236,7 +236,7 @@ Partial Public Class BalanceDisplayForm
 
         X = Val(Replace(sender.name, "LblBb2", ""))
 
-        If TxtTb1(X).Enabled = True Then
+        If TxtTb2(X).Enabled = True Then
 
             _focusName = "Tb2"
             _focusIndex = X
@@ -274,7 +274,7 @@ Partial Public Class BalanceDisplayForm
         Dim X As Integer
 
         X = Val(Replace(sender.name, "LblBc2", ""))
-        If TxtTc1(X).Enabled = True Then
+        If TxtTc2(X).Enabled = True Then
 
             _focusName = "Tc2"
             _focusIndex = X
