@@ -201,6 +201,7 @@ Partial Public Class BalanceDisplayForm
         SS.Top = ClickPoint.Y - (SS.BtnDat00.Top + SS.BtnDat00.Height)
 
         SS.ShowDialog()
+        SS.Dispose()
 
         _focusName = wFcsNam
         _focusIndex = wFcsInd
