@@ -291,7 +291,7 @@ Partial Public Class FeeEntryForm
                                             Sel_Set(TxtTb0(_focusIndex))
                                             TxtTb0(_focusIndex).Tag = True
                                         Else
-                                            Focus_Set(TxtTb1(_focusIndex))
+                                            Focus_Set(TxtTb0(_focusIndex))
                                         End If
                                     End If
                                 End If
