@@ -400,6 +400,7 @@ Partial Public Class FeeEntryForm
         wSANSYO.Left = wp.X - wSANSYO.BtnDat00.Left
         wSANSYO.Top = wp.Y - (wSANSYO.BtnDat00.Top + wSANSYO.BtnDat00.Height)
         wSANSYO.ShowDialog()
+        wSANSYO.Dispose()
 
         ' The focus that was saved before the dialog opened is put back, so SET_CSR acts on the
         ' cell that had focus when the button was clicked.
