@@ -35,6 +35,7 @@ Partial Public Class DataEntryForm
                     ' (300,200), BtnDat00 at (10,40) with height 20 gives the form (290,140).
                     sanForm.Top = p.Y - (sanForm.BtnDat00.Top + sanForm.BtnDat00.Height)
                     sanForm.ShowDialog()
+                    sanForm.Dispose()
 
                 Case 2
                     Dim sanForm As New SANSYO1F
@@ -43,6 +44,7 @@ Partial Public Class DataEntryForm
                     sanForm.Left = p.X - sanForm.BtnDat00.Left
                     sanForm.Top = p.Y - (sanForm.BtnDat00.Top + sanForm.BtnDat00.Height)
                     sanForm.ShowDialog()
+                    sanForm.Dispose()
             End Select
         End If
         FocusName = W_FcsNam
