@@ -76,10 +76,9 @@ Partial Public Class TOTJB11F
                 ADOSTR(7) = WrkDtA(i)
                 ADOFLG(8) = 1
                 ADOSTR(8) = WrkDtB(i)
-                ' Both price and quantity must be integer text here, unlike Calc_Sub, which uses
-                ' Val. The product is computed as Integer before it is widened to Long. For
-                ' example, 50000 × 50000 exceeds the Integer range and throws.
-                TtlWk1 = Integer.Parse(WrkDtA(i)) * Integer.Parse(WrkDtB(i))
+                ' Price and quantity are read with Val, as in Calc_Sub, so blank entries count as
+                ' 0. The product is computed as Long.
+                TtlWk1 = CLng(Val(WrkDtA(i))) * CLng(Val(WrkDtB(i)))
                 ADOFLG(9) = 1
                 ADOSTR(9) = CStr(TtlWk1)
                 TtlDt2 = TtlDt2 + TtlWk1
