@@ -67,7 +67,7 @@ Partial Public Class BillingCsvExporter
                 sqlstr &= "SELECT IFNULL(" & FILITM(JB01, 0) & ",0) AS '" & FILITM(JB01, 0) & "'"
                 sqlstr &= vbCrLf & "     , IFNULL(" & FILITM(JB01, 1) & ",0) AS '" & FILITM(JB01, 1) & "'"
                 sqlstr &= vbCrLf & "     , CASE WHEN IFNULL(" & FILITM(JB01, 3) & ",0) >= '90' THEN "
-                sqlstr &= vbCrLf & "              IFNULL(" & FILITM(JB01, 23) & ",0) "
+                sqlstr &= vbCrLf & "              IFNULL(" & FILITM(JB01, 23) & ",'') "
                 sqlstr &= vbCrLf & "            ELSE "
                 sqlstr &= vbCrLf & "              IFNULL(" & FILITM(MKOM, 3) & ",'')"
                 sqlstr &= vbCrLf & "       END AS '" & DEFITM(MKOM, 3, 3) & "'"
