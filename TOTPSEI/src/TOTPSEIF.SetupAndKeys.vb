@@ -275,8 +275,8 @@ Partial Public Class TOTPSEIF
                 .Add(String.Format("TxtTbE{0}", WrkTbNo), "依頼者氏名(上段)を入力して下さい。")
                 .Add(String.Format("TxtTbF{0}", WrkTbNo), "敬称(上段)を入力して下さい。")
                 .Add(String.Format("TxtTbG{0}", WrkTbNo), "分割発行する場合に分割割合(％)を入力して下さい。")
-                .Add(String.Format("CnbTbA{0}", WrkTbNo), "依頼者氏名(下段)印刷時の横位置を選択して下さい。（0:左詰め、1:右詰め）")
-                .Add(String.Format("CnbTbD{0}", WrkTbNo), "依頼者氏名(上段)印刷時の横位置を選択して下さい。（0:左詰め、1:右詰め）")
+                .Add(String.Format("CmbTbA{0}", WrkTbNo), "依頼者氏名(下段)印刷時の横位置を選択して下さい。（0:左詰め、1:右詰め）")
+                .Add(String.Format("CmbTbD{0}", WrkTbNo), "依頼者氏名(上段)印刷時の横位置を選択して下さい。（0:左詰め、1:右詰め）")
             Next
         End With
 
