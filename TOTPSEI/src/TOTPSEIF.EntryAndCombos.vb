@@ -243,10 +243,9 @@ Partial Public Class TOTPSEIF
 
             Case "Dat"
                 ChkRet = TxtObj.ChkDatFnc(TxtDat(FocusIndex), SetDat, FocusIndex)
-                ' Any nonzero code from the check is returned as it is, which can be other than 1.
-                ' This skips the message, the selection and the restore of the saved focus state
-                ' below.
-                If ChkRet <> 0 Then Return ChkRet
+                ' A nonzero code from the check skips the per-field steps and goes on to the
+                ' message, the selection and the restore of the saved focus state below.
+                If ChkRet = 0 Then
                 Select Case FocusIndex
                     Case 1
                         ' An unchanged receipt number exits with 0 and skips the lookup. Like
@@ -285,6 +284,7 @@ Partial Public Class TOTPSEIF
                             MsgStr = "日付に誤りがあります。データを確認して下さい。"
                         End If
                 End Select
+                End If
 
             Case "TbA"
                 ChkRet = TxtObj.ChkDatFnc(TxtTbA(FocusIndex), SetTbl, 0)
