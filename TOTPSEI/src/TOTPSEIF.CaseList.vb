@@ -66,7 +66,7 @@ Partial Public Class TOTPSEIF
             .Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         End With
 
-        ' Any failure is swallowed, which leaves the grid empty with no message.
+        ' Any failure is shown in a message box and leaves the grid empty.
         Try
             Using cn As SQLiteConnection = New SQLiteConnection(GetConnectionString)
 
@@ -106,6 +106,7 @@ Partial Public Class TOTPSEIF
             End Using
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 
     End Sub
@@ -133,7 +134,7 @@ Partial Public Class TOTPSEIF
 
     ''' <summary>
     ''' Loads ticks from HKOU and table rows from HIRI for DataValues(0) and Key, falling back to
-    ''' JB00 when HIRI has none. Any exception stops the load silently and leaves the later steps
+    ''' JB00 when HIRI has none. Any exception stops the load, shows a message and leaves the later steps
     ''' undone.
     ''' </summary>
     Private Sub HsuDat_Get(Key As String)
@@ -328,6 +329,7 @@ Partial Public Class TOTPSEIF
             Next
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
 
     End Sub
