@@ -463,6 +463,7 @@ Partial Public Class BoundaryFeeForm
         Yobidashi.Left = pos.X - Yobidashi.BtnDat00.Left
         Yobidashi.Top = pos.Y - (Yobidashi.BtnDat00.Top + Yobidashi.BtnDat00.Height)
         Yobidashi.ShowDialog()
+        Yobidashi.Dispose()
 
         ' The focus is restored after the dialog closes so that SET_CSR returns the cursor to the
         ' field that was active before.

@@ -487,6 +487,7 @@ Partial Public Class DataEntryForm
         ' it.
         dlg.Top = Location.Y - (dlg.BtnDat00.Top + dlg.BtnDat00.Height)
         dlg.ShowDialog()
+        dlg.Dispose()
         ' The focus captured before the modal dialog opened is restored once it closes.
         FocusName = aFcsNam
         FocusIndex = aFcsInd

@@ -58,6 +58,7 @@ Public Class BSCSTRF
         Me.Cursor = Cursors.Default
         Dim frm As New BSCDIR.BSCDIRF(1)
         frm.ShowDialog()
+        frm.Dispose()
 
         Me.Cursor = Cursors.WaitCursor
       Else

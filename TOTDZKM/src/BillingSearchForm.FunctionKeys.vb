@@ -279,6 +279,7 @@ Partial Public Class BillingSearchForm
                                         _focusIndex = OldInd
                                         _cursorControl = 0
                                         SET_CSR()
+                                        f.Dispose()
 
                                     End If
                                     Exit Sub
@@ -309,11 +310,13 @@ Partial Public Class BillingSearchForm
                                             Dim f As New BSCINQ1F(PELROTEC.BSCSHR.MITD, 0, 0, "", "")
                                             f.ShowDialog()
                                             SelCd = Trim(f.SelCD)
+                                            f.Dispose()
 
                                         Case 17 To 18
                                             Dim f As New BSCINQ1F(PELROTEC.BSCSHR.MTNT, 0, 0, "", "")
                                             f.ShowDialog()
                                             SelCd = Trim(f.SelCD)
+                                            f.Dispose()
                                     End Select
 
                                     ' An all-blank code after Trim counts as cancelled.

@@ -252,6 +252,7 @@ Partial Public Class TOTJB03F
         SansyoForm.Top = ScreenPos.Y - (SansyoForm.BtnDat00.Top + SansyoForm.BtnDat00.Height)
 
         SansyoForm.ShowDialog()
+        SansyoForm.Dispose()
 
         ' Focus is restored to where it was before the dialog opened.
         FcsNam = SyscodeMtv

@@ -86,6 +86,7 @@ Partial Public Class TOTJB11F
                                     CSR_CTL = 0
                                     Call SET_CSR()
                                 End If
+                                bAns.Dispose()
                         End Select
                     Case 4 '行削除
                     Case 5 '呼出
@@ -106,6 +107,7 @@ Partial Public Class TOTJB11F
                         If CHK_PUT() <> 0 Then Exit Sub
                         Dim FobjSeiHen As New SeiCalF(JikenKey0, JikenKey1)
                         FobjSeiHen.ShowDialog()
+                        FobjSeiHen.Dispose()
                         RyoukinControl1.Dat_Get(0)
                         Call DAT_GET(JikenKey2, JikenKey3)
                         FcsNam = "DtB"

@@ -1372,6 +1372,7 @@ Public Class TOTPPRTF
                                 FcsInd = OldInd
                                 CSR_CTL = 0
                                 SET_CSR()
+                                INQ0_DLG.Dispose()
                             End If
 
                         ' The date fields share the calendar flow of BtnDtA_Click.
@@ -1409,6 +1410,7 @@ Public Class TOTPPRTF
                                 CSR_CTL = 0
                                 SET_CSR()
                             End If
+                            INQ1_DLG.Dispose()
 
                         ' 紹介者 開始・終了任意項目１　任意項目1のコード照会
                         Case 16, 17
@@ -1427,6 +1429,7 @@ Public Class TOTPPRTF
                                 CSR_CTL = 0
                                 SET_CSR()
                             End If
+                            INQ1_DLG.Dispose()
 
                         ' 差出人
                         Case 18, 19
@@ -1448,6 +1451,7 @@ Public Class TOTPPRTF
                                 CSR_CTL = 0
                                 SET_CSR()
                             End If
+                            INQ1_DLG.Dispose()
 
                     End Select
                 Case 4

@@ -250,6 +250,7 @@ Partial Public Class TOTPSEIF
                                     Call SET_CSR()
 
                                 End If
+                                Call FRM.Dispose()
                             Case 2
                             Case 3
                                 PrtYmd = DataValues(FocusIndex)
@@ -262,6 +263,7 @@ Partial Public Class TOTPSEIF
                                     Call TxtSetSub(FocusName, FocusIndex, 1)
                                     Call SET_CSR()
                                 End If
+                                Call FRM.Dispose()
                         End Select
                         Exit Sub
                     Case 4
