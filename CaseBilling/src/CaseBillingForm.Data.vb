@@ -261,10 +261,8 @@ Partial Public Class CaseBillingForm
                 BSCSHR.ADOFLG(7) = 1 : BSCSHR.ADOSTR(7) = DtAWorkValues(iRow)
 
                 BSCSHR.ADOFLG(8) = 1 : BSCSHR.ADOSTR(8) = DtBWorkValues(iRow)
-                ' Amount is unit times count, for example 1500 * 3 = 4500. The product is computed
-                ' as Integer, so a result above 2,147,483,647 throws OverflowException before it
-                ' reaches the Long.
-                SOEJI = Integer.Parse(DtAWorkValues(iRow)) * Integer.Parse(DtBWorkValues(iRow)) ' SOEJI
+                ' Amount is unit times count, for example 1500 * 3 = 4500, computed as Long.
+                SOEJI = CLng(Integer.Parse(DtAWorkValues(iRow))) * Integer.Parse(DtBWorkValues(iRow)) ' SOEJI
                 BSCSHR.ADOFLG(9) = 1 : BSCSHR.ADOSTR(9) = SOEJI     '   金額
                 soeji1 = soeji1 + SOEJI
                 'データ更新
@@ -304,7 +302,7 @@ Partial Public Class CaseBillingForm
         BSCSHR.ADOFLG(6) = 1 : BSCSHR.ADOSTR(6) = DtCWorkValues(0)      '項目名
         BSCSHR.ADOFLG(7) = 1 : BSCSHR.ADOSTR(7) = DtCWorkValues(1)      '単位
         BSCSHR.ADOFLG(8) = 1 : BSCSHR.ADOSTR(8) = DtCWorkValues(2)      '数量
-        SOEJI = Integer.Parse(DtCWorkValues(1)) * Integer.Parse(DtCWorkValues(2))        'SOEJI
+        SOEJI = CLng(Integer.Parse(DtCWorkValues(1))) * Integer.Parse(DtCWorkValues(2))        'SOEJI
         BSCSHR.ADOFLG(9) = 1 : BSCSHR.ADOSTR(9) = SOEJI        '金額
         soeji1 = soeji1 + SOEJI
         'データ更新
@@ -325,7 +323,7 @@ Partial Public Class CaseBillingForm
         BSCSHR.ADOFLG(6) = 1 : BSCSHR.ADOSTR(6) = DtCWorkValues(3)        '項目名
         BSCSHR.ADOFLG(7) = 1 : BSCSHR.ADOSTR(7) = DtCWorkValues(4)        '単位
         BSCSHR.ADOFLG(8) = 1 : BSCSHR.ADOSTR(8) = DtCWorkValues(5)        '数量
-        SOEJI = Integer.Parse(DtCWorkValues(4)) * Integer.Parse(DtCWorkValues(5))        'SOEJI
+        SOEJI = CLng(Integer.Parse(DtCWorkValues(4))) * Integer.Parse(DtCWorkValues(5))        'SOEJI
         BSCSHR.ADOFLG(9) = 1 : BSCSHR.ADOSTR(9) = SOEJI                'SOEJI
         soeji1 = soeji1 + SOEJI
         'データ更新

@@ -232,9 +232,8 @@ Partial Public Class CaseBillingForm
 
         For I = 0 To MaxLineCount
             ' Totals cover all 100 rows, not just the visible ones. Integer.Parse throws on blank
-            ' text, and the product is an Integer, so it overflows above 2,147,483,647 even though
-            ' it is stored in a Long.
-            wgaku(I) = Integer.Parse(DtAWorkValues(I)) * Integer.Parse(DtBWorkValues(I))
+            ' text, and the product is computed as Long.
+            wgaku(I) = CLng(Integer.Parse(DtAWorkValues(I))) * Integer.Parse(DtBWorkValues(I))
             wTotal = wTotal + wgaku(I)
         Next I
 
@@ -245,12 +244,12 @@ Partial Public Class CaseBillingForm
         LblDpA(2).Text = Format(wTotal, "#,##0")
 
         wg1 = 0
-        wg1 = Integer.Parse(DtCWorkValues(1)) * Integer.Parse(DtCWorkValues(2))
+        wg1 = CLng(Integer.Parse(DtCWorkValues(1))) * Integer.Parse(DtCWorkValues(2))
         LblDtC(0).Text = Format(wg1, "#,##0")
         SONOTA = SONOTA + wg1
 
         wg2 = 0
-        wg2 = Integer.Parse(DtCWorkValues(4)) * Integer.Parse(DtCWorkValues(5))
+        wg2 = CLng(Integer.Parse(DtCWorkValues(4))) * Integer.Parse(DtCWorkValues(5))
         LblDtC(1).Text = Format(wg2, "#,##0")
         SONOTA = SONOTA + wg2
 
