@@ -288,18 +288,16 @@ Partial Public Class TOTPSEIF
 
             Case "TbA"
                 ChkRet = TxtObj.ChkDatFnc(TxtTbA(FocusIndex), SetTbl, 0)
-                If ChkRet <> 0 Then Return ChkRet
                 ' The row's combo is kept in step with the typed code. A code with no list entry
                 ' leaves no matching selection.
-                CmbTbA(FocusIndex).SelectedValue = Format(Val(TxtTbA(FocusIndex).Text), "0")
+                If ChkRet = 0 Then CmbTbA(FocusIndex).SelectedValue = Format(Val(TxtTbA(FocusIndex).Text), "0")
             Case "TbB"
                 ChkRet = TxtObj.ChkDatFnc(TxtTbB(FocusIndex), SetTbl, 1)
             Case "TbC"
                 ChkRet = TxtObj.ChkDatFnc(TxtTbC(FocusIndex), SetTbl, 2)
             Case "TbD"
                 ChkRet = TxtObj.ChkDatFnc(TxtTbD(FocusIndex), SetTbl, 0)
-                If ChkRet <> 0 Then Return ChkRet
-                CmbTbD(FocusIndex).SelectedValue = Format(Val(TxtTbD(FocusIndex).Text), "0")
+                If ChkRet = 0 Then CmbTbD(FocusIndex).SelectedValue = Format(Val(TxtTbD(FocusIndex).Text), "0")
             Case "TbE"
                 ChkRet = TxtObj.ChkDatFnc(TxtTbE(FocusIndex), SetTbl, 1)
             Case "TbF"
