@@ -428,7 +428,7 @@ Public Class BSCSQL
                                     ' insert path stores for a blank number, so such a row is
                                     ' found again.
                                     If Trim(ADOSTR(i)) <> "" Then
-                                        ' CDec or CInt on text that is not a number throws. The
+                                        ' CDec or CLng on text that is not a number throws. The
                                         ' Catch below turns that into a return of 1.
                                         Sqlstr &= DEFITM(WRTFIL, i, 0) & " = " & CDec(ADOSTR(i))
                                     Else
@@ -436,7 +436,7 @@ Public Class BSCSQL
                                     End If
                                 Case "INTEGER"
                                     If Trim(ADOSTR(i)) <> "" Then
-                                        Sqlstr &= DEFITM(WRTFIL, i, 0) & " = " & CInt(ADOSTR(i))
+                                        Sqlstr &= DEFITM(WRTFIL, i, 0) & " = " & CLng(ADOSTR(i))
                                     Else
                                         Sqlstr &= DEFITM(WRTFIL, i, 0) & " = 0"
                                     End If
@@ -484,7 +484,7 @@ Public Class BSCSQL
                                         End If
                                     Case "INTEGER"
                                         If Trim(ADOSTR(i)) <> "" Then
-                                            UpdStr &= DEFITM(WRTFIL, i, 0) & " = " & CInt(ADOSTR(i))
+                                            UpdStr &= DEFITM(WRTFIL, i, 0) & " = " & CLng(ADOSTR(i))
                                         Else
                                             UpdStr &= DEFITM(WRTFIL, i, 0) & " = 0"
                                         End If
@@ -511,7 +511,7 @@ Public Class BSCSQL
                                         End If
                                     Case "INTEGER"
                                         If Trim(ADOSTR(i)) <> "" Then
-                                            UpdStr &= DEFITM(WRTFIL, i, 0) & " = " & CInt(ADOSTR(i))
+                                            UpdStr &= DEFITM(WRTFIL, i, 0) & " = " & CLng(ADOSTR(i))
                                         Else
                                             UpdStr &= DEFITM(WRTFIL, i, 0) & " = 0"
                                         End If
@@ -549,7 +549,7 @@ Public Class BSCSQL
                                         End If
                                     Case "INTEGER"
                                         If Trim(ADOSTR(i)) <> "" Then
-                                            UpdStr &= CInt(ADOSTR(i))
+                                            UpdStr &= CLng(ADOSTR(i))
                                         Else
                                             UpdStr &= "0"
                                         End If
@@ -628,7 +628,7 @@ Public Class BSCSQL
                                         End If
                                     Case "INTEGER"
                                         If Trim(ADOSTR(i)) <> "" Then
-                                            Sqlstr &= CInt(ADOSTR(i))
+                                            Sqlstr &= CLng(ADOSTR(i))
                                         Else
                                             Sqlstr &= "0"
                                         End If
