@@ -70,6 +70,12 @@ Public Class Totjb10Totjb11Tests
         Assert.Equal("30000", Exec("SELECT JB01_019 FROM JIKENBO01 WHERE JB01_001 = '00122' AND JB01_003 = '02'").ToString)
         Assert.False(form.IsDisposed)
         Assert.Equal("TxtDtB00", form.ActiveControl.Name)
+        ' An amount beyond the Integer range is shown and saved whole.
+        Type("TxtDtA01", "5000000")
+        Type("TxtDtB01", "500")
+        Assert.Equal("2,500,000,000", Shown("LblDtA01"))
+        Press(Keys.F3)
+        Assert.Equal("02|01|地積測量図作成|5000000|500|2500000000", Jb10("0", "00122")(1))
     End Sub
 
     <Fact>
@@ -194,6 +200,11 @@ Public Class Totjb10Totjb11Tests
         Assert.Equal({"04|00|登記事項証明書等手数料|600|2|1200", "04|01|郵送料|1000|0|0"}, Jb10("1", "00055"))
         Assert.Equal({"1000|1000|1200"}, Rows("SELECT JB11_007,JB01_021,JB01_022 FROM JIKENBO11 JOIN JIKENBO01 ON JB01_001 = JB11_001 AND JB01_003 = JB11_003 WHERE JB11_001 = '00055'"))
         Assert.Equal("TxtDtB00", form.ActiveControl.Name)
+        ' An amount beyond the Integer range is saved whole.
+        Type("TxtDtA01", "5000000")
+        Type("TxtDtB01", "500")
+        Press(Keys.F3)
+        Assert.Equal("04|01|郵送料|5000000|500|2500000000", Jb10("1", "00055")(1))
     End Sub
 
     <Fact>
