@@ -9,21 +9,21 @@ Partial Public Class FeeEntryForm
     '共通宣言
     '------------------------------------------------------------------------------------------
 
-    Dim WorkTa0(7) As Object
-    Dim WorkTa1(7) As Object
-    Dim WorkTa2(7) As Object
+    Dim WorkTa0(MaxLines) As Object
+    Dim WorkTa1(MaxLines) As Object
+    Dim WorkTa2(MaxLines) As Object
 
-    Dim WorkTb0(7) As Object
-    Dim WorkTb1(7) As Object
-    Dim WorkTb2(7) As Object
+    Dim WorkTb0(MaxLines) As Object
+    Dim WorkTb1(MaxLines) As Object
+    Dim WorkTb2(MaxLines) As Object
 
-    Dim WorkTc0(7) As Object
-    Dim WorkTc1(7) As Object
-    Dim WorkTc2(7) As Object
+    Dim WorkTc0(MaxLines) As Object
+    Dim WorkTc1(MaxLines) As Object
+    Dim WorkTc2(MaxLines) As Object
 
-    Dim WorkTd0(7) As Object
-    Dim WorkTd1(7) As Object
-    Dim WorkTd2(7) As Object
+    Dim WorkTd0(MaxLines) As Object
+    Dim WorkTd1(MaxLines) As Object
+    Dim WorkTd2(MaxLines) As Object
 
     '入力チェック用　コントロール－＞エラーメッセージ変換テーブル
     'フォーカス管理
@@ -423,21 +423,21 @@ Partial Public Class FeeEntryForm
         ReDim SetTd(2)
 
         ' Eight slots, 0–7, matching the scroll bar range set below.
-        ReDim WorkTa0(7)
-        ReDim WorkTa1(7)
-        ReDim WorkTa2(7)
+        ReDim WorkTa0(MaxLines)
+        ReDim WorkTa1(MaxLines)
+        ReDim WorkTa2(MaxLines)
 
-        ReDim WorkTb0(7)
-        ReDim WorkTb1(7)
-        ReDim WorkTb2(7)
+        ReDim WorkTb0(MaxLines)
+        ReDim WorkTb1(MaxLines)
+        ReDim WorkTb2(MaxLines)
 
-        ReDim WorkTc0(7)
-        ReDim WorkTc1(7)
-        ReDim WorkTc2(7)
+        ReDim WorkTc0(MaxLines)
+        ReDim WorkTc1(MaxLines)
+        ReDim WorkTc2(MaxLines)
 
-        ReDim WorkTd0(7)
-        ReDim WorkTd1(7)
-        ReDim WorkTd2(7)
+        ReDim WorkTd0(MaxLines)
+        ReDim WorkTd1(MaxLines)
+        ReDim WorkTd2(MaxLines)
 
 
         '必須・数字のセット
@@ -654,7 +654,7 @@ Partial Public Class FeeEntryForm
         Dim ctlTabIndex As Integer = 0
 
         '数値コントロール
-        For ctlInx As Integer = 0 To 3
+        For ctlInx As Integer = 0 To MAXTBL
             ' Tab order runs row by row, with columns 0, 1 and 2 in each row: Ta rows take 0–11,
             ' Tb 12–23, Tc 24–35, Td rows 0–1 take 36–41, TxtPre 42, the buttons 43–54,
             ' NextTextBox 55 and ConfirmTextBox 56. With TabStop False the Tab key skips these
@@ -673,7 +673,7 @@ Partial Public Class FeeEntryForm
 
         Next
 
-        For ctlInx As Integer = 0 To 3
+        For ctlInx As Integer = 0 To MAXTBL
             TxtTb0(ctlInx).TabIndex = ctlTabIndex
             ctlTabIndex += 1
             TxtTb0(ctlInx).TabStop = False
@@ -688,7 +688,7 @@ Partial Public Class FeeEntryForm
 
         Next
 
-        For ctlInx As Integer = 0 To 3
+        For ctlInx As Integer = 0 To MAXTBL
             TxtTc0(ctlInx).TabIndex = ctlTabIndex
             ctlTabIndex += 1
             TxtTc0(ctlInx).TabStop = False
@@ -703,7 +703,7 @@ Partial Public Class FeeEntryForm
 
         Next
         ' Only two rows of the Td table are included here.
-        For ctlInx As Integer = 0 To 1
+        For ctlInx As Integer = 0 To MAXTBL2
             TxtTd0(ctlInx).TabIndex = ctlTabIndex
             ctlTabIndex += 1
             TxtTd0(ctlInx).TabStop = False

@@ -214,7 +214,7 @@ Partial Public Class FeeEntryForm
         ' Cursor control stays 2 while fields are checked and is set to 0 only to put the cursor
         ' on a failed field.
         _cursorControl = 2
-        For I = 0 To 3
+        For I = 0 To MAXTBL
             ' The field's name and index are stored before the check, so on failure SET_CSR runs
             ' with the failed field still in place.
             _focusName = "Ta0" : _focusIndex = I : Call TxtSetSub(_focusName, _focusIndex, 0)
@@ -244,7 +244,7 @@ Partial Public Class FeeEntryForm
             Call TxtSetSub(_focusName, _focusIndex, 1)
         Next
 
-        For I = 0 To 3
+        For I = 0 To MAXTBL
             _focusName = "Tb0" : _focusIndex = I : Call TxtSetSub(_focusName, _focusIndex, 0)
             If DatSetFnc() Then
                 _cursorControl = 0
@@ -270,7 +270,7 @@ Partial Public Class FeeEntryForm
             Call TxtSetSub(_focusName, _focusIndex, 1)
         Next
 
-        For I = 0 To 3
+        For I = 0 To MAXTBL
             _focusName = "Tc0" : _focusIndex = I : Call TxtSetSub(_focusName, _focusIndex, 0)
             If DatSetFnc() Then
                 _cursorControl = 0
@@ -296,7 +296,7 @@ Partial Public Class FeeEntryForm
             Call TxtSetSub(_focusName, _focusIndex, 1)
         Next
 
-        For I = 0 To 1
+        For I = 0 To MAXTBL2
             _focusName = "Td0" : _focusIndex = I : Call TxtSetSub(_focusName, _focusIndex, 0)
             If DatSetFnc() Then
                 _cursorControl = 0

@@ -19,7 +19,7 @@ Partial Public Class FeeEntryForm
         Dim i As Integer
         ' Each Work array holds 8 entries (0 to 7), more than the rows shown, so scrolling selects
         ' which ones appear.
-        For i = 0 To 7
+        For i = 0 To MaxLines
             ' The first and third columns start at 0 and the second at KAGEN. A zero first column
             ' marks a row as unused for cursor moves.
             WorkTa0(i) = 0 : WorkTa1(i) = KAGEN : WorkTa2(i) = 0        'FILL 0 FOR NOT USED AREA
@@ -29,28 +29,28 @@ Partial Public Class FeeEntryForm
         Next i
 
         ' Groups A to C show 4 rows each, while group D below shows only 2.
-        For i = 0 To 3
+        For i = 0 To MAXTBL
             TxtTa0(i).Text = "" : TxtTa0(i).Enabled = False    'CLR TA AREA
             TxtTa1(i).Text = "" : TxtTa1(i).Enabled = False    'CLR TA AREA
             TxtTa2(i).Text = "" : TxtTa2(i).Enabled = False    'CLR TA AREA
             FindLabelDtA(i).Text = "0"                                        'CLR DATNUM AREA
         Next i
 
-        For i = 0 To 3
+        For i = 0 To MAXTBL
             TxtTb0(i).Text = "" : TxtTb0(i).Enabled = False    'CLR TB AREA
             TxtTb1(i).Text = "" : TxtTb1(i).Enabled = False    'CLR TB AREA
             TxtTb2(i).Text = "" : TxtTb2(i).Enabled = False    'CLR TB AREA
             FindLabelDtB(i).Text = "0"                                        'CLR DATNUM AREA
         Next i
 
-        For i = 0 To 3
+        For i = 0 To MAXTBL
             TxtTc0(i).Text = "" : TxtTc0(i).Enabled = False    'CLR TC AREA
             TxtTc1(i).Text = "" : TxtTc1(i).Enabled = False    'CLR TC AREA
             TxtTc2(i).Text = "" : TxtTc2(i).Enabled = False    'CLR TC AREA
             FindLabelDtC(i).Text = "0"                                        'CLR DATNUM AREA
         Next i
 
-        For i = 0 To 1
+        For i = 0 To MAXTBL2
             TxtTd0(i).Text = "" : TxtTd0(i).Enabled = False    'CLR TD AREA
             TxtTd1(i).Text = "" : TxtTd1(i).Enabled = False    'CLR TD AREA
             TxtTd2(i).Text = "" : TxtTd2(i).Enabled = False    'CLR TD AREA

@@ -17,7 +17,7 @@ Partial Public Class FeeEntryForm
         ' Elements 0 to 7 of columns 1 and 2 get defaults, so each array needs at least 8
         ' elements. Saved rows loaded below replace these defaults, and any slot with no row keeps
         ' them.
-        For ix = 0 To 7
+        For ix = 0 To MaxLines
             '初期化設定
             WorkTa1(ix) = KAGEN
             WorkTb1(ix) = KAGEN
@@ -118,7 +118,7 @@ Partial Public Class FeeEntryForm
 
 
         'Ta
-        For iX = 0 To 3
+        For iX = 0 To MAXTBL
             '手動検算時入力制御
             TxtSetSub("Ta0", iX, 1)
             TxtTa0(iX).Enabled = True
@@ -129,7 +129,7 @@ Partial Public Class FeeEntryForm
         Next
 
         'Tb
-        For iX = 0 To 3
+        For iX = 0 To MAXTBL
             '手動検算時入力制御
             TxtSetSub("Tb0", iX, 1)
             TxtTb0(iX).Enabled = True
@@ -140,7 +140,7 @@ Partial Public Class FeeEntryForm
         Next
 
         'Tc
-        For iX = 0 To 3
+        For iX = 0 To MAXTBL
             '手動検算時入力制御
             TxtSetSub("Tc0", iX, 1)
             TxtTc0(iX).Enabled = True
@@ -151,7 +151,7 @@ Partial Public Class FeeEntryForm
         Next
 
         'Td
-        For iX = 0 To 1
+        For iX = 0 To MAXTBL2
             '手動検算時入力制御
             TxtSetSub("Td0", iX, 1)
             TxtTd0(iX).Enabled = True

@@ -62,7 +62,7 @@ Partial Public Class FeeEntryForm
                 KIN = 0
                 ' A row is written only when its first column parses as a nonzero Integer. Blank,
                 ' text, decimal or out-of-range values skip the row and add nothing to KIN.
-                For IX = 0 To 7
+                For IX = 0 To MaxLines
                     If Integer.TryParse(CStr(WorkTa0(IX)), WK_NUM) AndAlso WK_NUM <> 0 Then
                         ' The arrays are redimensioned for every row so that no value from the
                         ' previous row carries into this one.
@@ -94,7 +94,7 @@ Partial Public Class FeeEntryForm
                     End If
                 Next
 
-                For IX = 0 To 7
+                For IX = 0 To MaxLines
                     If Integer.TryParse(CStr(WorkTb0(IX)), WK_NUM) AndAlso WK_NUM <> 0 Then
                         ReDim ADOSTR(DEFTBL(2, JB05))
                         ReDim ADOFLG(DEFTBL(2, JB05))
@@ -119,7 +119,7 @@ Partial Public Class FeeEntryForm
                     End If
                 Next
 
-                For IX = 0 To 7
+                For IX = 0 To MaxLines
                     If Integer.TryParse(CStr(WorkTc0(IX)), WK_NUM) AndAlso WK_NUM <> 0 Then
                         ReDim ADOSTR(DEFTBL(2, JB05))
                         ReDim ADOFLG(DEFTBL(2, JB05))
@@ -144,7 +144,7 @@ Partial Public Class FeeEntryForm
                     End If
                 Next
 
-                For IX = 0 To 7
+                For IX = 0 To MaxLines
                     If Integer.TryParse(CStr(WorkTd0(IX)), WK_NUM) AndAlso WK_NUM <> 0 Then
                         ReDim ADOSTR(DEFTBL(2, JB05))
                         ReDim ADOFLG(DEFTBL(2, JB05))
@@ -240,12 +240,12 @@ Partial Public Class FeeEntryForm
                             If CheckAllTables(0) = 0 Then
                                 ' At data row 7, Tab leaves the table for the first box of the
                                 ' next table.
-                                If _focusIndex + VSBar1.Value = 7 Then
+                                If _focusIndex + VSBar1.Value = MaxLines Then
                                     Focus_Set(TxtTb0(0))
                                 Else
                                     ' Boxes 0 to 2 move down in place. From box 3 the table
                                     ' scrolls one row instead, and focus stays on the last box.
-                                    If _focusIndex < 3 Then
+                                    If _focusIndex < MAXTBL Then
                                         Focus_Set(TxtTa0(_focusIndex + 1))
                                     Else
                                         VSBar1.Value += 1
@@ -275,7 +275,7 @@ Partial Public Class FeeEntryForm
                                     ' with VSBar1.Value 2, WorkTa0(5) = 0 and WorkTa0(4) = 5,
                                     ' focus goes to TxtTa1(2).
                                     If _focusIndex + VSBar2.Value = 0 Then
-                                        Dim IX As Integer = 3
+                                        Dim IX As Integer = MAXTBL
                                         Do While IX >= 1
                                             If WorkTa0(IX + VSBar1.Value) <> 0 Then
                                                 Focus_Set(TxtTa1(IX))
@@ -300,10 +300,10 @@ Partial Public Class FeeEntryForm
                     Case 4
                         If Mid(_focusName, 1, 2) = "Tb" Then
                             If CheckAllTables(1) = 0 Then
-                                If _focusIndex + VSBar2.Value = 7 Then
+                                If _focusIndex + VSBar2.Value = MaxLines Then
                                     Focus_Set(TxtTc0(0))
                                 Else
-                                    If _focusIndex < 3 Then
+                                    If _focusIndex < MAXTBL Then
                                         Focus_Set(TxtTb0(_focusIndex + 1))
                                     Else
                                         VSBar2.Value += 1
@@ -328,7 +328,7 @@ Partial Public Class FeeEntryForm
                                     Focus_Set(TxtTc1(_focusIndex - 1))
                                 Else
                                     If _focusIndex + VSBar3.Value = 0 Then
-                                        Dim IX As Integer = 3
+                                        Dim IX As Integer = MAXTBL
                                         Do While IX >= 1
                                             If WorkTb0(IX + VSBar2.Value) <> 0 Then
                                                 Focus_Set(TxtTb1(IX))
@@ -353,10 +353,10 @@ Partial Public Class FeeEntryForm
                     Case 4
                         If Mid(_focusName, 1, 2) = "Tc" Then
                             If CheckAllTables(2) = 0 Then
-                                If _focusIndex + VSBar3.Value = 7 Then
+                                If _focusIndex + VSBar3.Value = MaxLines Then
                                     Focus_Set(TxtTd0(0))
                                 Else
-                                    If _focusIndex < 3 Then
+                                    If _focusIndex < MAXTBL Then
                                         Focus_Set(TxtTc0(_focusIndex + 1))
                                     Else
                                         VSBar3.Value += 1
@@ -381,7 +381,7 @@ Partial Public Class FeeEntryForm
                                     Focus_Set(TxtTd1(_focusIndex - 1))
                                 Else
                                     If _focusIndex + VSBar4.Value = 0 Then
-                                        Dim IX As Integer = 3
+                                        Dim IX As Integer = MAXTBL
                                         Do While IX >= 1
                                             If WorkTc0(IX + VSBar3.Value) <> 0 Then
                                                 Focus_Set(TxtTc1(IX))
@@ -406,13 +406,13 @@ Partial Public Class FeeEntryForm
                     Case 4
                         If Mid(_focusName, 1, 2) = "Td" Then
                             If CheckAllTables(3) = 0 Then
-                                If _focusIndex + VSBar4.Value = 7 Then
+                                If _focusIndex + VSBar4.Value = MaxLines Then
                                     ' After the last Td row, Tab moves to ConfirmTextBox.
                                     Focus_Set(ConfirmTextBox)
                                 Else
                                     ' Td steps in place only from box 0; from box 1 on it scrolls,
                                     ' so Tab moves through only two Td boxes without scrolling.
-                                    If _focusIndex < 1 Then
+                                    If _focusIndex < MAXTBL2 Then
                                         Focus_Set(TxtTd0(_focusIndex + 1))
                                     Else
                                         VSBar4.Value += 1

@@ -65,7 +65,7 @@ Partial Public Class FeeEntryForm
                 ' CkInd is a visible row number, not a slot in the Work arrays. Categories A to C
                 ' have 4 rows each and D has 2. Each cell is set with mode 0, checked by
                 ' DatSetFnc, then set again with mode 1.
-                For CkInd = 0 To 3
+                For CkInd = 0 To MAXTBL
                     _focusName = "Ta0"
                     _focusIndex = CkInd
                     TxtSetSub(_focusName, _focusIndex, 0)
@@ -103,7 +103,7 @@ Partial Public Class FeeEntryForm
                     TxtSetSub(_focusName, _focusIndex, 1)
                 Next
             Case 1
-                For CkInd = 0 To 3
+                For CkInd = 0 To MAXTBL
                     _focusName = "Tb0"
                     _focusIndex = CkInd
                     TxtSetSub(_focusName, _focusIndex, 0)
@@ -138,7 +138,7 @@ Partial Public Class FeeEntryForm
                     TxtSetSub(_focusName, _focusIndex, 1)
                 Next
             Case 2
-                For CkInd = 0 To 3
+                For CkInd = 0 To MAXTBL
                     _focusName = "Tc0"
                     _focusIndex = CkInd
                     TxtSetSub(_focusName, _focusIndex, 0)
@@ -173,7 +173,7 @@ Partial Public Class FeeEntryForm
                     TxtSetSub(_focusName, _focusIndex, 1)
                 Next
             Case 3
-                For CkInd = 0 To 1
+                For CkInd = 0 To MAXTBL2
                     _focusName = "Td0"
                     _focusIndex = CkInd
                     TxtSetSub(_focusName, _focusIndex, 0)
@@ -218,7 +218,7 @@ Partial Public Class FeeEntryForm
     Private Sub RefreshDisplay(ByVal SW1 As Integer)
         Select Case SW1
             Case 0
-                For Index = 0 To 3
+                For Index = 0 To MAXTBL
                     ' A row counts as filled when Val of its first column is nonzero. Blank or
                     ' non-numeric text gives 0, so that row is shown empty. Index + VSBar1.Value
                     ' maps the visible row to its slot: with Value = 2, rows 0 to 3 show slots 2
@@ -241,7 +241,7 @@ Partial Public Class FeeEntryForm
                     End If
                 Next
             Case 1
-                For Index = 0 To 3
+                For Index = 0 To MAXTBL
                     If Val(WorkTb0(Index + VSBar2.Value)) <> 0 Then
                         TxtSetSub("Tb0", Index, 1)
                         TxtTb0(Index).Enabled = True
@@ -260,7 +260,7 @@ Partial Public Class FeeEntryForm
                     End If
                 Next
             Case 2
-                For Index = 0 To 3
+                For Index = 0 To MAXTBL
                     If Val(WorkTc0(Index + VSBar3.Value)) <> 0 Then
                         TxtSetSub("Tc0", Index, 1)
                         TxtTc0(Index).Enabled = True
@@ -279,7 +279,7 @@ Partial Public Class FeeEntryForm
                     End If
                 Next
             Case 3
-                For Index = 0 To 1
+                For Index = 0 To MAXTBL2
                     If Val(WorkTd0(Index + VSBar4.Value)) <> 0 Then
                         TxtSetSub("Td0", Index, 1)
                         TxtTd0(Index).Enabled = True
@@ -301,13 +301,13 @@ Partial Public Class FeeEntryForm
     End Sub
     Private Sub Calc_Sub(ByVal SW As Integer)
         Dim IniInd As Integer
-        Dim WKDtA(7) As Long
-        Dim WKDtB(7) As Long
-        Dim WKDtC(7) As Long
-        Dim WKDtD(7) As Long
+        Dim WKDtA(MaxLines) As Long
+        Dim WKDtB(MaxLines) As Long
+        Dim WKDtC(MaxLines) As Long
+        Dim WKDtD(MaxLines) As Long
         Dim WKDtT As Long
 
-        For IniInd = 0 To 7
+        For IniInd = 0 To MaxLines
             WKDtA(IniInd) = 0
             WKDtB(IniInd) = 0
             WKDtC(IniInd) = 0
@@ -315,7 +315,7 @@ Partial Public Class FeeEntryForm
         Next
         WKDtT = 0
 
-        For IniInd = 0 To 7
+        For IniInd = 0 To MaxLines
             ' The total covers all 8 slots of every category, including rows scrolled out of view.
             WKDtA(IniInd) = PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkTa0(IniInd), WorkTa1(IniInd), WorkTa2(IniInd))
             WKDtB(IniInd) = PELROTEC.ZalbefenToti.KingakuCalcFnc(WorkTb0(IniInd), WorkTb1(IniInd), WorkTb2(IniInd))
@@ -325,14 +325,14 @@ Partial Public Class FeeEntryForm
         Next
 
         'ラベル、金額を表示
-        For IniInd = 0 To 3
+        For IniInd = 0 To MAXTBL
             ' The labels show the slots at the current scroll offsets, so they match the rows
             ' RefreshDisplay shows. For example, 12345 shows as "12,345".
             FindLabelDtA(IniInd).Text = Format(WKDtA(IniInd + VSBar1.Value), "#,##0")
             FindLabelDtB(IniInd).Text = Format(WKDtB(IniInd + VSBar2.Value), "#,##0")
             FindLabelDtC(IniInd).Text = Format(WKDtC(IniInd + VSBar3.Value), "#,##0")
         Next
-        For IniInd = 0 To 1
+        For IniInd = 0 To MAXTBL2
             FindLabelDtD(IniInd).Text = Format(WKDtD(IniInd + VSBar4.Value), "#,##0")
         Next
         FindLabelDpA(2).Text = Format(WKDtT, "#,##0")
