@@ -380,7 +380,7 @@ Partial Class FeeEntryForm
         Me.FunctionKeyLabel0.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel0.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel0.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.FunctionKeyLabel0.Location = New System.Drawing.Point(MaxButtons, 54)
+        Me.FunctionKeyLabel0.Location = New System.Drawing.Point(15, 54)
         Me.FunctionKeyLabel0.Name = "LblFky0"
         Me.FunctionKeyLabel0.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel0.TabIndex = 1108

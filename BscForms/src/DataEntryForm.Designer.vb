@@ -378,7 +378,7 @@ Partial Class DataEntryForm
         Me.LblFky0.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LblFky0.ForeColor = System.Drawing.SystemColors.ControlText
         Me.LblFky0.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.LblFky0.Location = New System.Drawing.Point(TotalFieldIndex, 54)
+        Me.LblFky0.Location = New System.Drawing.Point(15, 54)
         Me.LblFky0.Name = "LblFky0"
         Me.LblFky0.Size = New System.Drawing.Size(70, 13)
         Me.LblFky0.TabIndex = 1108

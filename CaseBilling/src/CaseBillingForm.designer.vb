@@ -205,7 +205,7 @@ Partial Class CaseBillingForm
         Me.Panel1.Location = New System.Drawing.Point(0, 590)
         Me.Panel1.Margin = New System.Windows.Forms.Padding(0)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(1008, MaxLineCount)
+        Me.Panel1.Size = New System.Drawing.Size(1008, 99)
         Me.Panel1.TabIndex = 1135
         '
         'LblFky11

@@ -381,7 +381,7 @@ Partial Class BalanceDisplayForm
         Me.FunctionKeyLabel0.Font = New System.Drawing.Font("HG丸ｺﾞｼｯｸM-PRO", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FunctionKeyLabel0.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FunctionKeyLabel0.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.FunctionKeyLabel0.Location = New System.Drawing.Point(_maxButtonCount, 54)
+        Me.FunctionKeyLabel0.Location = New System.Drawing.Point(15, 54)
         Me.FunctionKeyLabel0.Name = "LblFky0"
         Me.FunctionKeyLabel0.Size = New System.Drawing.Size(70, 13)
         Me.FunctionKeyLabel0.TabIndex = 1108
@@ -442,7 +442,7 @@ Partial Class BalanceDisplayForm
         Me.LblMsg0.Location = New System.Drawing.Point(10, 25)
         Me.LblMsg0.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblMsg0.Name = "LblMsg0"
-        Me.LblMsg0.Size = New System.Drawing.Size(988, MaxRows)
+        Me.LblMsg0.Size = New System.Drawing.Size(988, 20)
         Me.LblMsg0.TabIndex = 1095
         Me.LblMsg0.Text = "ＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮ"
         Me.LblMsg0.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -470,7 +470,7 @@ Partial Class BalanceDisplayForm
         Me.LblMsg1.Location = New System.Drawing.Point(10, 5)
         Me.LblMsg1.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblMsg1.Name = "LblMsg1"
-        Me.LblMsg1.Size = New System.Drawing.Size(988, MaxRows)
+        Me.LblMsg1.Size = New System.Drawing.Size(988, 20)
         Me.LblMsg1.TabIndex = 1094
         Me.LblMsg1.Text = "ＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮＮ"
         Me.LblMsg1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -479,7 +479,7 @@ Partial Class BalanceDisplayForm
         '
         Me.TxtPre.Location = New System.Drawing.Point(984, 120)
         Me.TxtPre.Name = "TxtPre"
-        Me.TxtPre.Size = New System.Drawing.Size(MaxRows, 23)
+        Me.TxtPre.Size = New System.Drawing.Size(20, 23)
         Me.TxtPre.TabIndex = 1082
         '
         'FunctionKeyButton3
@@ -501,7 +501,7 @@ Partial Class BalanceDisplayForm
         '
         Me.NextTextBox.Location = New System.Drawing.Point(3, 120)
         Me.NextTextBox.Name = "TxtNxt"
-        Me.NextTextBox.Size = New System.Drawing.Size(MaxRows, 23)
+        Me.NextTextBox.Size = New System.Drawing.Size(20, 23)
         Me.NextTextBox.TabIndex = 1081
         '
         'FunctionKeyButton10
@@ -614,7 +614,7 @@ Partial Class BalanceDisplayForm
         Me.CursorTextBox.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.CursorTextBox.Location = New System.Drawing.Point(3, 718)
         Me.CursorTextBox.Name = "TxtCsr"
-        Me.CursorTextBox.Size = New System.Drawing.Size(MaxRows, 23)
+        Me.CursorTextBox.Size = New System.Drawing.Size(20, 23)
         Me.CursorTextBox.TabIndex = 1159
         Me.CursorTextBox.TabStop = False
         '
@@ -622,7 +622,7 @@ Partial Class BalanceDisplayForm
         '
         Me.ConfirmTextBox.Location = New System.Drawing.Point(984, 718)
         Me.ConfirmTextBox.Name = "TxtKak"
-        Me.ConfirmTextBox.Size = New System.Drawing.Size(MaxRows, 23)
+        Me.ConfirmTextBox.Size = New System.Drawing.Size(20, 23)
         Me.ConfirmTextBox.TabIndex = 1158
         '
         'HeaderLabel0

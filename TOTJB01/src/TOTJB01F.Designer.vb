@@ -878,7 +878,7 @@ Partial Class TOTJB01F
         Me.TxtDat07.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TxtDat07.ForeColor = System.Drawing.SystemColors.WindowText
         Me.TxtDat07.ImeMode = System.Windows.Forms.ImeMode.KatakanaHalf
-        Me.TxtDat07.Location = New System.Drawing.Point(765, MAXDAT)
+        Me.TxtDat07.Location = New System.Drawing.Point(765, 33)
         Me.TxtDat07.MaxLength = 18
         Me.TxtDat07.Name = "TxtDat07"
         Me.TxtDat07.Size = New System.Drawing.Size(154, 23)
@@ -890,7 +890,7 @@ Partial Class TOTJB01F
         Me.Label13.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Label13.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label13.ForeColor = System.Drawing.Color.Blue
-        Me.Label13.Location = New System.Drawing.Point(653, MAXDAT)
+        Me.Label13.Location = New System.Drawing.Point(653, 33)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(110, 23)
         Me.Label13.TabIndex = 2764
@@ -1573,7 +1573,7 @@ Partial Class TOTJB01F
         Me.TxtDat04.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TxtDat04.ForeColor = System.Drawing.SystemColors.WindowText
         Me.TxtDat04.ImeMode = System.Windows.Forms.ImeMode.Hiragana
-        Me.TxtDat04.Location = New System.Drawing.Point(609, MAXDAT)
+        Me.TxtDat04.Location = New System.Drawing.Point(609, 33)
         Me.TxtDat04.MaxLength = 4
         Me.TxtDat04.Name = "TxtDat04"
         Me.TxtDat04.Size = New System.Drawing.Size(42, 23)
@@ -1668,7 +1668,7 @@ Partial Class TOTJB01F
         Me.TxtDat03.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TxtDat03.ForeColor = System.Drawing.SystemColors.WindowText
         Me.TxtDat03.ImeMode = System.Windows.Forms.ImeMode.Hiragana
-        Me.TxtDat03.Location = New System.Drawing.Point(247, MAXDAT)
+        Me.TxtDat03.Location = New System.Drawing.Point(247, 33)
         Me.TxtDat03.MaxLength = 44
         Me.TxtDat03.Name = "TxtDat03"
         Me.TxtDat03.Size = New System.Drawing.Size(360, 23)
@@ -1777,7 +1777,7 @@ Partial Class TOTJB01F
         Me.TxtDtA00.Font = New System.Drawing.Font("ＭＳ ゴシック", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TxtDtA00.ForeColor = System.Drawing.SystemColors.WindowText
         Me.TxtDtA00.ImeMode = System.Windows.Forms.ImeMode.Disable
-        Me.TxtDtA00.Location = New System.Drawing.Point(161, MAXDAT)
+        Me.TxtDtA00.Location = New System.Drawing.Point(161, 33)
         Me.TxtDtA00.MaxLength = 1
         Me.TxtDtA00.Name = "TxtDtA00"
         Me.TxtDtA00.Size = New System.Drawing.Size(16, 23)
@@ -1789,7 +1789,7 @@ Partial Class TOTJB01F
         Me.CmbDtA00.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbDtA00.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.CmbDtA00.FormattingEnabled = True
-        Me.CmbDtA00.Location = New System.Drawing.Point(179, MAXDAT)
+        Me.CmbDtA00.Location = New System.Drawing.Point(179, 33)
         Me.CmbDtA00.Name = "CmbDtA00"
         Me.CmbDtA00.Size = New System.Drawing.Size(66, 21)
         Me.CmbDtA00.TabIndex = 2854
