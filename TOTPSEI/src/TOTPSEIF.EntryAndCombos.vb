@@ -246,44 +246,44 @@ Partial Public Class TOTPSEIF
                 ' A nonzero code from the check skips the per-field steps and goes on to the
                 ' message, the selection and the restore of the saved focus state below.
                 If ChkRet = 0 Then
-                Select Case FocusIndex
-                    Case 1
-                        ' An unchanged receipt number exits with 0 and skips the lookup. Like
-                        ' every Exit Function here, it also skips the message, selection and
-                        ' restore steps.
-                        If Val(TxtDat(FocusIndex).Text) = Val(DataValues(FocusIndex)) Then Exit Function
-                        ' A nonzero result from DAT_GET counts as a found record. Anything else
-                        ' falls through to the not-registered message with code -1.
-                        If (DAT_GET(TxtDat(FocusIndex).Text) <> 0) Then
-                            TxtSetSub(FocusName, FocusIndex, 2)
-                            HsuDat_Get(TxtDat(FocusIndex).Text)
-                            Exit Function
-                        End If
-                        ChkRet = -1
-                        MsgStr = "入力された受付番号の事件簿は登録されていません。データを確認して下さい。"
-
-                    Case 2
-                        If Val(TxtDat(FocusIndex).Text) = Val(DataValues(FocusIndex)) Then Exit Function
-                        CmbDat(0).SelectedValue = Format(Val(TxtDat(2).Text), "0")
-                        ' No list item matches the typed category, so the field reports code 1,
-                        ' the same as an input error.
-                        If CmbDat(0).SelectedValue = "" Then ChkRet = 1
-                        ' Category 3 sets item 4 to 1 (split). Every other category sets it to 2
-                        ' (real estate).
-                        If Val(TxtDat(FocusIndex).Text) = 3 Then
-                            DataValues(4) = 1
-                        Else
-                            DataValues(4) = 2
-                        End If
-                        TxtSetSub("Dat", 4, 1)
-                    Case 3
-                        ' A zero or blank date is accepted without the date check.
-                        If Val(TxtDat(FocusIndex).Text) = 0 Then Exit Function
-                        If TxtObj.DATE_CHG(TxtDat(FocusIndex).Text, 0, 0) <> 0 Then
+                    Select Case FocusIndex
+                        Case 1
+                            ' An unchanged receipt number exits with 0 and skips the lookup. Like
+                            ' every Exit Function here, it also skips the message, selection and
+                            ' restore steps.
+                            If Val(TxtDat(FocusIndex).Text) = Val(DataValues(FocusIndex)) Then Exit Function
+                            ' A nonzero result from DAT_GET counts as a found record. Anything else
+                            ' falls through to the not-registered message with code -1.
+                            If (DAT_GET(TxtDat(FocusIndex).Text) <> 0) Then
+                                TxtSetSub(FocusName, FocusIndex, 2)
+                                HsuDat_Get(TxtDat(FocusIndex).Text)
+                                Exit Function
+                            End If
                             ChkRet = -1
-                            MsgStr = "日付に誤りがあります。データを確認して下さい。"
-                        End If
-                End Select
+                            MsgStr = "入力された受付番号の事件簿は登録されていません。データを確認して下さい。"
+
+                        Case 2
+                            If Val(TxtDat(FocusIndex).Text) = Val(DataValues(FocusIndex)) Then Exit Function
+                            CmbDat(0).SelectedValue = Format(Val(TxtDat(2).Text), "0")
+                            ' No list item matches the typed category, so the field reports code 1,
+                            ' the same as an input error.
+                            If CmbDat(0).SelectedValue = "" Then ChkRet = 1
+                            ' Category 3 sets item 4 to 1 (split). Every other category sets it to 2
+                            ' (real estate).
+                            If Val(TxtDat(FocusIndex).Text) = 3 Then
+                                DataValues(4) = 1
+                            Else
+                                DataValues(4) = 2
+                            End If
+                            TxtSetSub("Dat", 4, 1)
+                        Case 3
+                            ' A zero or blank date is accepted without the date check.
+                            If Val(TxtDat(FocusIndex).Text) = 0 Then Exit Function
+                            If TxtObj.DATE_CHG(TxtDat(FocusIndex).Text, 0, 0) <> 0 Then
+                                ChkRet = -1
+                                MsgStr = "日付に誤りがあります。データを確認して下さい。"
+                            End If
+                    End Select
                 End If
 
             Case "TbA"
