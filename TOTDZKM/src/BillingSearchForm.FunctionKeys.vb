@@ -269,7 +269,6 @@ Partial Public Class BillingSearchForm
                                         End Select
 
                                         CSR_NEXT()  '項目終了なので次項目に
-                                        f.Dispose()
                                     Else
 
                                         ' A blank SelCD means the dialog was closed without a
@@ -279,9 +278,9 @@ Partial Public Class BillingSearchForm
                                         _focusIndex = OldInd
                                         _cursorControl = 0
                                         SET_CSR()
-                                        f.Dispose()
 
                                     End If
+                                    f.Dispose()
                                     Exit Sub
 
                                 Case 5 To 12

@@ -1363,8 +1363,6 @@ Public Class TOTPPRTF
 
                                 Call CSR_NEXT()
 
-                                INQ0_DLG.Dispose()
-
                             Else
                                 ' A cancelled inquiry puts focus back on the field it was opened
                                 ' from.
@@ -1372,8 +1370,8 @@ Public Class TOTPPRTF
                                 FcsInd = OldInd
                                 CSR_CTL = 0
                                 SET_CSR()
-                                INQ0_DLG.Dispose()
                             End If
+                            INQ0_DLG.Dispose()
 
                         ' The date fields share the calendar flow of BtnDtA_Click.
                         Case 6 To 13
