@@ -347,6 +347,7 @@ Public Class BSCPRT
     Public Shared Sub HardCopy()
         Dim MemData As IDataObject = Nothing
         Dim PrtDoc As PrintDocument = Nothing
+        Dim LimitTime As Date
         '------------------------------------------------------------------------
         '   DLG表示
         '------------------------------------------------------------------------
@@ -372,14 +373,15 @@ Public Class BSCPRT
             ' Clearing first makes the loop wait for a new capture rather than accept an older
             ' bitmap.
             Clipboard.Clear()
+            LimitTime = Now.AddSeconds(5)
             Do
-                ' Alt+PrintScreen is resent until the clipboard holds a bitmap. The loop has no
-                ' limit.
+                ' Alt+PrintScreen is resent until the clipboard holds a bitmap, for at most five
+                ' seconds; an empty clipboard gives Nothing. Without a bitmap nothing is printed.
                 SendKeys.SendWait("%{PRTSC}")
                 Application.DoEvents()
                 MemData = Clipboard.GetDataObject()
-            Loop Until MemData.GetDataPresent(DataFormats.Bitmap)
-            If (MemData.GetDataPresent(DataFormats.Bitmap)) Then
+            Loop Until (MemData IsNot Nothing AndAlso MemData.GetDataPresent(DataFormats.Bitmap)) Or Now > LimitTime
+            If (MemData IsNot Nothing AndAlso MemData.GetDataPresent(DataFormats.Bitmap)) Then
                 MemImage = CType(MemData.GetData(DataFormats.Bitmap), Drawing.Bitmap)
                 PrtDoc = New PrintDocument
                 Try

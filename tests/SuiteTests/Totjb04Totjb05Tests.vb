@@ -130,6 +130,17 @@ Public Class Totjb04Tests
     End Sub
 
     <Fact>
+    Public Sub HardCopyThatGetsNoScreenCaptureEndsAndTheScreenStays()
+        ' Printing is confirmed and the print dialog accepted; Alt+PrintScreen puts no bitmap on this display's clipboard.
+        Answer(Sub(w)
+                   w.DialogResult = DialogResult.Yes
+                   Answer(Sub(p) p.DialogResult = DialogResult.OK)
+               End Sub)
+        ClickLabel("HardCopyBtn")
+        Assert.True(form.Visible)
+    End Sub
+
+    <Fact>
     Public Sub BuildingPageTotalGoesToItsOwnColumn()
         Press(Keys.Enter, "TxtTa000", "3")
         GetType(DatedEntryPanels.BalanceDisplayForm).GetMethod("DAT_PUT", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {0, "1", "08"})
