@@ -186,7 +186,7 @@ Partial Public Class BoundaryFeeForm
                                 Exit Sub                                           '処理をしないときは抜ける
                             End If
                             If _focusIndex > 0 Then
-                                Call Focus_Set(TxtDtA(_focusIndex - 1))
+                                Call Focus_Set(TxtTb1(_focusIndex - 1))
                             Else
                                 ' At the top visible row with the scroll bar at 0 there is no row
                                 ' above, so focus leaves the table for TxtDtA(1). Otherwise the
