@@ -231,7 +231,7 @@ Public Class TOTPPRTF
                     End_Sub()
                     End
                 Else
-                    ExeArgument.PgName = "TOTPPRT"
+                    ExeArgument.PgName = "TOTPPRT1"
                 End If
         End Select
 
